@@ -1,0 +1,77 @@
+Partial Class DocumentForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents umViewZoom200 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewZoom300 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewZoomPageWidth As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewZoomWholePage As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator7 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator8 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator9 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator10 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator11 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator12 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator13 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditUndo1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditRedo1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditCut1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditCopy1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditPaste1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditDelete1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditSelectAll1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditFind1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditFindReplace1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewNormalLayout1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewPageLayout1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewHeadersFooters1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewStatusbar1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewRulerbar1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewZoomMenu1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewZoom251 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewZoom501 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewZoom751 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewZoom1001 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewZoom1501 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewZoom2001 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewZoom3001 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewZoomPageWidth1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umViewZoomWholePage1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditCut2 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditCopy2 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditPaste2 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator14 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditUndo2 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditRedo2 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator15 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditFind2 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator16 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertFile As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertImage As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertField As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertAutoTextMenu As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertAutoTextAuto1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertAutoTextAuto2 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertAutoTextAuto3 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertAutoTextAuto4 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertAutoTextAuto5 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertAutoTextAuto6 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertPageBreak As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertAutoTextAuto31 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertAutoTextAuto11 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertAutoTextAuto21 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator17 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator18 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertAutoTextAuto41 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertAutoTextAuto51 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertAutoTextAuto61 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertFile1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertImage1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertField1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator19 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertPageBreak1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator20 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umInsertAutoTextMenu1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umFormatCharacter As Janus.Windows.UI.CommandBars.UICommand
+
+
+End Class

@@ -1,0 +1,72 @@
+Partial Class SectionEditorControl
+
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents umcTextFrame As Janus.Windows.UI.CommandBars.UIContextMenu
+    Friend WithEvents umEditUndo6 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditRedo6 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditCut6 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditCopy6 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditPaste6 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umEditSelectAll5 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umTableSelectMenu2 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umTableDeleteMenu2 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umTableProperties2 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents umcTable As Janus.Windows.UI.CommandBars.UIContextMenu
+    Friend WithEvents TopRebar2 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar2 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar2 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar3 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar3 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar3 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar4 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar4 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar4 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar5 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar5 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar5 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar6 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar6 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar6 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar7 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar7 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar7 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar8 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar8 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar8 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar9 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar9 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar9 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar10 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar10 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar10 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar11 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar11 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar11 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar12 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar12 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar12 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents ucFormPanelManager As Janus.Windows.UI.Dock.UIPanelManager
+    Friend WithEvents uxFieldsPanel As Janus.Windows.UI.Dock.UIPanel
+    Friend WithEvents uxFieldsPanelContainer As Janus.Windows.UI.Dock.UIPanelInnerContainer
+    Friend WithEvents uxSectionPanel As Janus.Windows.UI.Dock.UIPanel
+    Friend WithEvents uxSectionPanelContainer As Janus.Windows.UI.Dock.UIPanelInnerContainer
+    Friend WithEvents TopRebar13 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar13 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar13 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents uxTIFields As Janus.Windows.GridEX.GridEX
+    Friend WithEvents uxTIFieldDialogResult As System.Windows.Forms.Panel
+    Friend WithEvents uxTINewField As System.Windows.Forms.Button
+    Friend WithEvents uxTIShowFieldNames As System.Windows.Forms.CheckBox
+    Friend WithEvents uxTextControl As BRIROTECTextControl
+    Friend WithEvents TopRebar14 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar14 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar14 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar15 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar15 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar15 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar16 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents LeftRebar16 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar16 As Janus.Windows.UI.CommandBars.UIRebar
+
+End Class
