@@ -1,4 +1,4 @@
-Imports BRIROTECDatabaseLib.Database
+Imports Database
 Imports System.IO
 
 Module App

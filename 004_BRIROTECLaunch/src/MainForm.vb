@@ -24,7 +24,7 @@ Public Class MainForm
 
     Private ReadOnly Property DatabaseListFile() As String
         Get
-            Return Path.Combine(App.Path, "Databases.xml")
+            Return IO.Path.Combine(App.Path, "Databases.xml")
         End Get
     End Property
 
@@ -94,7 +94,7 @@ Public Class MainForm
 #Region " Private Subs and Functions "
 
     Private Sub pLoadDBList()
-        Dim CurBackendDB As String = Path.Combine(BRIROTECRegistry.BackendPath, "Backend.mdb")
+        Dim CurBackendDB As String = IO.Path.Combine(BRIROTECRegistry.BackendPath, "Backend.mdb")
         Dim Row As DataRow
         Dim PreSelectedRow As Integer
 
@@ -175,7 +175,7 @@ Public Class MainForm
         Try
             If _Database Is Nothing Then _Database = New Database
             _Database.BackendDB = SelectedDBRow.Item("Path").ToString
-            _Database.SystemDB = Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
+            _Database.SystemDB = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
             Return _Database.IsCurrent
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -186,7 +186,7 @@ Public Class MainForm
         Try
             If _Database Is Nothing Then _Database = New Database
             _Database.BackendDB = SelectedDBRow.Item("Path").ToString
-            _Database.SystemDB = Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
+            _Database.SystemDB = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
             Return _Database.IsRegistered
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -197,7 +197,7 @@ Public Class MainForm
         Try
             If _Database Is Nothing Then _Database = New Database
             _Database.BackendDB = SelectedDBRow.Item("Path").ToString
-            _Database.SystemDB = Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
+            _Database.SystemDB = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
             Return _Database.IsDemo
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -220,7 +220,7 @@ Public Class MainForm
     Private Function pPrior274() As Boolean
         If _Database Is Nothing Then _Database = New Database
         _Database.BackendDB = SelectedDBRow.Item("Path").ToString
-        _Database.SystemDB = Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
+        _Database.SystemDB = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
         Dim strVersion As String = _Database.DatabaseVersion
 
         Return PTPADO.IsOlderVersion(strVersion, "2.74")
@@ -236,17 +236,17 @@ Public Class MainForm
         Dim Cur As Cursor
         Dim strStatusText As String
         Dim Row As DataRow
-        Dim strDataPath As String = Path.Combine(BRIROTECRegistry.FrontendPath, "Data")
+        Dim strDataPath As String = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Data")
 
         Try
             If Not Directory.Exists(strDataPath) Then Directory.CreateDirectory(strDataPath)
             'Pick a new directory.
-            Dim strCompanyDB As String = Path.Combine(strDataPath, "COMPANYDB")
+            Dim strCompanyDB As String = IO.Path.Combine(strDataPath, "COMPANYDB")
             If Directory.Exists(strCompanyDB) Then
-                strCompanyDB = Path.Combine(strDataPath, "COMPANYDB_" & intNewDB.ToString)
+                strCompanyDB = IO.Path.Combine(strDataPath, "COMPANYDB_" & intNewDB.ToString)
                 While Directory.Exists(strCompanyDB)
                     intNewDB += 1
-                    strCompanyDB = Path.Combine(strDataPath, "COMPANYDB_" & intNewDB.ToString)
+                    strCompanyDB = IO.Path.Combine(strDataPath, "COMPANYDB_" & intNewDB.ToString)
                 End While
                 Directory.CreateDirectory(strCompanyDB)
             Else
@@ -291,11 +291,11 @@ Public Class MainForm
             'Add Row
             If SelectedDBRow IsNot Nothing Then SelectedDBRow.Item("Selected") = False
             Row = dsDatabases.Databases.NewRow
-            Row.Item("Caption") = Path.GetFileName(strCompanyDB)
+            Row.Item("Caption") = IO.Path.GetFileName(strCompanyDB)
             ' Path.GetFileName returns an empty string for a root folder, so a fallback caption is
             ' used.
             If Row.Item("Caption").ToString.Length = 0 Then Row.Item("Caption") = "Default"
-            Row.Item("Path") = Path.Combine(strCompanyDB, "Backend.mdb")
+            Row.Item("Path") = IO.Path.Combine(strCompanyDB, "Backend.mdb")
             Row.Item("Selected") = True
             dsDatabases.Databases.Rows.Add(Row)
             ' This selects by the new row's Index, which must already be filled in once the row
@@ -316,22 +316,22 @@ Public Class MainForm
 
     Private Sub pOpenExistingDatabase()
         Dim Row As DataRow
-        Dim strCompanyDB As String = Path.Combine(BRIROTECRegistry.FrontendPath, "Data")
+        Dim strCompanyDB As String = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Data")
 
         If Not Directory.Exists(strCompanyDB) Then strCompanyDB = Directory.GetParent(strCompanyDB).Name
         If _Database Is Nothing Then _Database = New Database
         If Not _Database.GetExistingDatabasePath(Me, strCompanyDB) Then Return
         ' The dialog yields a folder, while the list stores the Backend.mdb inside it. Duplicates
         ' are therefore checked against that full file path.
-        If pDatabaseExistsInList(Path.Combine(strCompanyDB, "Backend.mdb")) Then
+        If pDatabaseExistsInList(IO.Path.Combine(strCompanyDB, "Backend.mdb")) Then
             MessageBox.Show("This database already exists in the list.", "Existing Database", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Application.DoEvents()
         Else
             'Add Row
             Row = dsDatabases.Databases.NewRow
-            Row.Item("Caption") = Path.GetFileName(strCompanyDB)
+            Row.Item("Caption") = IO.Path.GetFileName(strCompanyDB)
             If Row.Item("Caption").ToString.Length = 0 Then Row.Item("Caption") = "Default"
-            Row.Item("Path") = Path.Combine(strCompanyDB, "Backend.mdb")
+            Row.Item("Path") = IO.Path.Combine(strCompanyDB, "Backend.mdb")
             Row.Item("Selected") = True
             dsDatabases.Databases.Rows.Add(Row)
             SelectedDBRow = Row
@@ -349,18 +349,18 @@ Public Class MainForm
         Dim Cur As Cursor
         Dim strStatusText As String
         Dim Row As DataRow
-        Dim strDataPath As String = Path.Combine(BRIROTECRegistry.FrontendPath, "Data")
+        Dim strDataPath As String = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Data")
         Dim intNewDB As Integer
 
         Try
             If Not Directory.Exists(strDataPath) Then Directory.CreateDirectory(strDataPath)
             'Pick a new directory.
-            Dim strDemoDB As String = Path.Combine(strDataPath, "DEMO")
+            Dim strDemoDB As String = IO.Path.Combine(strDataPath, "DEMO")
             If Directory.Exists(strDemoDB) Then
-                strDemoDB = Path.Combine(strDataPath, "DEMO_" & intNewDB.ToString)
+                strDemoDB = IO.Path.Combine(strDataPath, "DEMO_" & intNewDB.ToString)
                 While Directory.Exists(strDemoDB)
                     intNewDB += 1
-                    strDemoDB = Path.Combine(strDataPath, "DEMO_" & intNewDB.ToString)
+                    strDemoDB = IO.Path.Combine(strDataPath, "DEMO_" & intNewDB.ToString)
                 End While
                 Directory.CreateDirectory(strDemoDB)
             Else
@@ -401,8 +401,8 @@ Public Class MainForm
             'Add Row
             If SelectedDBRow IsNot Nothing Then SelectedDBRow.Item("Selected") = False
             Row = dsDatabases.Databases.NewRow
-            Row.Item("Caption") = Path.GetFileName(strDemoDB)
-            Row.Item("Path") = Path.Combine(strDemoDB, "Backend.mdb")
+            Row.Item("Caption") = IO.Path.GetFileName(strDemoDB)
+            Row.Item("Path") = IO.Path.Combine(strDemoDB, "Backend.mdb")
             Row.Item("Selected") = True
             dsDatabases.Databases.Rows.Add(Row)
             SelectedDBRow = Row
@@ -426,7 +426,7 @@ Public Class MainForm
         Try
             If _Database Is Nothing Then _Database = New Database
             _Database.BackendDB = SelectedDBRow.Item("Path").ToString
-            _Database.SystemDB = Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
+            _Database.SystemDB = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
             MessageBox.Show("Frontend Version: " & PTPADO.FrontEndVersion & Chr(13) & Chr(10) & "Backend Version: " & PTPADO.DatabaseVersion(New Data.OleDb.OleDbConnection(App.ConnectionString(_Database.BackendDB))), "Version Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -437,7 +437,7 @@ Public Class MainForm
         Try
             If _Database Is Nothing Then _Database = New Database
             _Database.BackendDB = SelectedDBRow.Item("Path").ToString
-            _Database.SystemDB = Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
+            _Database.SystemDB = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
             Return _Database.RegisterDatabase(Me)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -448,7 +448,7 @@ Public Class MainForm
         Try
             If _Database Is Nothing Then _Database = New Database
             _Database.BackendDB = SelectedDBRow.Item("Path").ToString
-            _Database.SystemDB = Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
+            _Database.SystemDB = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
             _Database.CompactRepair()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -514,7 +514,7 @@ Public Class MainForm
                     Application.DoEvents()
                     If _Database Is Nothing Then _Database = New Database
                     _Database.BackendDB = SelectedDBRow.Item("Path").ToString
-                    _Database.SystemDB = Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
+                    _Database.SystemDB = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
                     If Not _Database.Update(dlg.Version, True) Then
                         MessageBox.Show(_Database.FailedMessage)
                         Application.DoEvents()
@@ -554,7 +554,7 @@ Public Class MainForm
         Try
             If _Database Is Nothing Then _Database = New Database
             _Database.BackendDB = SelectedDBRow.Item("Path").ToString
-            _Database.SystemDB = Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
+            _Database.SystemDB = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
             If Not _Database.Update Then
                 MessageBox.Show(_Database.FailedMessage)
                 Application.DoEvents()
@@ -570,7 +570,7 @@ Public Class MainForm
     Private Function pIsLocalLicenseValid() As Boolean
         Try
             If _Database Is Nothing Then _Database = New Database
-            _Database.SystemDB = Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
+            _Database.SystemDB = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
             If _Database.LicenseCount > _Database.UsedLicenseCount Then Return True
             ' Once every licence is in use, a workstation may still open only if its machine name
             ' is already licensed. Only SystemDB is set here, so BackendDB keeps whatever the
@@ -586,7 +586,7 @@ Public Class MainForm
         Try
             If _Database Is Nothing Then _Database = New Database
             _Database.BackendDB = SelectedDBRow.Item("Path").ToString
-            _Database.SystemDB = Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
+            _Database.SystemDB = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
             _Database.CustomReports(Me)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -600,8 +600,8 @@ Public Class MainForm
     ''' </summary>
     Private Sub pOpenBRIROTEC()
         Dim AccessApplication As String = BRIROTECRegistry.MSAccessFile
-        Dim Frontend As String = Path.Combine(BRIROTECRegistry.FrontendPath, "Frontend.mde")
-        Dim SecurityFile As String = Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
+        Dim Frontend As String = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Frontend.mde")
+        Dim SecurityFile As String = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
         Dim msg As String
         Dim Ex As Exception
         Dim Cancel As Boolean
@@ -671,7 +671,7 @@ Public Class MainForm
                 Cancel = True
                 Return
             Else
-                BRIROTECRegistry.BackendPath = Path.GetDirectoryName(Me.SelectedDBRow.Item("Path").ToString)
+                BRIROTECRegistry.BackendPath = IO.Path.GetDirectoryName(Me.SelectedDBRow.Item("Path").ToString)
             End If
         Catch Ex
             MessageBox.Show(Ex.Message, "Program Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -789,7 +789,7 @@ Public Class MainForm
         ' before reaching it.
         Try
             Proc.StartInfo.FileName = AccessApplication
-            BRIROTECRegistry.BackendPath = Path.GetDirectoryName(Me.SelectedDBRow.Item("Path").ToString)
+            BRIROTECRegistry.BackendPath = IO.Path.GetDirectoryName(Me.SelectedDBRow.Item("Path").ToString)
             ' /RUNTIME starts Access in runtime mode, and /WrkGrp names the workgroup security
             ' file. The command line carries no backend path. BackendPath is stored again just
             ' before starting.

@@ -1,0 +1,203 @@
+' Stand-in for the Microsoft Access runtime (MSACCESS.exe) that BRIROTECLaunch starts with
+' /RUNTIME <front end> /WrkGrp <workgroup file> /User <name> /Pwd <password>. It opens the front end
+' and the workgroup file (SQLite files here, as the Jet stand-in keeps .mde/.mdw/.mdb), shows what
+' it opened, relinks the front end to the backend folder in the registry and, as the front end's
+' VBA does, hands over to the editor through QUANEVEL's VBAMidaRix.StartMidaRix.
+' "MSACCESS.exe /INSTALL" is its setup: it registers the runtime under the Office 10.0 InstallRoot
+' key and lays Frontend.mde and Project Tracker Pro.mdw beside itself (the install folder).
+Imports System.IO
+Imports Microsoft.Win32
+Imports Mono.Data.Sqlite
+
+Module AccessRuntime
+    Friend Const INSTALLROOT_KEY As String = "SOFTWARE\Microsoft\Office\10.0\Access\InstallRoot"
+    Friend Const SETTINGS_KEY As String = "SOFTWARE\VB and VBA Program Settings\Project Tracker Pro\Settings"
+    Friend Const FRONTEND_FILE As String = "Frontend.mde"
+    Friend Const WORKGROUP_FILE As String = "Project Tracker Pro.mdw"
+
+    <STAThread()> _
+    Function Main(ByVal Args() As String) As Integer
+        Dim Frontend As String = Nothing
+        Dim Workgroup As String = Nothing
+        Dim User As String = "Admin"
+        Dim i As Integer
+
+        Try
+            Do While i < Args.Length
+                Select Case Args(i).ToUpperInvariant
+                    Case "/INSTALL"
+                        Dim Folder As String = AppDomain.CurrentDomain.BaseDirectory
+                        If i + 1 < Args.Length Then Folder = Args(i + 1)
+                        Try
+                            Install(Folder)
+                        Catch ex As Exception
+                            Console.Error.WriteLine("Install failed: " & ex.Message)
+                            Return 1
+                        End Try
+                        Console.WriteLine("Access runtime registered in " & Folder & "; " & FRONTEND_FILE & " and " & WORKGROUP_FILE & " laid there.")
+                        Return 0
+                    Case "/RUNTIME"
+                        i += 1 : If i < Args.Length Then Frontend = Args(i)
+                    Case "/WRKGRP"
+                        i += 1 : If i < Args.Length Then Workgroup = Args(i)
+                    Case "/USER"
+                        i += 1 : If i < Args.Length Then User = Args(i)
+                    Case "/PWD"
+                        i += 1
+                    Case Else
+                        If Not Args(i).StartsWith("/") And Frontend Is Nothing Then Frontend = Args(i)
+                End Select
+                i += 1
+            Loop
+
+            Application.EnableVisualStyles()
+            If Frontend Is Nothing OrElse Not File.Exists(Frontend) Then
+                MessageBox.Show("The database '" & Frontend & "' could not be found.", "Microsoft Access", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return 1
+            End If
+            If Workgroup IsNot Nothing Then
+                If Not File.Exists(Workgroup) Then
+                    MessageBox.Show("The workgroup information file '" & Workgroup & "' is missing or opened exclusively by another user.", "Microsoft Access", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return 1
+                End If
+                If Not IsAccount(Workgroup, User) Then
+                    MessageBox.Show("Not a valid account name or password.", "Microsoft Access", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return 1
+                End If
+            End If
+            Application.Run(New FrontendForm(Path.GetFullPath(Frontend), Workgroup, User))
+            Return 0
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Microsoft Access", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return 1
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Registers the runtime folder and lays the front-end files unless they are already there,
+    ''' so a second install keeps the front end's settings.
+    ''' </summary>
+    Sub Install(ByVal Folder As String)
+        Directory.CreateDirectory(Folder)
+        Registry.LocalMachine.CreateSubKey(INSTALLROOT_KEY).SetValue("Path", Folder)
+
+        Dim FrontendFile As String = Path.Combine(Folder, FRONTEND_FILE)
+        If Not File.Exists(FrontendFile) Then
+            Execute(FrontendFile, "CREATE TABLE Settings (SettingName TEXT(50) PRIMARY KEY, SettingValue TEXT(255))")
+            Execute(FrontendFile, "INSERT INTO Settings (SettingName, SettingValue) VALUES (@Name, @Value)", "LastLinkPath", "C:\")
+            Execute(FrontendFile, "INSERT INTO Settings (SettingName, SettingValue) VALUES (@Name, @Value)", "FrontEndVersion", "3.50")
+        End If
+
+        Dim WorkgroupFile As String = Path.Combine(Folder, WORKGROUP_FILE)
+        If Not File.Exists(WorkgroupFile) Then
+            Execute(WorkgroupFile, "CREATE TABLE Accounts (Name TEXT(20) PRIMARY KEY, IsGroup INTEGER)")
+            For Each Account As String In New String() {"Admins", "Users"}
+                Execute(WorkgroupFile, "INSERT INTO Accounts (Name, IsGroup) VALUES (@Name, @Value)", Account, "1")
+            Next
+            For Each Account As String In New String() {"Admin", "SysAdmin"}
+                Execute(WorkgroupFile, "INSERT INTO Accounts (Name, IsGroup) VALUES (@Name, @Value)", Account, "0")
+            Next
+        End If
+    End Sub
+
+    Function IsAccount(ByVal WorkgroupFile As String, ByVal User As String) As Boolean
+        Return CInt(Query(WorkgroupFile, "SELECT COUNT(*) FROM Accounts WHERE IsGroup = 0 AND Name = @Name COLLATE NOCASE", User)) > 0
+    End Function
+
+    Function Execute(ByVal File As String, ByVal Sql As String, ByVal ParamArray Values() As String) As Integer
+        Using Conn As New SqliteConnection("Data Source=" & File), Cmd As SqliteCommand = Prepare(Conn, Sql, Values)
+            Conn.Open()
+            Return Cmd.ExecuteNonQuery()
+        End Using
+    End Function
+
+    Function Query(ByVal File As String, ByVal Sql As String, ByVal ParamArray Values() As String) As Object
+        Using Conn As New SqliteConnection("Data Source=" & File), Cmd As SqliteCommand = Prepare(Conn, Sql, Values)
+            Conn.Open()
+            Return Cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Function Prepare(ByVal Conn As SqliteConnection, ByVal Sql As String, ByVal Values() As String) As SqliteCommand
+        Dim Cmd As New SqliteCommand(Sql, Conn)
+        If Values.Length > 0 Then Cmd.Parameters.AddWithValue("@Name", Values(0))
+        If Values.Length > 1 Then Cmd.Parameters.AddWithValue("@Value", Values(1))
+        Return Cmd
+    End Function
+
+End Module
+
+''' <summary>
+''' The opened front end: what was opened, the backend it links to, and the hand-over to MidaRix.
+''' </summary>
+Public Class FrontendForm
+    Inherits Form
+
+    Private ReadOnly _Frontend As String
+    Private ReadOnly lstInfo As New ListBox
+    Private WithEvents btnMidaRix As New Button
+    Private WithEvents btnClose As New Button
+
+    Public Sub New(ByVal Frontend As String, ByVal Workgroup As String, ByVal User As String)
+        _Frontend = Frontend
+        Me.Text = "Project Tracker Pro - " & Path.GetFileName(Frontend)
+        Me.ClientSize = New Size(520, 230)
+        lstInfo.SetBounds(8, 8, 504, 180)
+        lstInfo.HorizontalScrollbar = True
+        btnMidaRix.SetBounds(8, 196, 100, 26)
+        btnMidaRix.Text = "&MidaRix"
+        btnClose.SetBounds(412, 196, 100, 26)
+        btnClose.Text = "&Close"
+        Me.Controls.AddRange(New Control() {lstInfo, btnMidaRix, btnClose})
+
+        lstInfo.Items.Add("Front end: " & Frontend)
+        lstInfo.Items.Add("Workgroup: " & If(Workgroup, "(none)"))
+        lstInfo.Items.Add("User: " & User)
+        pLink()
+    End Sub
+
+    ''' <summary>
+    ''' The front end keeps the folder its tables are linked to in Settings.LastLinkPath and relinks
+    ''' when the backend folder in the registry differs (the launcher's Reset Database Link sets it
+    ''' back to C:\ to force this).
+    ''' </summary>
+    Private Sub pLink()
+        Dim Backend As String = CType(Registry.CurrentUser.CreateSubKey(AccessRuntime.SETTINGS_KEY).GetValue("BackEndPath"), String)
+        Dim LastLink As String = CType(AccessRuntime.Query(_Frontend, "SELECT SettingValue FROM Settings WHERE SettingName = @Name", "LastLinkPath"), String)
+
+        lstInfo.Items.Add("Backend: " & If(Backend Is Nothing, "(not set)", Path.Combine(Backend, "Backend.mdb")))
+        lstInfo.Items.Add("Current Monday: " & CType(Registry.CurrentUser.CreateSubKey(AccessRuntime.SETTINGS_KEY).GetValue("CurrentMonday", "(not set)"), String))
+        If Backend Is Nothing OrElse Not File.Exists(Path.Combine(Backend, "Backend.mdb")) Then
+            lstInfo.Items.Add("Tables not linked: the backend database was not found.")
+            btnMidaRix.Enabled = False
+        ElseIf Backend.Equals(LastLink) Then
+            lstInfo.Items.Add("Tables linked to " & Backend)
+        Else
+            AccessRuntime.Execute(_Frontend, "UPDATE Settings SET SettingValue = @Value WHERE SettingName = @Name", "LastLinkPath", Backend)
+            lstInfo.Items.Add("Tables relinked from " & LastLink & " to " & Backend)
+        End If
+    End Sub
+
+    Private Sub FrontendForm_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+        If btnMidaRix.Enabled Then btnMidaRix.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' What the front end's VBA does to open the editor: StartMidaRix writes Startup.xml beside the
+    ''' front end and starts MidaRix.exe /ReadXML from there.
+    ''' </summary>
+    Private Sub btnMidaRix_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnMidaRix.Click
+        Dim Editor As New QUANEVEL.VBAMidaRix
+        Editor.GeneralProgram = True
+        If Editor.StartMidaRix(Path.GetDirectoryName(_Frontend)) Then
+            lstInfo.Items.Add("MidaRix started.")
+        Else
+            lstInfo.Items.Add("MidaRix could not be started: " & Editor.ErrorMessage)
+        End If
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
+
+End Class
