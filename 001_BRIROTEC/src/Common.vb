@@ -119,8 +119,8 @@ Module Common
                 If Not System.IO.File.Exists(sFile) Then
                     MessageBox.Show("Unable to locate the file: " & sFile, "Error Opening File", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
-                    ' Documents load in the internal Unicode format, while templates below load as
-                    ' RTF.
+                    ' Documents load in the internal Unicode format, while templates below load in
+                    ' the internal format.
                     Dim fm As New DocumentForm(sFile, TXTextControl.StreamType.InternalUnicodeFormat)
                     Application.Run(fm)
                 End If
@@ -129,7 +129,7 @@ Module Common
                 If Not System.IO.File.Exists(sFile) Then
                     MessageBox.Show("Unable to locate the file: " & sFile, "Error Opening File", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
-                    Dim fm As New DocumentForm(sFile, TXTextControl.StreamType.RichTextFormat)
+                    Dim fm As New DocumentForm(sFile, TXTextControl.StreamType.InternalFormat)
                     Application.Run(fm)
                 End If
 

@@ -63,7 +63,7 @@ Partial Friend Class DocumentForm
 #Region "Form FOrmEvents"
 
     Private Sub Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Show()
+        MyBase.Show()
     End Sub
     Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' OK lets the form close and Cancel keeps it open. Any other result is not handled here,
@@ -561,16 +561,16 @@ Partial Friend Class DocumentForm
         Try
             ' The first matching type decides Previous and Next. From the footer, Next is enabled
             ' only when a first-page footer exists.
-            If uxTextControl.ImageHeaderFooter(HeaderFooterType.DifferentFirstPage) Then
+            If uxTextControl.IsHeaderFooterActive(HeaderFooterType.DifferentFirstPage) Then
                 umHeaderFooterPrevious.Enabled = CJBool(False)
                 umHeaderFooterNext.Enabled = CJBool(True)
-            ElseIf uxTextControl.ImageHeaderFooter(HeaderFooterType.DifferentOddAndEvenPages) Then
+            ElseIf uxTextControl.IsHeaderFooterActive(HeaderFooterType.DifferentOddAndEvenPages) Then
                 umHeaderFooterPrevious.Enabled = CJBool(False)
                 umHeaderFooterNext.Enabled = CJBool(True)
-            ElseIf uxTextControl.ImageHeaderFooter(HeaderFooterType.Footer) Then
+            ElseIf uxTextControl.IsHeaderFooterActive(HeaderFooterType.Footer) Then
                 umHeaderFooterPrevious.Enabled = CJBool(True)
                 umHeaderFooterNext.Enabled = CJBool(Not IsNothing(uxTextControl.HeadersAndFooters.GetItem(HeaderFooterType.FooterFirstPage)))
-            ElseIf uxTextControl.ImageHeaderFooter(HeaderFooterType.FooterFirstPage) Then
+            ElseIf uxTextControl.IsHeaderFooterActive(HeaderFooterType.FooterFirstPage) Then
                 umHeaderFooterPrevious.Enabled = CJBool(True)
                 umHeaderFooterNext.Enabled = CJBool(False)
             Else

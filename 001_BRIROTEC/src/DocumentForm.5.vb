@@ -376,6 +376,7 @@ Partial Friend Class DocumentForm
                 ' give A, and the result is C:\A\Backend.mdb. If fewer than two folders sit above
                 ' C, Parent is Nothing and the exception goes to pHandleError, leaving the panel
                 ' as it was.
+                If uxTextControl.FilePath.Length > 0 Then
                 Dim DatabasePath As String = System.IO.Path.Combine(System.IO.Directory.GetParent(uxTextControl.FilePath).Parent.Parent.FullName, "Backend.mdb")
 
                 'Select Database
@@ -387,6 +388,7 @@ Partial Friend Class DocumentForm
                         Exit For
                     End If
                 Next
+                End If
 
                 ' The template panel is shown only for templates.
                 uxTemplatePanel.Visible = True

@@ -173,17 +173,17 @@ Partial Friend Class DocumentForm
     Public Overloads Sub Show(ByVal filePath As String, ByVal fileType As StreamType)
 
         Try
-            ' Only rich text opens as a document and the internal Unicode format as a template;
+            ' The internal Unicode format opens as a document and the internal format as a template;
             ' any other type opens nothing and leaves the form hidden, while focus and the
             ' field-name setting below still run.
             Select Case fileType
-                Case StreamType.RichTextFormat
+                Case StreamType.InternalUnicodeFormat
                     uxTemplatePanel.Visible = False
                     uxTemplatePanel.Closed = True
                     MyBase.Show()
                     uxTextControl.OpenDocument(filePath, fileType)
 
-                Case StreamType.InternalUnicodeFormat ' template extention.
+                Case StreamType.InternalFormat ' template extention.
                     uxTemplatePanel.Visible = True
                     MyBase.Show()
                     uxTextControl.OpenTemplate(filePath, fileType)
@@ -249,7 +249,7 @@ Partial Friend Class DocumentForm
                     prjCntFilename = pGetNextContractFileName(Path.GetDirectoryName(backEndDB), template.ProjectID)
 
                     ' Save the file.
-                    uxTextControl.SaveDocument(prjCntFilename, StreamType.RichTextFormat)
+                    uxTextControl.SaveDocument(prjCntFilename, StreamType.InternalUnicodeFormat)
 
                 ' Letters are merged and shown but never saved, so prjCntFilename stays Nothing
                 ' here.
@@ -262,7 +262,7 @@ Partial Friend Class DocumentForm
                     prjCntFilename = pGetNextInvoiceFileName(Path.GetDirectoryName(backEndDB), template.ProjectID, template.InvoiceID)
 
                     ' Save the file.
-                    uxTextControl.SaveDocument(prjCntFilename, StreamType.RichTextFormat)
+                    uxTextControl.SaveDocument(prjCntFilename, StreamType.InternalUnicodeFormat)
             End Select
 
         Catch ex As System.Exception

@@ -21,7 +21,7 @@ Public Class BRIROTECRegistry
                 End If
                 ' An empty Path value is returned as is, without the exe name appended.
                 If strMSAccessPath.Length > 0 Then
-                    strMSAccessPath = Path.Combine(strMSAccessPath, "MSACCESS.exe")
+                    strMSAccessPath = IO.Path.Combine(strMSAccessPath, "MSACCESS.exe")
                 End If
             Catch ex As Exception
                 ' Errors are shown in a dialog rather than thrown, and the property still returns
@@ -43,7 +43,7 @@ Public Class BRIROTECRegistry
                 ' and the Catch falls back to the Data folder under App.Path.
                 Return Registry.CurrentUser.CreateSubKey(REGISTRYPATH_VBA).GetValue("BackEndPath").ToString
             Catch ex As Exception
-                Return Path.Combine(App.Path, "Data")
+                Return IO.Path.Combine(App.Path, "Data")
             End Try
         End Get
         Set(ByVal Value As String)

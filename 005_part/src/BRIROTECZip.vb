@@ -75,7 +75,7 @@ Public Class BRIROTECZip
         If ExtractPath Is Nothing OrElse ExtractPath.Length = 0 Then
             baseFolder = Directory.GetCurrentDirectory()
         Else
-            baseFolder = Path.GetFullPath(ExtractPath)
+            baseFolder = IO.Path.GetFullPath(ExtractPath)
         End If
 
         For Each ent As C1ZipEntry In _ZipFile.Entries
@@ -86,12 +86,12 @@ Public Class BRIROTECZip
             '---create the file on disk here---
             '1. get complete path name, converting "/" into "\" to work with files on DOS
             '    file systems
-            Dim filepath As String = Path.Combine(ExtractPath, ent.FileName)
+            Dim filepath As String = IO.Path.Combine(ExtractPath, ent.FileName)
             ' Zip entry names use forward slashes, which are turned into Windows separators.
             filepath = filepath.Replace("/", "\")
 
             '   entries whose path resolves outside the extract folder are skipped
-            If IsUnderFolder(Path.GetFullPath(filepath), baseFolder) Then
+            If IsUnderFolder(IO.Path.GetFullPath(filepath), baseFolder) Then
                 '---directories---
                 If (ent.Attributes = FileAttributes.Directory) Then
                     ' Only entries whose attributes equal Directory exactly are treated as
@@ -115,7 +115,7 @@ Public Class BRIROTECZip
                         'the folder may not have been created if the zipfile doesn't contain
                         '   stored entries for the folders, check if folder exists, else, create
                         '   the required folders
-                        Directory.CreateDirectory(Path.GetDirectoryName(filepath))
+                        Directory.CreateDirectory(IO.Path.GetDirectoryName(filepath))
                         ' Entries are extracted by index, so iIndex must track the enumeration
                         ' position. That is why it is incremented for skipped entries too.
                         _ZipFile.Entries.Extract(iIndex, filepath)
@@ -141,7 +141,7 @@ Public Class BRIROTECZip
     ''' the path C:\Out\a passes and C:\Output\a fails.
     ''' </summary>
     Private Shared Function IsUnderFolder(ByVal fullPath As String, ByVal baseFolder As String) As Boolean
-        Dim sep As String = Path.DirectorySeparatorChar.ToString()
+        Dim sep As String = IO.Path.DirectorySeparatorChar.ToString()
         Dim root As String = baseFolder
         If Not root.EndsWith(sep) Then
             root = root & sep

@@ -357,7 +357,7 @@ Public Class Database
 
             ' Jet keeps a .ldb lock file while the database is open. Compacting an open database
             ' would fail.
-            If File.Exists(Path.Combine(App.Path, "Backend.ldb")) Then
+            If File.Exists(IO.Path.Combine(origBeFilePath, "Backend.ldb")) Then
                 MessageBox.Show("The database is in use." & vbNewLine & "Unable to compact/repair at this time.")
                 Exit Sub
             End If
@@ -367,7 +367,7 @@ Public Class Database
             dbConnection = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & newBeFile & ";Jet OLEDB:Engine Type=5;"
             jroArgs = New Object() {origConnection, dbConnection}
             ' JRO is late-bound through its ProgID, so no interop reference is needed.
-            JRO = Activator.CreateInstance(Type.GetTypeFromProgID("JRO.JetEngine"))
+            JRO = CreateObject("JRO.JetEngine")
 
             JRO.GetType().InvokeMember("CompactDatabase", BindingFlags.InvokeMethod, Nothing, JRO, jroArgs)
 

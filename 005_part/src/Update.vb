@@ -108,7 +108,7 @@ Public Class Update
             ' The version for the backup name is read with the workgroup file from the frontend
             ' folder, not the SystemDB given to this class. SystemDB is only passed on to the step
             ' classes.
-            database.SystemDB = Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
+            database.SystemDB = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
 
             ' Example: DatabaseVersion 325 copied at 02:05:09 gives
             ' Backups\Backend_325_MMddyy-020509.mdb, with the month, day and year digits filled

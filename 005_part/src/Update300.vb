@@ -197,7 +197,7 @@ Public Class Update300
 #Region " Function: Extract New Resource Files "
     Private Function pExtractResourceFiles() As Boolean
         Const SUPPORTFILES As String = "MidaRix Support.zip"
-        Dim resFile As String = Path.GetTempFileName
+        Dim resFile As String = IO.Path.GetTempFileName
         Dim zFile As BRIROTECZip
 
         ' Raise an event to say what we are doing
@@ -416,7 +416,7 @@ Public Class Update300
             pDBEngine = New dao.DBEngine
             ' Uses the workgroup file in the front-end folder, not the SystemDB property used for
             ' the OLE DB connection.
-            pDBEngine.SystemDB = Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
+            pDBEngine.SystemDB = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
 
             pwSpace = pDBEngine.CreateWorkspace("Secured", "SysAdmin", "<WORKGROUP_PASSWORD>")
             DB = pwSpace.OpenDatabase(_BackendDB)

@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 Imports System.ComponentModel
-Imports BRIROTEC.Database.ModelManager
+Imports PTPADO
 
 Partial Public Class Update324
     Inherits System.ComponentModel.Component

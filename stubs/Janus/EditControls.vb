@@ -78,10 +78,12 @@ Namespace Janus.Windows.EditControls
         Private _sorted As Boolean
         Private _showing As Boolean
         Private _lastIndex As Integer = -1
+        Private _lastValue As Object
 
         Public Shadows Event SelectedValueChanged As EventHandler
 
         Public Property SelectInDataSource As Boolean
+        Private _borderStyle As Janus.Windows.UI.BorderStyle = Janus.Windows.UI.BorderStyle.FixedSingle
         Public Property UseThemes As Boolean = True
         Public Property [ReadOnly] As Boolean
 
@@ -95,6 +97,16 @@ Namespace Janus.Windows.EditControls
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
+
+        Public Property BorderStyle() As Janus.Windows.UI.BorderStyle
+            Get
+                Return _borderStyle
+            End Get
+            Set(ByVal value As Janus.Windows.UI.BorderStyle)
+                _borderStyle = value
+                FlatStyle = If(value = Janus.Windows.UI.BorderStyle.None, FlatStyle.Flat, FlatStyle.Standard)
+            End Set
+        End Property
 
         Public Shadows ReadOnly Property Items() As UIComboBoxItemCollection
             Get
@@ -253,17 +265,14 @@ Namespace Janus.Windows.EditControls
                 _showing = False
             End Try
             If hadSelection Then SelectedValue = keep
-            If SelectedIndex <> _lastIndex Then OnSelectedIndexChanged(EventArgs.Empty)
+            OnSelectedIndexChanged(EventArgs.Empty)
         End Sub
 
         Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
             If _showing Then Exit Sub
-            If [ReadOnly] AndAlso SelectedIndex <> _lastIndex Then
-                SelectedIndex = _lastIndex
-                Exit Sub
-            End If
-            If SelectedIndex = _lastIndex Then Exit Sub
+            If SelectedIndex = _lastIndex AndAlso GridEX.DataAccess.SameValue(SelectedValue, _lastValue) Then Exit Sub
             _lastIndex = SelectedIndex
+            _lastValue = SelectedValue
             If SelectInDataSource AndAlso SelectedItem IsNot Nothing AndAlso _list IsNot Nothing AndAlso BindingContext IsNot Nothing Then
                 Try
                     BindingContext(_dataSource, _dataMember).Position = _list.IndexOf(SelectedItem.Row)
@@ -274,9 +283,24 @@ Namespace Janus.Windows.EditControls
             RaiseEvent SelectedValueChanged(Me, EventArgs.Empty)
         End Sub
 
+        ' ReadOnly keeps the user from changing the selection; the code still can.
         Protected Overrides Sub OnDropDown(ByVal e As EventArgs)
             MyBase.OnDropDown(e)
             If [ReadOnly] Then DroppedDown = False
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            If [ReadOnly] AndAlso e.KeyCode <> Keys.Tab Then
+                e.Handled = True
+                e.SuppressKeyPress = True
+                Exit Sub
+            End If
+            MyBase.OnKeyDown(e)
+        End Sub
+
+        Protected Overrides Sub OnMouseWheel(ByVal e As MouseEventArgs)
+            If [ReadOnly] Then Exit Sub
+            MyBase.OnMouseWheel(e)
         End Sub
     End Class
 

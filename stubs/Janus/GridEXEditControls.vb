@@ -113,6 +113,7 @@ Namespace Janus.Windows.GridEX.EditControls
         Public Sub New()
             DropDownStyle = ComboBoxStyle.DropDownList
             DrawMode = DrawMode.OwnerDrawVariable
+            IntegralHeight = False
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -259,6 +260,9 @@ Namespace Janus.Windows.GridEX.EditControls
                     Next
                 End If
                 EndUpdate()
+                ' The list is as high as its first twelve entries.
+                Dim itemHeight As Integer = Font.Height + 2 + If(ShowPreview(), PreviewFont.Height, 0)
+                DropDownHeight = Math.Max(itemHeight, Math.Min(Items.Count, 12) * itemHeight + 2)
                 SelectedIndex = IndexOfValue(keep)
             Finally
                 _filling = False
@@ -276,11 +280,6 @@ Namespace Janus.Windows.GridEX.EditControls
         End Sub
 
         Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
-            If [ReadOnly] AndAlso Not _filling AndAlso Not _setting Then
-                Dim back As Integer = IndexOfValue(_lastValue)
-                If SelectedIndex <> back Then SelectedIndex = back
-                Exit Sub
-            End If
             MyBase.OnSelectedIndexChanged(e)
             If Not _filling AndAlso Not _setting Then CheckValueChanged()
         End Sub
@@ -298,6 +297,23 @@ Namespace Janus.Windows.GridEX.EditControls
                 If ShowPreview() Then w = Math.Max(w, TextRenderer.MeasureText(PreviewText(r.Row), PreviewFont).Width + 8)
             Next
             DropDownWidth = Math.Min(w, Math.Max(Width, 640))
+            ' Mono sizes a short list by ItemHeight alone.
+            ItemHeight = Font.Height + 2 + If(ShowPreview(), PreviewFont.Height, 0)
+        End Sub
+
+        ' ReadOnly keeps the user from changing the selection; the code still can.
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            If [ReadOnly] AndAlso e.KeyCode <> Keys.Tab Then
+                e.Handled = True
+                e.SuppressKeyPress = True
+                Exit Sub
+            End If
+            MyBase.OnKeyDown(e)
+        End Sub
+
+        Protected Overrides Sub OnMouseWheel(ByVal e As MouseEventArgs)
+            If [ReadOnly] Then Exit Sub
+            MyBase.OnMouseWheel(e)
         End Sub
 
         Private Function ShowPreview() As Boolean
@@ -327,8 +343,14 @@ Namespace Janus.Windows.GridEX.EditControls
         End Sub
 
         Protected Overrides Sub OnDrawItem(ByVal e As DrawItemEventArgs)
+            If e.Index < 0 OrElse e.Index >= Items.Count Then
+                ' No selection: an empty box.
+                Using b As New SolidBrush(If(Enabled, SystemColors.Window, SystemColors.Control))
+                    e.Graphics.FillRectangle(b, e.Bounds)
+                End Using
+                Exit Sub
+            End If
             e.DrawBackground()
-            If e.Index < 0 OrElse e.Index >= Items.Count Then Exit Sub
             Dim r As ComboRow = DirectCast(Items(e.Index), ComboRow)
             Dim selected As Boolean = (e.State And DrawItemState.Selected) = DrawItemState.Selected
             Dim inEdit As Boolean = (e.State And DrawItemState.ComboBoxEdit) = DrawItemState.ComboBoxEdit

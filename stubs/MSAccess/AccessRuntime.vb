@@ -9,7 +9,7 @@ Imports System.IO
 Imports Microsoft.Win32
 Imports Mono.Data.Sqlite
 
-Module AccessRuntime
+Public Module AccessRuntime
     Friend Const INSTALLROOT_KEY As String = "SOFTWARE\Microsoft\Office\10.0\Access\InstallRoot"
     Friend Const SETTINGS_KEY As String = "SOFTWARE\VB and VBA Program Settings\Project Tracker Pro\Settings"
     Friend Const FRONTEND_FILE As String = "Frontend.mde"
@@ -85,7 +85,6 @@ Module AccessRuntime
         If Not File.Exists(FrontendFile) Then
             Execute(FrontendFile, "CREATE TABLE Settings (SettingName TEXT(50) PRIMARY KEY, SettingValue TEXT(255))")
             Execute(FrontendFile, "INSERT INTO Settings (SettingName, SettingValue) VALUES (@Name, @Value)", "LastLinkPath", "C:\")
-            Execute(FrontendFile, "INSERT INTO Settings (SettingName, SettingValue) VALUES (@Name, @Value)", "FrontEndVersion", "3.50")
         End If
 
         Dim WorkgroupFile As String = Path.Combine(Folder, WORKGROUP_FILE)

@@ -59,13 +59,13 @@ Namespace TXTextControl
         End Property
 
         Private Function FontStyleOf() As FontStyle
-            If Part Is Nothing OrElse Part.Box.SelectionFont Is Nothing Then Return FontStyle.Regular
-            Return Part.Box.SelectionFont.Style
+            If Part Is Nothing Then Return FontStyle.Regular
+            Return SelectionFontOf(Part.Box).Style
         End Function
 
         Private Sub SetStyle(ByVal style As FontStyle, ByVal onOff As Boolean)
             If Part Is Nothing Then Exit Sub
-            Dim f As Font = If(Part.Box.SelectionFont, Part.Box.Font)
+            Dim f As Font = SelectionFontOf(Part.Box)
             Dim newStyle As FontStyle = If(onOff, f.Style Or style, f.Style And Not style)
             Part.Box.SelectionFont = New Font(f, newStyle)
             Part.Owner.PartChanged(Part)

@@ -45,7 +45,8 @@ Namespace TXTextControl
         End Property
 
         Private Sub Box_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
-            If _Suppress = 0 Then _LastSelStart = Box.SelectionStart
+            If _Suppress > 0 Then Exit Sub
+            _LastSelStart = Box.SelectionStart
             Owner.PartSelectionChanged(Me)
         End Sub
 
@@ -193,7 +194,24 @@ Namespace TXTextControl
             length = Math.Max(0, Math.Min(length, Box.TextLength - start))
             Box.Select(start, length)
             _LastSelStart = start
+            Owner.PartSelectionChanged(Me)
         End Sub
     End Class
+
+End Namespace
+
+Namespace TXTextControl
+
+    Friend Module BoxHelper
+        ' The font at the selection; Mono's RichTextBox can fail to tell it while the text is changing.
+        Public Function SelectionFontOf(ByVal box As RichTextBox) As Font
+            Try
+                Dim f As Font = box.SelectionFont
+                If f IsNot Nothing Then Return f
+            Catch
+            End Try
+            Return box.Font
+        End Function
+    End Module
 
 End Namespace

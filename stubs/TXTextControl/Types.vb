@@ -69,7 +69,7 @@ Namespace TXTextControl
 
     Public Enum FontUnderlineStyle
         None = 0
-        Single = 1
+        [Single] = 1
         DoubleUnderlined = 2
         UnderlinedWords = 3
     End Enum

@@ -1,0 +1,317 @@
+' Stand-in for TX Text Control .NET: reading and writing documents. The stand-in's own formats
+' (InternalFormat, InternalUnicodeFormat, binary InternalFormat) are an XML file holding the page
+' setup, the RTF of the main text and of each header and footer, and the places of text fields,
+' page number fields, tables, images and text frames. RTF and MSWord are written as RTF.
+Imports System.Xml
+
+Namespace TXTextControl
+
+    Friend Module DocumentFile
+        Private Const RootName As String = "TXStandInDocument"
+
+#Region " Save "
+
+        Public Function SaveDocument(ByVal tc As TextControl, ByVal type As StreamType, ByVal settings As SaveSettings) As Byte()
+            Select Case type
+                Case StreamType.InternalFormat, StreamType.InternalUnicodeFormat
+                    Return SaveInternal(tc, settings)
+                Case StreamType.RichTextFormat, StreamType.MSWord
+                    Return System.Text.Encoding.UTF8.GetBytes(tc.Body.Box.Rtf)
+                Case StreamType.PlainText
+                    Return System.Text.Encoding.UTF8.GetBytes(tc.Body.Text.Replace(ControlChars.Lf, ControlChars.CrLf))
+                Case StreamType.HTMLFormat
+                    Dim html As New System.Text.StringBuilder("<html><body>")
+                    For Each para As String In tc.Body.Text.Split(ControlChars.Lf)
+                        html.Append("<p>").Append(System.Net.WebUtility.HtmlEncode(para)).Append("</p>")
+                    Next
+                    Return System.Text.Encoding.UTF8.GetBytes(html.Append("</body></html>").ToString)
+                Case StreamType.AdobePDF
+                    Return PdfExport.Write(tc)
+                Case Else
+                    Throw New NotSupportedException("Unsupported stream type " & type.ToString)
+            End Select
+        End Function
+
+        Private Function SaveInternal(ByVal tc As TextControl, ByVal settings As SaveSettings) As Byte()
+            Using ms As New IO.MemoryStream
+                Dim ws As New XmlWriterSettings
+                ws.Encoding = New System.Text.UTF8Encoding(False)
+                ws.Indent = True
+                Using w As XmlWriter = XmlWriter.Create(ms, ws)
+                    w.WriteStartElement(RootName)
+                    w.WriteAttributeString("version", "1")
+                    w.WriteAttributeString("title", If(settings.DocumentTitle, String.Empty))
+                    w.WriteStartElement("Page")
+                    w.WriteAttributeString("width", tc.PageSize.Width.ToString)
+                    w.WriteAttributeString("height", tc.PageSize.Height.ToString)
+                    w.WriteAttributeString("left", XmlConvert.ToString(tc.PageMargins.Left))
+                    w.WriteAttributeString("top", XmlConvert.ToString(tc.PageMargins.Top))
+                    w.WriteAttributeString("right", XmlConvert.ToString(tc.PageMargins.Right))
+                    w.WriteAttributeString("bottom", XmlConvert.ToString(tc.PageMargins.Bottom))
+                    w.WriteEndElement()
+                    WritePart(w, tc.Body, "Body", Nothing)
+                    For Each hf As HeaderFooter In tc.HeadersAndFooters
+                        WritePart(w, hf.Part, "HeaderFooter", hf)
+                    Next
+                    w.WriteEndElement()
+                End Using
+                Return ms.ToArray
+            End Using
+        End Function
+
+        Private Sub WritePart(ByVal w As XmlWriter, ByVal part As TextPart, ByVal kind As String, ByVal hf As HeaderFooter)
+            w.WriteStartElement("Part")
+            w.WriteAttributeString("kind", kind)
+            If hf IsNot Nothing Then
+                w.WriteAttributeString("type", CInt(hf.Type).ToString)
+                w.WriteAttributeString("distance", hf.Distance.ToString)
+            End If
+            w.WriteElementString("Rtf", part.Box.Rtf)
+            w.WriteElementString("Text", part.Text)
+            For Each r As TrackedRange In part.Ranges
+                If TypeOf r.Item Is TextField Then
+                    Dim f As TextField = DirectCast(r.Item, TextField)
+                    w.WriteStartElement("Field")
+                    WriteRange(w, r)
+                    w.WriteAttributeString("name", f.Name)
+                    w.WriteAttributeString("id", f.ID.ToString)
+                    w.WriteAttributeString("editable", XmlConvert.ToString(f.Editable))
+                    w.WriteAttributeString("deleteable", XmlConvert.ToString(f.Deleteable))
+                    w.WriteAttributeString("doubled", XmlConvert.ToString(f.DoubledInputPosition))
+                    w.WriteAttributeString("showActivated", XmlConvert.ToString(f.ShowActivated))
+                    w.WriteEndElement()
+                ElseIf TypeOf r.Item Is PageNumberField Then
+                    Dim f As PageNumberField = DirectCast(r.Item, PageNumberField)
+                    w.WriteStartElement("PageNumber")
+                    WriteRange(w, r)
+                    w.WriteAttributeString("startNumber", f.StartNumber.ToString)
+                    w.WriteAttributeString("format", CInt(f.NumberFormat).ToString)
+                    w.WriteEndElement()
+                ElseIf TypeOf r.Item Is Table Then
+                    w.WriteStartElement("Table")
+                    WriteRange(w, r)
+                    w.WriteAttributeString("columns", String.Join(",", DirectCast(r.Item, Table).ColumnWidths))
+                    w.WriteEndElement()
+                ElseIf TypeOf r.Item Is Image Then
+                    Dim im As Image = DirectCast(r.Item, Image)
+                    w.WriteStartElement("Image")
+                    WriteRange(w, r)
+                    w.WriteAttributeString("width", im.Size.Width.ToString)
+                    w.WriteAttributeString("height", im.Size.Height.ToString)
+                    w.WriteString(Convert.ToBase64String(im.Data))
+                    w.WriteEndElement()
+                ElseIf TypeOf r.Item Is TextFrame Then
+                    Dim fr As TextFrame = DirectCast(r.Item, TextFrame)
+                    w.WriteStartElement("Frame")
+                    WriteRange(w, r)
+                    w.WriteAttributeString("width", fr.Size.Width.ToString)
+                    w.WriteAttributeString("height", fr.Size.Height.ToString)
+                    w.WriteAttributeString("border", fr.BorderWidth.ToString)
+                    w.WriteEndElement()
+                End If
+            Next
+            w.WriteEndElement()
+        End Sub
+
+        Private Sub WriteRange(ByVal w As XmlWriter, ByVal r As TrackedRange)
+            w.WriteAttributeString("start", r.Start.ToString)
+            w.WriteAttributeString("length", r.Length.ToString)
+            w.WriteAttributeString("text", r.Part.Text.Substring(r.Start, Math.Min(r.Length, r.Part.Text.Length - r.Start)))
+        End Sub
+
+#End Region
+
+#Region " Load "
+
+        Private Function ParseInternal(ByVal data As Byte()) As XmlElement
+            If data Is Nothing OrElse data.Length = 0 Then Throw New IO.InvalidDataException("The document is empty.")
+            Dim doc As New XmlDocument
+            Using ms As New IO.MemoryStream(data)
+                doc.Load(ms)
+            End Using
+            If doc.DocumentElement Is Nothing OrElse doc.DocumentElement.Name <> RootName Then
+                Throw New IO.InvalidDataException("The data is not a document of this format.")
+            End If
+            Return doc.DocumentElement
+        End Function
+
+        ' A Word document may also be one of this stand-in's own documents (they are saved as .doc).
+        Private Function IsInternal(ByVal data As Byte()) As Boolean
+            Dim text As String = System.Text.Encoding.UTF8.GetString(data, 0, Math.Min(data.Length, 200)).TrimStart(ChrW(&HFEFF), " "c, ControlChars.Cr, ControlChars.Lf)
+            Return text.StartsWith("<") AndAlso text.Contains(RootName)
+        End Function
+
+        Private Function RtfText(ByVal data As Byte()) As String
+            Dim text As String = System.Text.Encoding.UTF8.GetString(data)
+            If Not text.TrimStart.StartsWith("{\rtf") Then Throw New IO.InvalidDataException("The data is not RTF.")
+            Return text
+        End Function
+
+        Public Sub LoadDocument(ByVal tc As TextControl, ByVal data As Byte(), ByVal type As StreamType, ByVal settings As LoadSettings)
+            Select Case type
+                Case StreamType.InternalFormat, StreamType.InternalUnicodeFormat
+                    Dim root As XmlElement = ParseInternal(data)
+                    tc.Batch(Sub() LoadInternal(tc, root, settings))
+                Case StreamType.RichTextFormat, StreamType.MSWord
+                    If type = StreamType.MSWord AndAlso IsInternal(data) Then
+                        LoadDocument(tc, data, StreamType.InternalUnicodeFormat, settings)
+                        Exit Sub
+                    End If
+                    Dim rtf As String = RtfText(data)
+                    tc.Batch(Sub()
+                                 tc.ResetContents()
+                                 tc.Body.SetContent(rtf, Nothing)
+                                 tc.PartChanged(tc.Body)
+                             End Sub)
+                    settings.PageSize = tc.PageSize
+                    settings.PageMargins = tc.PageMargins.Copy
+                Case StreamType.PlainText
+                    Dim text As String = System.Text.Encoding.UTF8.GetString(data).Replace(ControlChars.CrLf, ControlChars.Lf)
+                    tc.Batch(Sub()
+                                 tc.ResetContents()
+                                 tc.Body.SetContent(Nothing, text)
+                                 tc.PartChanged(tc.Body)
+                             End Sub)
+                    settings.PageSize = tc.PageSize
+                    settings.PageMargins = tc.PageMargins.Copy
+                Case Else
+                    Throw New NotSupportedException("Documents of type " & type.ToString & " cannot be loaded.")
+            End Select
+            tc.Body.Box.ClearUndo()
+        End Sub
+
+        Private Sub LoadInternal(ByVal tc As TextControl, ByVal root As XmlElement, ByVal settings As LoadSettings)
+            Dim page As XmlElement = CType(root.SelectSingleNode("Page"), XmlElement)
+            Dim size As Size = TextControl.DefaultPageSize
+            Dim margins As New PageMargins
+            If page IsNot Nothing Then
+                size = New Size(CInt(page.GetAttribute("width")), CInt(page.GetAttribute("height")))
+                margins = New PageMargins(XmlConvert.ToDouble(page.GetAttribute("left")), XmlConvert.ToDouble(page.GetAttribute("top")), _
+                    XmlConvert.ToDouble(page.GetAttribute("right")), XmlConvert.ToDouble(page.GetAttribute("bottom")))
+            End If
+            tc.ResetContents()
+            tc.SetPageSettings(size, margins)
+            For Each el As XmlElement In root.SelectNodes("Part")
+                If el.GetAttribute("kind") = "HeaderFooter" Then
+                    Dim hf As New HeaderFooter(tc, CType(CInt(el.GetAttribute("type")), HeaderFooterType))
+                    hf.Distance = CInt(el.GetAttribute("distance"))
+                    tc.HeadersAndFooters.AddLoaded(hf)
+                    LoadPart(hf.Part, el, 0, True)
+                Else
+                    LoadPart(tc.Body, el, 0, True)
+                End If
+            Next
+            tc.PartChanged(tc.Body)
+            settings.PageSize = size
+            settings.PageMargins = margins
+            settings.DocumentTitle = root.GetAttribute("title")
+        End Sub
+
+        ' Fills a part (whole = True) or inserts into it at the selection, then places the ranges.
+        Private Sub LoadPart(ByVal part As TextPart, ByVal el As XmlElement, ByVal offset As Integer, ByVal whole As Boolean)
+            Dim rtfNode As XmlNode = el.SelectSingleNode("Rtf")
+            Dim textNode As XmlNode = el.SelectSingleNode("Text")
+            Dim rtf As String = If(rtfNode Is Nothing, String.Empty, rtfNode.InnerText)
+            Dim plain As String = If(textNode Is Nothing, String.Empty, textNode.InnerText)
+            If whole Then
+                part.SetContent(rtf, plain)
+                If plain.Length > 0 AndAlso part.Text.Length = 0 Then
+                    ' the RTF gave no text back: keep the text, lose the formatting
+                    part.SetContent(Nothing, plain)
+                End If
+            Else
+                If rtf.Length > 0 Then
+                    part.InsertRtf(offset, part.Box.SelectionLength, rtf)
+                Else
+                    part.ReplaceRange(offset, part.Box.SelectionLength, plain)
+                End If
+            End If
+            Dim text As String = part.Text
+            For Each child As XmlNode In el.ChildNodes
+                Dim r As XmlElement = TryCast(child, XmlElement)
+                If r Is Nothing OrElse r.Name = "Rtf" OrElse r.Name = "Text" Then Continue For
+                Dim start As Integer = offset + CInt(r.GetAttribute("start"))
+                Dim length As Integer = CInt(r.GetAttribute("length"))
+                start = Fit(text, start, length, r.GetAttribute("text"))
+                If start < 0 Then Continue For
+                Dim range As TrackedRange = Nothing
+                Select Case r.Name
+                    Case "Field"
+                        Dim f As New TextField
+                        f.Name = r.GetAttribute("name")
+                        f.ID = CInt(r.GetAttribute("id"))
+                        f.Editable = XmlConvert.ToBoolean(r.GetAttribute("editable"))
+                        f.Deleteable = XmlConvert.ToBoolean(r.GetAttribute("deleteable"))
+                        f.DoubledInputPosition = XmlConvert.ToBoolean(r.GetAttribute("doubled"))
+                        f.ShowActivated = XmlConvert.ToBoolean(r.GetAttribute("showActivated"))
+                        range = f.Range
+                    Case "PageNumber"
+                        range = New PageNumberField(CInt(r.GetAttribute("startNumber")), CType(CInt(r.GetAttribute("format")), NumberFormat)).Range
+                    Case "Table"
+                        Dim t As New Table
+                        For Each w As String In r.GetAttribute("columns").Split(","c)
+                            If w.Length > 0 Then t.ColumnWidths.Add(CInt(w))
+                        Next
+                        range = t.Range
+                    Case "Image"
+                        range = New Image(Convert.FromBase64String(r.InnerText), New Size(CInt(r.GetAttribute("width")), CInt(r.GetAttribute("height")))).Range
+                    Case "Frame"
+                        Dim fr As New TextFrame(New Size(CInt(r.GetAttribute("width")), CInt(r.GetAttribute("height"))))
+                        fr.BorderWidth = CInt(r.GetAttribute("border"))
+                        range = fr.Range
+                End Select
+                If range Is Nothing Then Continue For
+                range.Start = start
+                range.Length = length
+                part.Attach(range)
+                If TypeOf range.Item Is Table Then
+                    Dim t As Table = DirectCast(range.Item, Table)
+                    While t.ColumnWidths.Count < t.ColumnCount
+                        t.ColumnWidths.Add(1440)
+                    End While
+                End If
+            Next
+        End Sub
+
+        ' Where a saved range really is in the loaded text: its place, or the nearest place holding
+        ' its text; -1 when the text is gone.
+        Private Function Fit(ByVal text As String, ByVal start As Integer, ByVal length As Integer, ByVal expected As String) As Integer
+            If start >= 0 AndAlso start + length <= text.Length AndAlso text.Substring(start, length) = expected Then Return start
+            If expected.Length = 0 Then Return If(start <= text.Length, start, -1)
+            Dim best As Integer = -1
+            Dim i As Integer = text.IndexOf(expected, StringComparison.Ordinal)
+            While i >= 0
+                If best < 0 OrElse Math.Abs(i - start) < Math.Abs(best - start) Then best = i
+                i = text.IndexOf(expected, i + 1, StringComparison.Ordinal)
+            End While
+            Return best
+        End Function
+
+        ' Selection.Load: inserts a file at the selection of a part, with its fields and ranges.
+        Public Sub InsertFile(ByVal part As TextPart, ByVal data As Byte(), ByVal type As StreamType)
+            Dim offset As Integer = part.Box.SelectionStart
+            Select Case type
+                Case StreamType.InternalFormat, StreamType.InternalUnicodeFormat
+                    Dim root As XmlElement = ParseInternal(data)
+                    Dim body As XmlElement = Nothing
+                    For Each el As XmlElement In root.SelectNodes("Part")
+                        If el.GetAttribute("kind") = "Body" Then body = el
+                    Next
+                    If body Is Nothing Then Exit Sub
+                    part.Owner.Batch(Sub() LoadPart(part, body, offset, False))
+                Case StreamType.RichTextFormat, StreamType.MSWord
+                    Dim rtf As String = RtfText(data)
+                    part.Owner.Batch(Sub() part.InsertRtf(offset, part.Box.SelectionLength, rtf))
+                Case StreamType.PlainText
+                    Dim text As String = System.Text.Encoding.UTF8.GetString(data).Replace(ControlChars.CrLf, ControlChars.Lf)
+                    part.Owner.Batch(Sub() part.ReplaceRange(offset, part.Box.SelectionLength, text))
+                Case Else
+                    Throw New NotSupportedException("Documents of type " & type.ToString & " cannot be inserted.")
+            End Select
+        End Sub
+
+#End Region
+
+    End Module
+
+End Namespace

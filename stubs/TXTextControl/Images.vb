@@ -1,0 +1,191 @@
+' Stand-in for TX Text Control .NET: images and text frames placed in the text.
+Namespace TXTextControl
+
+    ' A picture in the text, one character wide; it keeps its PNG bytes for saving and printing.
+    Public Class Image
+        Friend ReadOnly Range As TrackedRange
+        Friend Data As Byte()
+        Private _Size As Size
+
+        Friend Sub New(ByVal data As Byte(), ByVal size As Size)
+            Range = New TrackedRange(Me)
+            Range.Length = 1
+            Me.Data = data
+            _Size = size
+        End Sub
+
+        ' Display size in twips.
+        Public Property Size() As Size
+            Get
+                Return _Size
+            End Get
+            Set(ByVal value As Size)
+                _Size = value
+                If Range.Part IsNot Nothing Then ImageHelper.Reinsert(Me)
+            End Set
+        End Property
+
+        Friend Function ToBitmap() As Bitmap
+            Using ms As New IO.MemoryStream(Data)
+                Return New Bitmap(New Bitmap(ms))
+            End Using
+        End Function
+
+        Friend Function Rtf() As String
+            Using bmp As Bitmap = ToBitmap()
+                Dim hex As New System.Text.StringBuilder(Data.Length * 2)
+                For Each b As Byte In Data
+                    hex.Append(b.ToString("x2"))
+                Next
+                Return "{\rtf1{\pict\pngblip\picw" & bmp.Width & "\pich" & bmp.Height & "\picwgoal" & _Size.Width & _
+                    "\pichgoal" & _Size.Height & " " & hex.ToString & "}}"
+            End Using
+        End Function
+    End Class
+
+    Public Class ImageCollection
+        Implements IEnumerable
+
+        Private ReadOnly _Owner As TextControl
+
+        Friend Sub New(ByVal owner As TextControl)
+            _Owner = owner
+        End Sub
+
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return _Owner.ActivePart.Items(Of Image)().Count
+            End Get
+        End Property
+
+        ' The image at the input position (selected or just after the caret), or Nothing.
+        Public Function GetItem() As Image
+            Dim part As TextPart = _Owner.ActivePart
+            Return part.ItemAt(Of Image)(part.Box.SelectionStart, part.Box.SelectionLength)
+        End Function
+
+        ' Insert Image: asks for a picture file and inserts it at the input position.
+        Public Function Add() As Boolean
+            Using dlg As New OpenFileDialog
+                dlg.Filter = "Images (*.bmp;*.png;*.jpg;*.jpeg;*.gif;*.tif)|*.bmp;*.png;*.jpg;*.jpeg;*.gif;*.tif|All files (*.*)|*.*"
+                dlg.CheckFileExists = True
+                If dlg.ShowDialog(_Owner.TopLevelControl) <> DialogResult.OK Then Return False
+                Return Add(dlg.FileName)
+            End Using
+        End Function
+
+        Friend Function Add(ByVal fileName As String) As Boolean
+            Dim data As Byte()
+            Dim size As Size
+            Using bmp As New Bitmap(fileName)
+                Using ms As New IO.MemoryStream
+                    bmp.Save(ms, Imaging.ImageFormat.Png)
+                    data = ms.ToArray
+                End Using
+                size = New Size(CInt(bmp.Width * 1440 / Math.Max(1.0F, bmp.HorizontalResolution)), CInt(bmp.Height * 1440 / Math.Max(1.0F, bmp.VerticalResolution)))
+            End Using
+            Dim image As New Image(data, size)
+            Dim part As TextPart = _Owner.ActivePart
+            Insert(part, image, part.Box.SelectionStart, part.Box.SelectionLength)
+            Return True
+        End Function
+
+        Friend Shared Sub Insert(ByVal part As TextPart, ByVal image As Image, ByVal position As Integer, ByVal replace As Integer)
+            Dim n As Integer = part.InsertRtf(position, replace, image.Rtf)
+            image.Range.Start = position
+            image.Range.Length = Math.Max(1, n)
+            part.Attach(image.Range)
+            part.SelectRange(position + image.Range.Length, 0)
+        End Sub
+
+        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return _Owner.ActivePart.Items(Of Image)().GetEnumerator
+        End Function
+    End Class
+
+    Friend Module ImageHelper
+        Public Sub Reinsert(ByVal image As Image)
+            Dim part As TextPart = image.Range.Part
+            Dim start As Integer = image.Range.Start, length As Integer = image.Range.Length
+            part.Detach(image.Range)
+            ImageCollection.Insert(part, image, start, length)
+        End Sub
+    End Module
+
+    ' A framed block of text. In this stand-in the frame's text stays in the flow of the main text,
+    ' marked by a shaded background; its size (in twips) is kept for printing the frame around it.
+    Public Class TextFrame
+        Friend ReadOnly Range As TrackedRange
+
+        Public Property Size As Size
+        Public Property BorderWidth As Integer = 1
+
+        Public Sub New(ByVal size As Size)
+            Range = New TrackedRange(Me)
+            Me.Size = size
+        End Sub
+
+        Public ReadOnly Property Selection() As Selection
+            Get
+                If Range.Part Is Nothing Then Return New Selection(0, 0)
+                Range.Part.SelectRange(Range.Start, Range.Length)
+                Return New Selection(Range.Part)
+            End Get
+        End Property
+    End Class
+
+    Public Class TextFrameCollection
+        Implements IEnumerable
+
+        Private ReadOnly _Owner As TextControl
+
+        Friend Sub New(ByVal owner As TextControl)
+            _Owner = owner
+        End Sub
+
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return _Owner.Body.Items(Of TextFrame)().Count
+            End Get
+        End Property
+
+        Public Function GetItem() As TextFrame
+            Dim part As TextPart = _Owner.Body
+            Dim p As Integer = part.Box.SelectionStart
+            For Each f As TextFrame In part.Items(Of TextFrame)()
+                If p >= f.Range.Start AndAlso p <= f.Range.Start + f.Range.Length Then Return f
+            Next
+            Return Nothing
+        End Function
+
+        ' Adds the frame as a new paragraph at a text position of the main text.
+        Public Function Add(ByVal textFrame As TextFrame, ByVal textPosition As Integer) As Boolean
+            If textFrame Is Nothing OrElse textFrame.Range.Part IsNot Nothing Then Return False
+            Dim part As TextPart = _Owner.Body
+            Dim p As Integer = Math.Max(0, Math.Min(textPosition, part.Text.Length))
+            Dim lead As String = If(p > 0 AndAlso part.Text(p - 1) <> ControlChars.Lf, ControlChars.Lf, String.Empty)
+            Dim n As Integer = part.ReplaceRange(p, 0, lead & " " & ControlChars.Lf)
+            textFrame.Range.Start = p + lead.Length
+            textFrame.Range.Length = 1
+            part.Attach(textFrame.Range)
+            part.SelectRange(textFrame.Range.Start, 1)
+            part.Box.SelectionBackColor = Color.FromArgb(235, 240, 250)
+            part.SelectRange(textFrame.Range.Start, 0)
+            Return True
+        End Function
+
+        Public Function Remove(ByVal textFrame As TextFrame) As Boolean
+            If textFrame Is Nothing OrElse textFrame.Range.Part Is Nothing Then Return False
+            Dim part As TextPart = textFrame.Range.Part
+            Dim start As Integer = textFrame.Range.Start, length As Integer = textFrame.Range.Length
+            part.Detach(textFrame.Range)
+            part.ReplaceRange(start, length, String.Empty)
+            Return True
+        End Function
+
+        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return _Owner.Body.Items(Of TextFrame)().GetEnumerator
+        End Function
+    End Class
+
+End Namespace
