@@ -16,10 +16,10 @@ Public Class LauncherTests
 
     Public Sub New()
         For Each f As String In {"Databases.xml", "Frontend.mde", "Project Tracker Pro.mdw"}
-            If File.Exists(Path.Combine(BinPath, f)) Then File.Delete(Path.Combine(BinPath, f))
+            If File.Exists(IO.Path.Combine(BinPath, f)) Then File.Delete(IO.Path.Combine(BinPath, f))
         Next
-        If Directory.Exists(Path.Combine(BinPath, "Data")) Then Directory.Delete(Path.Combine(BinPath, "Data"), True)
-        Registry.CurrentUser.CreateSubKey(SettingsKey).SetValue("BackEndPath", Path.Combine(BinPath, "Data"))
+        If Directory.Exists(IO.Path.Combine(BinPath, "Data")) Then Directory.Delete(IO.Path.Combine(BinPath, "Data"), True)
+        Registry.CurrentUser.CreateSubKey(SettingsKey).SetValue("BackEndPath", IO.Path.Combine(BinPath, "Data"))
         Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\Microsoft\Office\10.0\Access", False)
         _Form = New MainForm
         _Form.Show()
@@ -35,10 +35,10 @@ Public Class LauncherTests
     <Fact>
     Public Sub StartsWithTheDefaultRowThenWithTheSavedList()
         ' The version gate in App.Main lets the main form open.
-        Assert.Equal(App.CurrentVersion, Database.LibraryVersion)
+        Assert.Equal(App.CurrentVersion, Library("Database").LibraryVersion)
         Dim backend As String = CreateDatabase()
-        File.Delete(Path.Combine(BinPath, "Databases.xml"))
-        Registry.CurrentUser.CreateSubKey(SettingsKey).SetValue("BackEndPath", Path.GetDirectoryName(backend))
+        File.Delete(IO.Path.Combine(BinPath, "Databases.xml"))
+        Registry.CurrentUser.CreateSubKey(SettingsKey).SetValue("BackEndPath", IO.Path.GetDirectoryName(backend))
 
         Using form As New MainForm
             form.Show()
@@ -51,9 +51,9 @@ Public Class LauncherTests
 
         ' A saved list wins over the registry; the selected row is preselected, a missing file is marked.
         Dim ds As New DatabasesDataset
-        ds.Databases.Rows.Add(Nothing, "Gone", Path.Combine(BinPath, "Data", "Gone", "Backend.mdb"), False, False)
+        ds.Databases.Rows.Add(Nothing, "Gone", IO.Path.Combine(BinPath, "Data", "Gone", "Backend.mdb"), False, False)
         ds.Databases.Rows.Add(Nothing, "Mine", backend, True, True)
-        ds.WriteXml(Path.Combine(BinPath, "Databases.xml"))
+        ds.WriteXml(IO.Path.Combine(BinPath, "Databases.xml"))
         Using form As New MainForm
             form.Show()
             Assert.Equal(2, form.dsDatabases.Databases.Count)
@@ -73,7 +73,7 @@ Public Class LauncherTests
         Dim seen = Answer(Sub() _Form.mniCreateNewDB.PerformClick(), PickFolder(Nothing))
 
         Assert.Equal({"Browse For Folder"}, seen)
-        Dim backend As String = Path.Combine(BinPath, "Data", "COMPANYDB", "Backend.mdb")
+        Dim backend As String = IO.Path.Combine(BinPath, "Data", "COMPANYDB", "Backend.mdb")
         Assert.True(File.Exists(backend))
         Assert.Contains("Extracting new database...", status)
         Assert.Contains(status, Function(s) s.StartsWith("Extracting: 1 | "))
@@ -83,17 +83,17 @@ Public Class LauncherTests
 
     <Fact>
     Public Sub InstallsADemoDatabaseInThePickedFolder()
-        Dim folder As String = Path.Combine(NewTempFolder(), "Demo Company")
+        Dim folder As String = IO.Path.Combine(NewTempFolder(), "Demo Company")
         Directory.CreateDirectory(folder)
         Dim status As New List(Of String)
         AddHandler _Form.StatusBarForm.TextChanged, Sub() status.Add(_Form.StatusBarForm.Text)
         Answer(Sub() _Form.mniInstallDemoDB.PerformClick(), PickFolder(folder))
 
-        Dim backend As String = Path.Combine(folder, "Backend.mdb")
+        Dim backend As String = IO.Path.Combine(folder, "Backend.mdb")
         Assert.True(File.Exists(backend))
         Assert.Contains(status, Function(s) s.StartsWith("Extracting: "))
         ' The pre-made Data\DEMO folder was left empty and is removed again.
-        Assert.False(Directory.Exists(Path.Combine(BinPath, "Data", "DEMO")))
+        Assert.False(Directory.Exists(IO.Path.Combine(BinPath, "Data", "DEMO")))
         AssertListed("Demo Company", backend)
         Assert.True(DatabaseOf(backend).IsDemo)
     End Sub
@@ -108,10 +108,10 @@ Public Class LauncherTests
         Assert.Equal("Missing Database: A Project Tracker Pro database does not exists in this location." & vbNewLine & "Would you like to select another one?", seen(1))
         Assert.Equal(0, _Form.dsDatabases.Databases.Count)
 
-        Answer(Sub() _Form.mniOpenExistingDB.PerformClick(), PickFolder(Path.GetDirectoryName(backend)))
+        Answer(Sub() _Form.mniOpenExistingDB.PerformClick(), PickFolder(IO.Path.GetDirectoryName(backend)))
         AssertListed("COMPANYDB", backend)
 
-        seen = Answer(Sub() _Form.mniOpenExistingDB.PerformClick(), PickFolder(Path.GetDirectoryName(backend)), Press("OK"))
+        seen = Answer(Sub() _Form.mniOpenExistingDB.PerformClick(), PickFolder(IO.Path.GetDirectoryName(backend)), Press("OK"))
         Assert.Equal("Existing Database: This database already exists in the list.", seen(1))
         Assert.Equal(1, _Form.dsDatabases.Databases.Count)
     End Sub
@@ -127,7 +127,7 @@ Public Class LauncherTests
         Assert.Equal({"Missing Runtime Files: Unable to locate the main Project Tracker Pro Access application 'FrontEnd.mde'."}, FirstLines(ClickOk()))
 
         InstallAccess()
-        File.Delete(Path.Combine(BinPath, "Project Tracker Pro.mdw"))
+        File.Delete(IO.Path.Combine(BinPath, "Project Tracker Pro.mdw"))
         Assert.Equal({"Missing Runtime Files: Unable to locate the Project Tracker Pro Access security file 'Project Tracker Pro.mdw'."}, FirstLines(ClickOk()))
 
         InstallAccess()
@@ -137,9 +137,9 @@ Public Class LauncherTests
 
         ' A new database is current but not registered: registration is offered and refused.
         Dim seen = ClickOk(Press("Yes"), AddressOf CancelDialog)
-        Assert.Equal({"Database Not Registered: This database has not been registered with the current system.", "Register Database"}, FirstLines(seen))
+        Assert.Equal({"Database Not Registered: This database has not been registered with the current system.", "Database Registration"}, FirstLines(seen))
         Assert.True(_Form.Visible)
-        Assert.Equal(Path.GetDirectoryName(backend), Registry.CurrentUser.OpenSubKey(SettingsKey).GetValue("BackEndPath"))
+        Assert.Equal(IO.Path.GetDirectoryName(backend), Registry.CurrentUser.OpenSubKey(SettingsKey).GetValue("BackEndPath"))
     End Sub
 
     <Fact>
@@ -152,7 +152,7 @@ Public Class LauncherTests
         Assert.Equal({"Database Not Updated: This database has not been updated to the latest version.",
                       "Database Not Registered: This database has not been registered with the current system."}, FirstLines(seen))
         Assert.Equal("3.50", DatabaseOf(backend).DatabaseVersion)
-        Assert.NotEmpty(Directory.GetFiles(Path.Combine(Path.GetDirectoryName(backend), "Backups"), "Backend_3.25_*.mdb"))
+        Assert.NotEmpty(Directory.GetFiles(IO.Path.Combine(IO.Path.GetDirectoryName(backend), "Backups"), "Backend_3.25_*.mdb"))
     End Sub
 
     <Fact>
@@ -160,14 +160,14 @@ Public Class LauncherTests
         Dim backend As String = CreateDatabase()
         InstallAccess()
         SetVersion(backend, "2.70")
-        File.Delete(Path.Combine(BinPath, "Databases.xml"))
+        File.Delete(IO.Path.Combine(BinPath, "Databases.xml"))
 
         Dim seen = ClickOk()
         Assert.Empty(seen)
         Assert.True(_Form.IsDisposed OrElse Not _Form.Visible)
         ' The list was saved, and the Access stand-in opened the front end and relinked it to the backend.
         AssertListed("COMPANYDB", backend)
-        Assert.True(WaitFor(Function() LastLinkPath() = Path.GetDirectoryName(backend)), "the front end was not opened")
+        Assert.True(WaitFor(Function() LastLinkPath() = IO.Path.GetDirectoryName(backend)), "the front end was not opened")
     End Sub
 
     <Fact>
@@ -176,9 +176,15 @@ Public Class LauncherTests
         InstallAccess()
         SetVersion(backend, "2.70")
 
-        RunProgram("BRIROTECLaunch.exe", "/HIDE", BinPath, timeoutMs:=120000)
+        Dim info As New ProcessStartInfo("mono", """" & IO.Path.Combine(BinPath, "BRIROTECLaunch.exe") & """ /HIDE")
+        info.UseShellExecute = False
+        Using launcher As Process = Process.Start(info)
+            Dim exited As Boolean = launcher.WaitForExit(120000)
+            If Not exited Then launcher.Kill()
+            Assert.True(exited, "the launcher did not exit")
+        End Using
 
-        Assert.True(WaitFor(Function() LastLinkPath() = Path.GetDirectoryName(backend)), "the front end was not opened")
+        Assert.True(WaitFor(Function() LastLinkPath() = IO.Path.GetDirectoryName(backend)), "the front end was not opened")
     End Sub
 
     ' ---- selected database -----------------------------------------------------------------------
@@ -197,7 +203,7 @@ Public Class LauncherTests
                 okEnabled.Add(FindControl(dlg, "btnOk").Enabled)
                 CancelDialog(dlg)
             End Sub)
-        Assert.Equal({"Register Database"}, seen)
+        Assert.Equal({"Database Registration"}, seen)
         Assert.Equal({False, False}, okEnabled)
     End Sub
 
@@ -218,7 +224,7 @@ Public Class LauncherTests
                 installEnabled = FindControl(dlg, "btnInstall").Enabled
                 CancelDialog(dlg)
             End Sub)
-        Assert.Contains("Weekly Hours Report (Password)", reports)
+        Assert.Equal({"(Select a custom report)", "Weekly Hours Report", "Weekly Hours Report, All Projects"}, reports)
         Assert.True(passwordEnabled)
         Assert.False(installEnabled)
 
@@ -254,10 +260,10 @@ Public Class LauncherTests
             End Sub
         Dim seen = Answer(Sub() _Form.mniReApplyDBUpdate.PerformClick(), chosen, Press("Yes"))
         Assert.Equal({"Run Database Update", "Confirm Update"}, FirstLines(seen).Select(Function(s) s.Split(":"c)(0)))
-        Assert.Single(Directory.GetFiles(Path.Combine(Path.GetDirectoryName(backend), "Backups"), "Backend_3.50_*.mdb"))
+        Assert.Single(Directory.GetFiles(IO.Path.Combine(IO.Path.GetDirectoryName(backend), "Backups"), "Backend_3.50_*.mdb"))
 
         ' While the database is in use (its lock file is there) the update fails with its message.
-        File.WriteAllText(Path.Combine(Path.GetDirectoryName(backend), "Backend.ldb"), "")
+        File.WriteAllText(IO.Path.Combine(IO.Path.GetDirectoryName(backend), "Backend.ldb"), "")
         seen = Answer(Sub() _Form.mniReApplyDBUpdate.PerformClick(), chosen, Press("Yes"), Press("OK"))
         Assert.Equal(3, seen.Count)
         Assert.Contains("in use", seen(2))
@@ -269,13 +275,13 @@ Public Class LauncherTests
         Dim seen = Answer(Sub() _Form.mniCompactRepair.PerformClick(), Press("OK"))
         Assert.Equal({": Compact/Repair complete."}, seen)
         Assert.Equal("3.50", DatabaseOf(backend).DatabaseVersion)
-        Assert.Single(Directory.GetFiles(Path.GetDirectoryName(backend), "*.mdb"))
+        Assert.Single(Directory.GetFiles(IO.Path.GetDirectoryName(backend), "*.mdb"))
     End Sub
 
     <Fact>
     Public Sub ResetsTheFrontEndsDatabaseLink()
         InstallAccess()
-        ExecuteSql(Path.Combine(BinPath, "Frontend.mde"), "UPDATE Settings SET [SettingValue]='/srv/ptp/Data' WHERE [SettingName]='LastLinkPath'")
+        ExecuteSql(IO.Path.Combine(BinPath, "Frontend.mde"), "UPDATE Settings SET [SettingValue]='/srv/ptp/Data' WHERE [SettingName]='LastLinkPath'")
         Dim seen = Answer(Sub() _Form.mniResetLinkPath.PerformClick(), Press("OK"))
         Assert.Equal({"Reset Successful: The link path has been successfully reset."}, seen)
         Assert.Equal("C:\", LastLinkPath())
@@ -298,13 +304,13 @@ Public Class LauncherTests
 
         Answer(Sub() _Form.mniRemoveDB.PerformClick(), Press("Yes"))
         Dim ds As New DatabasesDataset
-        ds.ReadXml(Path.Combine(BinPath, "Databases.xml"))
+        ds.ReadXml(IO.Path.Combine(BinPath, "Databases.xml"))
         Assert.Equal({first}, ds.Databases.Rows.Cast(Of DataRow).Select(Function(r) r("Path").ToString))
         Assert.Equal("COMPANYDB", _Form.mcbDatabases.Text)
 
         Answer(Sub() _Form.mniClearDB.PerformClick(), Press("Yes"))
         ds = New DatabasesDataset
-        ds.ReadXml(Path.Combine(BinPath, "Databases.xml"))
+        ds.ReadXml(IO.Path.Combine(BinPath, "Databases.xml"))
         Assert.Equal(0, ds.Databases.Count)
         Assert.True(File.Exists(first))
     End Sub
@@ -327,7 +333,7 @@ Public Class LauncherTests
 
     Private Sub InstallAccess()
         For Each f As String In {"Frontend.mde", "Project Tracker Pro.mdw"}
-            If File.Exists(Path.Combine(BinPath, f)) Then File.Delete(Path.Combine(BinPath, f))
+            If File.Exists(IO.Path.Combine(BinPath, f)) Then File.Delete(IO.Path.Combine(BinPath, f))
         Next
         MSAccess.AccessRuntime.Install(BinPath)
     End Sub
@@ -338,7 +344,7 @@ Public Class LauncherTests
 
     Private Sub AssertListed(caption As String, backend As String)
         Dim ds As New DatabasesDataset
-        ds.ReadXml(Path.Combine(BinPath, "Databases.xml"))
+        ds.ReadXml(IO.Path.Combine(BinPath, "Databases.xml"))
         Dim row As DataRow = ds.Databases.Rows.Cast(Of DataRow).Single(Function(r) r("Path").ToString = backend)
         Assert.Equal(caption, row("Caption"))
         Assert.True(CBool(row("Selected")))
@@ -348,18 +354,29 @@ Public Class LauncherTests
         Return seen.Select(Function(s) s.Split({vbCr, vbLf}, StringSplitOptions.None)(0)).ToArray
     End Function
 
-    Private Shared Function DatabaseOf(backend As String) As Database
-        Return New Database With {.BackendDB = backend, .SystemDB = Path.Combine(BinPath, "Project Tracker Pro.mdw")}
+    ''' <summary>
+    ''' An object of the database library, late bound: the tests don't compile against the library,
+    ''' whose global module App would hide System.IO.Path here.
+    ''' </summary>
+    Private Shared Function Library(typeName As String) As Object
+        Return Activator.CreateInstance(Assembly.Load("BRIROTECDatabaseLib").GetType(typeName, True))
+    End Function
+
+    Private Shared Function DatabaseOf(backend As String) As Object
+        Dim db As Object = Library("Database")
+        db.BackendDB = backend
+        db.SystemDB = IO.Path.Combine(BinPath, "Project Tracker Pro.mdw")
+        Return db
     End Function
 
     ''' <summary>The library's own OleDb connection (the Jet stand-in), as PTPADO takes it.</summary>
     Private Shared Function Connection(file As String) As IDbConnection
-        Dim type As Type = GetType(Database).Assembly.GetType("System.Data.OleDb.OleDbConnection")
-        Return DirectCast(Activator.CreateInstance(type, App.ConnectionString(file)), IDbConnection)
+        Dim type As Type = Assembly.Load("BRIROTECDatabaseLib").GetType("System.Data.OleDb.OleDbConnection", True)
+        Return DirectCast(Activator.CreateInstance(type, BRIROTECLaunch.App.ConnectionString(file)), IDbConnection)
     End Function
 
     Private Shared Sub SetVersion(backend As String, version As String)
-        PTPADO.DatabaseVersion(Connection(backend)) = version
+        Library("PTPADO").DatabaseVersion(Connection(backend)) = version
     End Sub
 
     Private Shared Sub ExecuteSql(file As String, sql As String)
@@ -371,7 +388,7 @@ Public Class LauncherTests
     End Sub
 
     Private Shared Function LastLinkPath() As String
-        Using conn As IDbConnection = Connection(Path.Combine(BinPath, "Frontend.mde")), cmd As IDbCommand = conn.CreateCommand()
+        Using conn As IDbConnection = Connection(IO.Path.Combine(BinPath, "Frontend.mde")), cmd As IDbCommand = conn.CreateCommand()
             cmd.CommandText = "SELECT [SettingValue] FROM Settings WHERE [SettingName]='LastLinkPath'"
             conn.Open()
             Return CStr(cmd.ExecuteScalar())
@@ -396,7 +413,7 @@ Public Class LauncherTests
             Try
                 Dim cmdline As String = File.ReadAllText("/proc/" & proc.Id & "/cmdline").Replace(ChrW(0), " ")
                 If proc.StartTime >= _Started.AddSeconds(-1) AndAlso proc.Id <> Process.GetCurrentProcess.Id AndAlso
-                   (cmdline.Contains(Path.Combine(BinPath, "MSACCESS.exe")) OrElse cmdline.Contains(Path.Combine(BinPath, "MidaRix.exe"))) Then
+                   (cmdline.Contains(IO.Path.Combine(BinPath, "MSACCESS.exe")) OrElse cmdline.Contains(IO.Path.Combine(BinPath, "MidaRix.exe"))) Then
                     proc.Kill()
                 End If
             Catch
@@ -421,7 +438,12 @@ Public Class LauncherTests
                 If dlg Is Nothing Then Return
                 handled.Add(dlg)
                 seen.Add(Describe(dlg))
-                If pending.Count > 0 Then pending.Dequeue()(dlg) Else CancelDialog(dlg)
+                Try
+                    If pending.Count > 0 Then pending.Dequeue()(dlg) Else CancelDialog(dlg)
+                Catch ex As Exception
+                    seen.Add("(answer failed: " & ex.Message & ")")
+                    CancelDialog(dlg)
+                End Try
             End Sub
         timer.Start()
         Try
@@ -436,13 +458,13 @@ Public Class LauncherTests
 
     Private Shared Function Describe(dlg As Form) As String
         Dim text As FieldInfo = dlg.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-        If text Is Nothing Then Return dlg.Text
-        Return dlg.Text & ": " & CStr(text.GetValue(dlg))
+        If text Is Nothing Then Return dlg.Text.Trim
+        Return dlg.Text.Trim & ": " & CStr(text.GetValue(dlg))
     End Function
 
     Private Shared Function Press(caption As String) As Action(Of Form)
         Return Sub(dlg As Form)
-                   Dim button As Button = AllControls(dlg).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = caption)
+                   Dim button As Button = AllControls(dlg).OfType(Of Button).First(Function(b) String.Equals(b.Text.Replace("&", ""), caption, StringComparison.OrdinalIgnoreCase))
                    button.PerformClick()
                End Sub
     End Function

@@ -20,7 +20,8 @@ Public Class LibraryTests
     ''' <summary>A connection of the library's Jet engine on the database.</summary>
     Private Shared Function Connect(db As Database) As IDbConnection
         Dim type As Type = GetType(Database).Assembly.GetType("System.Data.OleDb.OleDbConnection", True)
-        Return CType(Activator.CreateInstance(type, App.ConnectionString(db.SystemDB, db.BackendDB)), IDbConnection)
+        Dim connectionString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & db.BackendDB & ";Jet OLEDB:System database=" & db.SystemDB
+        Return CType(Activator.CreateInstance(type, connectionString), IDbConnection)
     End Function
 
     Private Shared Function Scalar(db As Database, sql As String) As Object

@@ -28,12 +28,12 @@ Public Class QuanevelTests
     Public Sub CreateXMLFileWritesEveryParameterAndTheBackEndPath()
         Dim frontEnd As String = NewTempFolder()
         SetBackEndPath("/srv/ptp/Data")
-        File.WriteAllText(Path.Combine(frontEnd, "Startup.xml"), "old")
+        File.WriteAllText(IO.Path.Combine(frontEnd, "Startup.xml"), "old")
 
         NewCall().CreateXMLFile(frontEnd)
 
         Dim ds As New QUANEVEL.dsStartup
-        ds.ReadXml(Path.Combine(frontEnd, "Startup.xml"))
+        ds.ReadXml(IO.Path.Combine(frontEnd, "Startup.xml"))
         Assert.Equal(1, ds.StartupParameters.Count)
         Dim row As QUANEVEL.dsStartup.StartupParametersRow = ds.StartupParameters(0)
         Assert.Equal(42, row.ProjectID)
@@ -57,22 +57,22 @@ Public Class QuanevelTests
         Assert.False(midaRix.StartMidaRix(frontEnd))
         Assert.False(String.IsNullOrEmpty(midaRix.ErrorMessage))
         ' The parameters are written before the start is tried.
-        Assert.True(File.Exists(Path.Combine(frontEnd, "Startup.xml")))
+        Assert.True(File.Exists(IO.Path.Combine(frontEnd, "Startup.xml")))
     End Sub
 
     <Fact>
     Public Sub CopyImageFileToClipboardReportsMissingAndUnreadableFiles()
         Dim folder As String = NewTempFolder()
         Dim clip As New QUANEVEL.VBAClipboard
-        Dim picture As String = Path.Combine(folder, "map.png")
+        Dim picture As String = IO.Path.Combine(folder, "map.png")
         Using bmp As New Bitmap(4, 3)
             bmp.Save(picture, Imaging.ImageFormat.Png)
         End Using
-        Dim notPicture As String = Path.Combine(folder, "notes.png")
+        Dim notPicture As String = IO.Path.Combine(folder, "notes.png")
         File.WriteAllText(notPicture, "not an image")
 
         Assert.True(clip.CopyImageFileToClipboard(picture))
-        Assert.False(clip.CopyImageFileToClipboard(Path.Combine(folder, "missing.png")))
+        Assert.False(clip.CopyImageFileToClipboard(IO.Path.Combine(folder, "missing.png")))
         Assert.Contains("was not found", clip.ErrorMessage)
         Assert.False(clip.CopyImageFileToClipboard(notPicture))
         Assert.DoesNotContain("was not found", clip.ErrorMessage)

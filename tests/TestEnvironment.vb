@@ -14,7 +14,7 @@ Module TestEnvironment
     End Property
 
     Public Function NewTempFolder() As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "brirotec-test-" & Guid.NewGuid().ToString("N"))
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "brirotec-test-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Return folder
     End Function
@@ -23,7 +23,7 @@ Module TestEnvironment
     Public Function RunProgram(exe As String, arguments As String, workingFolder As String,
                                Optional environment As Dictionary(Of String, String) = Nothing,
                                Optional timeoutMs As Integer = 60000) As String
-        Dim info As New ProcessStartInfo("mono", """" & Path.Combine(BinPath, exe) & """ " & arguments)
+        Dim info As New ProcessStartInfo("mono", """" & IO.Path.Combine(BinPath, exe) & """ " & arguments)
         info.WorkingDirectory = workingFolder
         info.UseShellExecute = False
         info.RedirectStandardOutput = True

@@ -1,5 +1,5 @@
 -- Backend.mdb of a new database at version 3.50, as a SQLite file for the Jet stand-in (stubs/Jet).
--- Column types are Jet's (TEXT(n), MEMO, LONG, YESNO, CURRENCY, DATETIME, DOUBLE, SINGLE); an
+-- Column types are Jet's (TEXT(n), LONGTEXT, LONG, YESNO, CURRENCY, DATETIME, DOUBLE, SINGLE); an
 -- AutoNumber key is INTEGER PRIMARY KEY AUTOINCREMENT. The build runs this file with sqlite3 to make
 -- NEWDB.zip, and this file followed by demo.sql to make DEMODB.zip (005_part/src/App.vbproj).
 -- Tables the update steps create are marked with the version that creates them.
@@ -115,7 +115,7 @@ CREATE TABLE [tblReports] (
 
 CREATE TABLE [tblHelp] (
     [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [Help] MEMO COLLATE NOCASE,
+    [Help] LONGTEXT COLLATE NOCASE,
     [Subject] TEXT(200) COLLATE NOCASE,
     [Type] TEXT(50) COLLATE NOCASE
 );
@@ -123,10 +123,10 @@ CREATE TABLE [tblHelp] (
 CREATE TABLE [PullDownLists] (
     [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Work Code] TEXT(255) COLLATE NOCASE,
-    [Work Code Description] MEMO COLLATE NOCASE,
+    [Work Code Description] LONGTEXT COLLATE NOCASE,
     [Document Location] TEXT(255) COLLATE NOCASE,
     [Type of Survey] TEXT(255) COLLATE NOCASE,
-    [Job Instructions] MEMO COLLATE NOCASE,
+    [Job Instructions] LONGTEXT COLLATE NOCASE,
     [Type of Work] TEXT(255) COLLATE NOCASE,
     [Credit Card Type] TEXT(255) COLLATE NOCASE,
     [Township] TEXT(255) COLLATE NOCASE,
@@ -172,7 +172,7 @@ CREATE TABLE [PullDownLists] (
     [BaseOfficeHours] LONG,
     [Expense Type] TEXT(255) COLLATE NOCASE,
     [EmployeeBillingRate] CURRENCY,
-    [EmployeeBillingDescription] MEMO COLLATE NOCASE,
+    [EmployeeBillingDescription] LONGTEXT COLLATE NOCASE,
     [TypeOfDocument] TEXT(255) COLLATE NOCASE,
     [1] TEXT(255) COLLATE NOCASE,
     [2] TEXT(255) COLLATE NOCASE,
@@ -245,12 +245,12 @@ CREATE TABLE [tblProjects] (
     [Office Due Date] DATETIME,
     [Required Due Date] DATETIME,
     [Current Status] LONG,
-    [Status Notes] MEMO COLLATE NOCASE,
+    [Status Notes] LONGTEXT COLLATE NOCASE,
     [Projected Field Manhours] LONG,
     [Projected Office Manhours] LONG,
     [Total Field Crew Hours Billed] LONG,
     [Total Office Manhours Billed] LONG,
-    [Job Description] MEMO COLLATE NOCASE,
+    [Job Description] LONGTEXT COLLATE NOCASE,
     [Estimate] TEXT(255) COLLATE NOCASE,
     [Price] CURRENCY,
     [Billing Status] LONG,
@@ -258,9 +258,9 @@ CREATE TABLE [tblProjects] (
     [Party ChiefID] LONG,
     [Survey Type] LONG,
     [Schedule Office?] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
-    [Line Stake Details] MEMO COLLATE NOCASE,
+    [Line Stake Details] LONGTEXT COLLATE NOCASE,
     [# of Line Stakes] LONG,
-    [Corner Stake Details] MEMO COLLATE NOCASE,
+    [Corner Stake Details] LONGTEXT COLLATE NOCASE,
     [# of Stake Corners] LONG,
     [Includes Record of Survey] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
     [Record of Survey Complete] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
@@ -272,7 +272,7 @@ CREATE TABLE [tblProjects] (
     [Legal Received?] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
     [Percent Complete] DOUBLE,
     [Priority] LONG,
-    [Job Notes] MEMO COLLATE NOCASE,
+    [Job Notes] LONGTEXT COLLATE NOCASE,
     [Call Back Date] DATETIME,
     [Site Address] TEXT(255) COLLATE NOCASE,
     [Site City] TEXT(255) COLLATE NOCASE,
@@ -298,7 +298,7 @@ CREATE TABLE [tblProjects] (
     [Site Township_2] LONG,
     [Site Range_2] LONG,
     [Site Tax #] TEXT(255) COLLATE NOCASE,
-    [Site Legal Description] MEMO COLLATE NOCASE,
+    [Site Legal Description] LONGTEXT COLLATE NOCASE,
     [Site Brush?] TEXT(255) COLLATE NOCASE,
     [Site Trees?] TEXT(255) COLLATE NOCASE,
     [Site Slope?] TEXT(255) COLLATE NOCASE,
@@ -308,21 +308,21 @@ CREATE TABLE [tblProjects] (
     [Site Special Conditions] TEXT(255) COLLATE NOCASE,
     [Site Disputes/Encroachments?] TEXT(255) COLLATE NOCASE,
     [Reason for Survey] TEXT(255) COLLATE NOCASE,
-    [Info Notes] MEMO COLLATE NOCASE,
+    [Info Notes] LONGTEXT COLLATE NOCASE,
     [Hourly Billing?] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
     [Payment Plan] TEXT(255) COLLATE NOCASE,
     [Authorization] TEXT(255) COLLATE NOCASE,
     [Authorization Date] DATETIME,
     [Can Client Send Deed?] TEXT(255) COLLATE NOCASE,
     [Told of $50 Cancellation Fee?] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
-    [Payment Notes] MEMO COLLATE NOCASE,
+    [Payment Notes] LONGTEXT COLLATE NOCASE,
     [Property Owner] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
     [Jurisdiction] LONG,
     [Not to Exceed] CURRENCY,
     [Hourly Deposit] CURRENCY,
     [contact1] LONG,
-    [FieldCrewInstructions] MEMO COLLATE NOCASE,
-    [SpecificJobInstructions] MEMO COLLATE NOCASE,
+    [FieldCrewInstructions] LONGTEXT COLLATE NOCASE,
+    [SpecificJobInstructions] LONGTEXT COLLATE NOCASE,
     [#ofLots] LONG,
     [DepositPaid?] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
     [ContractSigned?] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
@@ -330,7 +330,7 @@ CREATE TABLE [tblProjects] (
     [PickupContract?] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
     [PickupDeposit?] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
     [CanNotMove?] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
-    [ScheduleNotes] MEMO COLLATE NOCASE,
+    [ScheduleNotes] LONGTEXT COLLATE NOCASE,
     [FlagForNotes] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
     [CallClient] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
     [CallClient2] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
@@ -352,7 +352,7 @@ CREATE TABLE [tblProjects] (
     [Date Sent] DATETIME,
     [Date Received] DATETIME,
     [ROS Paid] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
-    [Comments] MEMO COLLATE NOCASE,
+    [Comments] LONGTEXT COLLATE NOCASE,
     [Sent Back] DATETIME,
     [Received Back] DATETIME,
     [Paid Jordan] DATETIME,
@@ -410,13 +410,13 @@ CREATE TABLE [tblProjects] (
     [Custom 7] TEXT(255) COLLATE NOCASE,
     [Custom 8] TEXT(255) COLLATE NOCASE,
     [Project Crew Hours Using] LONG,
-    [Billing Status Notes] MEMO COLLATE NOCASE,
+    [Billing Status Notes] LONGTEXT COLLATE NOCASE,
     [Billing Status Notes Flag] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
     [NextBillingDate] DATETIME,
     [LastBillingDate] DATETIME,
     [41] YESNO NOT NULL ON CONFLICT REPLACE DEFAULT 0,
     [ROSStatus] TEXT(255) COLLATE NOCASE,
-    [ROSStatusNotes] MEMO COLLATE NOCASE,
+    [ROSStatusNotes] LONGTEXT COLLATE NOCASE,
     [TypeOfWork] LONG,
     [r21] CURRENCY,
     [r22] CURRENCY,
@@ -448,7 +448,7 @@ CREATE TABLE [tblProjects] (
     [Spare8] TEXT(255) COLLATE NOCASE,
     [Spare9] TEXT(255) COLLATE NOCASE,
     [Spare10] TEXT(255) COLLATE NOCASE,
-    [SiteLongLegalDescription] MEMO COLLATE NOCASE,
+    [SiteLongLegalDescription] TEXT(255) COLLATE NOCASE,
     [ROSSentDate] DATETIME,
     [Custom1] TEXT(255) COLLATE NOCASE,
     [Custom2] TEXT(255) COLLATE NOCASE,
@@ -466,7 +466,7 @@ CREATE TABLE [tblContacts] (
     [First Name] TEXT(50) COLLATE NOCASE,
     [Business] TEXT(255) COLLATE NOCASE,
     [BusinessType] TEXT(255) COLLATE NOCASE,
-    [Notes] MEMO COLLATE NOCASE,
+    [Notes] LONGTEXT COLLATE NOCASE,
     [Address] TEXT(255) COLLATE NOCASE,
     [5] TEXT(255) COLLATE NOCASE,
     [City] TEXT(50) COLLATE NOCASE,
@@ -560,7 +560,7 @@ CREATE TABLE [tblTimeBilled] (
 CREATE TABLE [tblAssociatedDocuments] (
     [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
     [Document] TEXT(255) COLLATE NOCASE,
-    [Notes] MEMO COLLATE NOCASE,
+    [Notes] LONGTEXT COLLATE NOCASE,
     [ProjectID] LONG,
     [TypeOfDocument] LONG
 );
@@ -611,11 +611,11 @@ CREATE TABLE [tblMonuments] (
     [MonumentCondition] TEXT(50) COLLATE NOCASE,
     [MonumentSetBy] TEXT(50) COLLATE NOCASE,
     [MonumentDateSet] DATETIME,
-    [MonumentDescription] MEMO COLLATE NOCASE,
-    [SiteDescription] MEMO COLLATE NOCASE,
-    [CrossReferences] MEMO COLLATE NOCASE,
-    [FieldTies] MEMO COLLATE NOCASE,
-    [Comments] MEMO COLLATE NOCASE,
+    [MonumentDescription] LONGTEXT COLLATE NOCASE,
+    [SiteDescription] LONGTEXT COLLATE NOCASE,
+    [CrossReferences] LONGTEXT COLLATE NOCASE,
+    [FieldTies] LONGTEXT COLLATE NOCASE,
+    [Comments] LONGTEXT COLLATE NOCASE,
     [ScaleFactor] DOUBLE,
     [ElevationFactor] DOUBLE,
     [CombinedFactor] DOUBLE,
@@ -678,7 +678,7 @@ CREATE TABLE [tblProjectImageMaps] (
     [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
     [ProjectID] LONG NOT NULL,
     [MapTypeID] LONG NOT NULL,
-    [Notes] MEMO COLLATE NOCASE
+    [Notes] LONGTEXT COLLATE NOCASE
 );
 
 CREATE TABLE [GlobalSettings] (
@@ -691,7 +691,7 @@ CREATE TABLE [tblGeoPointPix] (
     [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
     [PointID] LONG NOT NULL,
     [MapTypeID] LONG NOT NULL,
-    [Notes] MEMO COLLATE NOCASE
+    [Notes] LONGTEXT COLLATE NOCASE
 );
 
 -- 3.10
@@ -708,9 +708,9 @@ CREATE TABLE [tblMsgInterval] (
 
 CREATE TABLE [tblMessagesScheduled] (
     [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
-    [11] MEMO COLLATE NOCASE,
-    [21] MEMO COLLATE NOCASE,
-    [ToList] MEMO COLLATE NOCASE,
+    [11] LONGTEXT COLLATE NOCASE,
+    [21] LONGTEXT COLLATE NOCASE,
+    [ToList] LONGTEXT COLLATE NOCASE,
     [22] LONG,
     [23] LONG,
     [24] LONG,
@@ -752,7 +752,7 @@ CREATE TABLE [tblDocuments] (
     [InvoiceID] LONG,
     [File] TEXT(255) COLLATE NOCASE,
     [Description] TEXT(255) COLLATE NOCASE,
-    [Notes] MEMO COLLATE NOCASE
+    [Notes] LONGTEXT COLLATE NOCASE
 );
 
 -- 3.14

@@ -844,505 +844,57 @@ Partial Public Class Update300Dataset
 
     Partial Public Class PullDownListsRow
 
-        Public Function IsIDNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.IDColumn)
-        End Function
-
-        Public Sub SetIDNull()
-            Me(tablePullDownLists.IDColumn) = Convert.DBNull
-        End Sub
-
-        Public Sub SetWetlandsValueNull()
-            Me(tablePullDownLists.WetlandsValueColumn) = Convert.DBNull
-        End Sub
-
         Public Function IsTreesValueNull() As Boolean
             Return Me.IsNull(Me.tablePullDownLists.TreesValueColumn)
         End Function
-
-        Public Sub SetTreesValueNull()
-            Me(tablePullDownLists.TreesValueColumn) = Convert.DBNull
-        End Sub
 
         Public Function IsSlopeValueNull() As Boolean
             Return Me.IsNull(Me.tablePullDownLists.SlopeValueColumn)
         End Function
 
-        Public Sub SetSlopeValueNull()
-            Me(tablePullDownLists.SlopeValueColumn) = Convert.DBNull
-        End Sub
-
         Public Function IsImprovementsValueNull() As Boolean
             Return Me.IsNull(Me.tablePullDownLists.ImprovementsValueColumn)
         End Function
-
-        Public Sub SetImprovementsValueNull()
-            Me(tablePullDownLists.ImprovementsValueColumn) = Convert.DBNull
-        End Sub
 
         Public Function IsBrushValueNull() As Boolean
             Return Me.IsNull(Me.tablePullDownLists.BrushValueColumn)
         End Function
 
-        Public Sub SetBrushValueNull()
-            Me(tablePullDownLists.BrushValueColumn) = Convert.DBNull
-        End Sub
-
         Public Function IsAccessValueNull() As Boolean
             Return Me.IsNull(Me.tablePullDownLists.AccessValueColumn)
         End Function
-
-        Public Sub SetAccessValueNull()
-            Me(tablePullDownLists.AccessValueColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsCityDistanceNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.CityDistanceColumn)
-        End Function
-
-        Public Sub SetCityDistanceNull()
-            Me(tablePullDownLists.CityDistanceColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsBaseFieldHoursNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.BaseFieldHoursColumn)
-        End Function
-
-        Public Sub SetBaseFieldHoursNull()
-            Me(tablePullDownLists.BaseFieldHoursColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsBaseOfficeHoursNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.BaseOfficeHoursColumn)
-        End Function
-
-        Public Sub SetBaseOfficeHoursNull()
-            Me(tablePullDownLists.BaseOfficeHoursColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsExpense_TypeNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.Expense_TypeColumn)
-        End Function
-
-        Public Sub SetExpense_TypeNull()
-            Me(tablePullDownLists.Expense_TypeColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsEmployeeBillingRateNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.EmployeeBillingRateColumn)
-        End Function
-
-        Public Sub SetEmployeeBillingRateNull()
-            Me(tablePullDownLists.EmployeeBillingRateColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsEmployeeBillingDescriptionNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.EmployeeBillingDescriptionColumn)
-        End Function
-
-        Public Sub SetEmployeeBillingDescriptionNull()
-            Me(tablePullDownLists.EmployeeBillingDescriptionColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsTypeOfDocumentNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.TypeOfDocumentColumn)
-        End Function
-
-        Public Sub SetTypeOfDocumentNull()
-            Me(tablePullDownLists.TypeOfDocumentColumn) = Convert.DBNull
-        End Sub
-
-        Public Function Is_1Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._1Column)
-        End Function
-
-        Public Sub Set_1Null()
-            Me(tablePullDownLists._1Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_2Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._2Column)
-        End Function
-
-        Public Sub Set_2Null()
-            Me(tablePullDownLists._2Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_3Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._3Column)
-        End Function
-
-        Public Sub Set_3Null()
-            Me(tablePullDownLists._3Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_4Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._4Column)
-        End Function
-
-        Public Sub Set_4Null()
-            Me(tablePullDownLists._4Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_5Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._5Column)
-        End Function
-
-        Public Sub Set_5Null()
-            Me(tablePullDownLists._5Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_6Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._6Column)
-        End Function
-
-        Public Sub Set_6Null()
-            Me(tablePullDownLists._6Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_7Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._7Column)
-        End Function
-
-        Public Sub Set_7Null()
-            Me(tablePullDownLists._7Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_8Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._8Column)
-        End Function
-
-        Public Sub Set_8Null()
-            Me(tablePullDownLists._8Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_9Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._9Column)
-        End Function
-
-        Public Sub Set_9Null()
-            Me(tablePullDownLists._9Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_10Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._10Column)
-        End Function
-
-        Public Sub Set_10Null()
-            Me(tablePullDownLists._10Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_11Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._11Column)
-        End Function
-
-        Public Sub Set_11Null()
-            Me(tablePullDownLists._11Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_12Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._12Column)
-        End Function
-
-        Public Sub Set_12Null()
-            Me(tablePullDownLists._12Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_13Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._13Column)
-        End Function
-
-        Public Sub Set_13Null()
-            Me(tablePullDownLists._13Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_14Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._14Column)
-        End Function
-
-        Public Sub Set_14Null()
-            Me(tablePullDownLists._14Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_15Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._15Column)
-        End Function
-
-        Public Sub Set_15Null()
-            Me(tablePullDownLists._15Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_16Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._16Column)
-        End Function
-
-        Public Sub Set_16Null()
-            Me(tablePullDownLists._16Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_21Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._21Column)
-        End Function
-
-        Public Sub Set_21Null()
-            Me(tablePullDownLists._21Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_22Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._22Column)
-        End Function
-
-        Public Sub Set_22Null()
-            Me(tablePullDownLists._22Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_41Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._41Column)
-        End Function
-
-        Public Sub Set_41Null()
-            Me(tablePullDownLists._41Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_42Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._42Column)
-        End Function
-
-        Public Sub Set_42Null()
-            Me(tablePullDownLists._42Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_51Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._51Column)
-        End Function
-
-        Public Sub Set_51Null()
-            Me(tablePullDownLists._51Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_52Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._52Column)
-        End Function
-
-        Public Sub Set_52Null()
-            Me(tablePullDownLists._52Column) = Convert.DBNull
-        End Sub
-
-        Public Function Is_53Null() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists._53Column)
-        End Function
-
-        Public Sub Set_53Null()
-            Me(tablePullDownLists._53Column) = Convert.DBNull
-        End Sub
-
-        Public Function IsTabsNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.TabsColumn)
-        End Function
-
-        Public Sub SetTabsNull()
-            Me(tablePullDownLists.TabsColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsTabsANull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.TabsAColumn)
-        End Function
-
-        Public Sub SetTabsANull()
-            Me(tablePullDownLists.TabsAColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsTabsBNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.TabsBColumn)
-        End Function
-
-        Public Sub SetTabsBNull()
-            Me(tablePullDownLists.TabsBColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsBilling_CycleNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.Billing_CycleColumn)
-        End Function
-
-        Public Sub SetBilling_CycleNull()
-            Me(tablePullDownLists.Billing_CycleColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsSite_GridNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.Site_GridColumn)
-        End Function
-
-        Public Sub SetSite_GridNull()
-            Me(tablePullDownLists.Site_GridColumn) = Convert.DBNull
-        End Sub
 
         Public Function IsCustom_1Null() As Boolean
             Return Me.IsNull(Me.tablePullDownLists.Custom_1Column)
         End Function
 
-        Public Sub SetCustom_1Null()
-            Me(tablePullDownLists.Custom_1Column) = Convert.DBNull
-        End Sub
-
         Public Function IsCustom_2Null() As Boolean
             Return Me.IsNull(Me.tablePullDownLists.Custom_2Column)
         End Function
-
-        Public Sub SetCustom_2Null()
-            Me(tablePullDownLists.Custom_2Column) = Convert.DBNull
-        End Sub
 
         Public Function IsCustom_3Null() As Boolean
             Return Me.IsNull(Me.tablePullDownLists.Custom_3Column)
         End Function
 
-        Public Sub SetCustom_3Null()
-            Me(tablePullDownLists.Custom_3Column) = Convert.DBNull
-        End Sub
-
         Public Function IsCustom_4Null() As Boolean
             Return Me.IsNull(Me.tablePullDownLists.Custom_4Column)
         End Function
-
-        Public Sub SetCustom_4Null()
-            Me(tablePullDownLists.Custom_4Column) = Convert.DBNull
-        End Sub
 
         Public Function IsCustom_5Null() As Boolean
             Return Me.IsNull(Me.tablePullDownLists.Custom_5Column)
         End Function
 
-        Public Sub SetCustom_5Null()
-            Me(tablePullDownLists.Custom_5Column) = Convert.DBNull
-        End Sub
-
         Public Function IsCustom_6Null() As Boolean
             Return Me.IsNull(Me.tablePullDownLists.Custom_6Column)
         End Function
-
-        Public Sub SetCustom_6Null()
-            Me(tablePullDownLists.Custom_6Column) = Convert.DBNull
-        End Sub
 
         Public Function IsCustom_7Null() As Boolean
             Return Me.IsNull(Me.tablePullDownLists.Custom_7Column)
         End Function
 
-        Public Sub SetCustom_7Null()
-            Me(tablePullDownLists.Custom_7Column) = Convert.DBNull
-        End Sub
-
         Public Function IsCustom_8Null() As Boolean
             Return Me.IsNull(Me.tablePullDownLists.Custom_8Column)
         End Function
-
-        Public Sub SetCustom_8Null()
-            Me(tablePullDownLists.Custom_8Column) = Convert.DBNull
-        End Sub
-
-        Public Function IsGridZoneNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.GridZoneColumn)
-        End Function
-
-        Public Sub SetGridZoneNull()
-            Me(tablePullDownLists.GridZoneColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsReport_CategoryNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.Report_CategoryColumn)
-        End Function
-
-        Public Sub SetReport_CategoryNull()
-            Me(tablePullDownLists.Report_CategoryColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsPaper_SizeNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.Paper_SizeColumn)
-        End Function
-
-        Public Sub SetPaper_SizeNull()
-            Me(tablePullDownLists.Paper_SizeColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsHeightNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.HeightColumn)
-        End Function
-
-        Public Sub SetHeightNull()
-            Me(tablePullDownLists.HeightColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsWidthNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.WidthColumn)
-        End Function
-
-        Public Sub SetWidthNull()
-            Me(tablePullDownLists.WidthColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsOrientationNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.OrientationColumn)
-        End Function
-
-        Public Sub SetOrientationNull()
-            Me(tablePullDownLists.OrientationColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsPeople_in_CrewNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.People_in_CrewColumn)
-        End Function
-
-        Public Sub SetPeople_in_CrewNull()
-            Me(tablePullDownLists.People_in_CrewColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsAutoInsertCodeNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.AutoInsertCodeColumn)
-        End Function
-
-        Public Sub SetAutoInsertCodeNull()
-            Me(tablePullDownLists.AutoInsertCodeColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsItemizeForExportNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.ItemizeForExportColumn)
-        End Function
-
-        Public Sub SetItemizeForExportNull()
-            Me(tablePullDownLists.ItemizeForExportColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsHorizontalDatumNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.HorizontalDatumColumn)
-        End Function
-
-        Public Sub SetHorizontalDatumNull()
-            Me(tablePullDownLists.HorizontalDatumColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsVerticalDatumNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.VerticalDatumColumn)
-        End Function
-
-        Public Sub SetVerticalDatumNull()
-            Me(tablePullDownLists.VerticalDatumColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsHorizontalMethodNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.HorizontalMethodColumn)
-        End Function
-
-        Public Sub SetHorizontalMethodNull()
-            Me(tablePullDownLists.HorizontalMethodColumn) = Convert.DBNull
-        End Sub
-
-        Public Function IsVerticalMethodNull() As Boolean
-            Return Me.IsNull(Me.tablePullDownLists.VerticalMethodColumn)
-        End Function
-
-        Public Sub SetVerticalMethodNull()
-            Me(tablePullDownLists.VerticalMethodColumn) = Convert.DBNull
-        End Sub
 
     End Class
 

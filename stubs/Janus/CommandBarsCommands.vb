@@ -342,6 +342,21 @@ Namespace Janus.Windows.UI.CommandBars
         Private Sub OnDropDownOpening(ByVal sender As Object, ByVal e As EventArgs)
             Command.OnPopup()
             If Instance IsNot Command Then Instance.OnPopup()
+            HideSpareSeparators(CType(Item, ToolStripDropDownItem).DropDownItems)
+        End Sub
+
+        ' With hidden commands around them, separators at either end or next to another are hidden.
+        Friend Shared Sub HideSpareSeparators(ByVal items As ToolStripItemCollection)
+            Dim last As ToolStripItem = Nothing
+            For Each item As ToolStripItem In items
+                If TypeOf item Is ToolStripSeparator Then
+                    item.Available = last IsNot Nothing AndAlso Not TypeOf last Is ToolStripSeparator
+                    If item.Available Then last = item
+                ElseIf item.Available Then
+                    last = item
+                End If
+            Next
+            If TypeOf last Is ToolStripSeparator Then last.Available = False
         End Sub
 
         Private Sub OnClick(ByVal sender As Object, ByVal e As EventArgs)

@@ -369,6 +369,7 @@ Namespace Janus.Windows.UI.CommandBars
                     End If
                 Next
             End If
+            CommandItem.HideSpareSeparators(_menu.Items)
             _menu.Show(Cursor.Position)
         End Sub
 

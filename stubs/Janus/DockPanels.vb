@@ -144,7 +144,6 @@ Namespace Janus.Windows.UI.Dock
         Private _closeButtonVisible As InheritableBoolean = InheritableBoolean.Default
         Private _useActiveCaptionStyle As InheritableBoolean = InheritableBoolean.Default
         Private _closed As Boolean
-        Private _manager As UIPanelManager
 
         Public Property Id As Guid
 
@@ -171,14 +170,7 @@ Namespace Janus.Windows.UI.Dock
             UpdateCaption()
         End Sub
 
-        Friend Property Manager() As UIPanelManager
-            Get
-                Return _manager
-            End Get
-            Set(ByVal value As UIPanelManager)
-                _manager = value
-            End Set
-        End Property
+        Friend Property Manager As UIPanelManager
 
         Public Property InnerContainer() As UIPanelInnerContainer
             Get
@@ -247,7 +239,7 @@ Namespace Janus.Windows.UI.Dock
         End Sub
 
         Friend Sub UpdateCaption()
-            Dim settings As PanelSettings = If(_manager Is Nothing, New PanelSettings, _manager.DefaultPanelSettings)
+            Dim settings As PanelSettings = If(Manager Is Nothing, New PanelSettings, Manager.DefaultPanelSettings)
             _caption.Visible = _captionVisible <> InheritableBoolean.False
             _closeButton.Visible = Resolve(_closeButtonVisible, settings.CloseButtonVisible)
             If Resolve(_useActiveCaptionStyle, settings.UseActiveCaptionStyle) Then

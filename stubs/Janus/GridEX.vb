@@ -167,7 +167,8 @@ Namespace Janus.Windows.GridEX
         Private _dragStart As Point
         Private _hideSelection As HideSelection = HideSelection.Highlight
         Private _groupByBoxVisible As Boolean = True
-        Private _selectedKey As Object
+        ' The current row SelectionChanged last reported; none yet, so the first layout reports.
+        Private _selectedKey As Object = New Object
         Private _downRow As Integer = -1
 
         Public Event SelectionChanged As EventHandler

@@ -131,11 +131,14 @@ Namespace Keyoti.RapidSpell
         End Function
     End Class
 
-    ' Re-checks the watched text after each change and keeps the words not in the dictionary.
+    ' Re-checks the watched text half a second after the typing stops and keeps the words not in
+    ' the dictionary. It works in the background: if the dictionary cannot be read it stops
+    ' checking (with a trace warning) rather than interrupt the editing.
     Public Class RapidSpellAsYouType
         Inherits System.ComponentModel.Component
 
         Private _TextComponent As IAYTTextBox
+        Private WithEvents _Pause As New Timer With {.Interval = 500}
         Friend ReadOnly MisspeltWords As New List(Of String)
 
         Public Property IgnoreXML() As Boolean
@@ -145,19 +148,36 @@ Namespace Keyoti.RapidSpell
                 Return _TextComponent
             End Get
             Set(ByVal value As IAYTTextBox)
-                If _TextComponent IsNot Nothing Then RemoveHandler _TextComponent.TextChanged, AddressOf pCheck
+                If _TextComponent IsNot Nothing Then RemoveHandler _TextComponent.TextChanged, AddressOf pChanged
                 _TextComponent = value
-                If _TextComponent IsNot Nothing Then AddHandler _TextComponent.TextChanged, AddressOf pCheck
+                If _TextComponent IsNot Nothing Then AddHandler _TextComponent.TextChanged, AddressOf pChanged
             End Set
         End Property
 
-        Private Sub pCheck(ByVal sender As Object, ByVal e As EventArgs)
+        Private Sub pChanged(ByVal sender As Object, ByVal e As EventArgs)
+            _Pause.Stop()
+            _Pause.Start()
+        End Sub
+
+        Private Sub _Pause_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles _Pause.Tick
+            _Pause.Stop()
+            If _TextComponent Is Nothing Then Exit Sub
             Dim text As String = _TextComponent.Text
-            MisspeltWords.Clear()
-            For Each word As Point In Dictionaries.FindWords(text, IgnoreXML)
-                Dim s As String = text.Substring(word.X, word.Y)
-                If Dictionaries.IsMisspelt(s) AndAlso Not MisspeltWords.Contains(s) Then MisspeltWords.Add(s)
-            Next
+            Try
+                MisspeltWords.Clear()
+                For Each word As Point In Dictionaries.FindWords(text, IgnoreXML)
+                    Dim s As String = text.Substring(word.X, word.Y)
+                    If Dictionaries.IsMisspelt(s) AndAlso Not MisspeltWords.Contains(s) Then MisspeltWords.Add(s)
+                Next
+            Catch ex As Exception
+                Trace.TraceWarning("Spell checking as you type stopped: " & ex.Message)
+                TextComponent = Nothing
+            End Try
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then _Pause.Dispose()
+            MyBase.Dispose(disposing)
         End Sub
     End Class
 

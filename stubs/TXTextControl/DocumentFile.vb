@@ -19,12 +19,6 @@ Namespace TXTextControl
                     Return System.Text.Encoding.UTF8.GetBytes(tc.Body.Box.Rtf)
                 Case StreamType.PlainText
                     Return System.Text.Encoding.UTF8.GetBytes(tc.Body.Text.Replace(ControlChars.Lf, ControlChars.CrLf))
-                Case StreamType.HTMLFormat
-                    Dim html As New System.Text.StringBuilder("<html><body>")
-                    For Each para As String In tc.Body.Text.Split(ControlChars.Lf)
-                        html.Append("<p>").Append(System.Net.WebUtility.HtmlEncode(para)).Append("</p>")
-                    Next
-                    Return System.Text.Encoding.UTF8.GetBytes(html.Append("</body></html>").ToString)
                 Case StreamType.AdobePDF
                     Return PdfExport.Write(tc)
                 Case Else
@@ -40,7 +34,6 @@ Namespace TXTextControl
                 Using w As XmlWriter = XmlWriter.Create(ms, ws)
                     w.WriteStartElement(RootName)
                     w.WriteAttributeString("version", "1")
-                    w.WriteAttributeString("title", If(settings.DocumentTitle, String.Empty))
                     w.WriteStartElement("Page")
                     w.WriteAttributeString("width", tc.PageSize.Width.ToString)
                     w.WriteAttributeString("height", tc.PageSize.Height.ToString)
@@ -204,7 +197,6 @@ Namespace TXTextControl
             tc.PartChanged(tc.Body)
             settings.PageSize = size
             settings.PageMargins = margins
-            settings.DocumentTitle = root.GetAttribute("title")
         End Sub
 
         ' Fills a part (whole = True) or inserts into it at the selection, then places the ranges.

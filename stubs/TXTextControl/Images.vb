@@ -15,7 +15,7 @@ Namespace TXTextControl
         End Sub
 
         ' Display size in twips.
-        Public Property Size() As Size
+        Friend Property Size() As Size
             Get
                 Return _Size
             End Get
@@ -44,19 +44,12 @@ Namespace TXTextControl
     End Class
 
     Public Class ImageCollection
-        Implements IEnumerable
 
         Private ReadOnly _Owner As TextControl
 
         Friend Sub New(ByVal owner As TextControl)
             _Owner = owner
         End Sub
-
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return _Owner.ActivePart.Items(Of Image)().Count
-            End Get
-        End Property
 
         ' The image at the input position (selected or just after the caret), or Nothing.
         Public Function GetItem() As Image
@@ -86,7 +79,7 @@ Namespace TXTextControl
             End Using
             Dim image As New Image(data, size)
             Dim part As TextPart = _Owner.ActivePart
-            Insert(part, image, part.Box.SelectionStart, part.Box.SelectionLength)
+            _Owner.Batch(Sub() Insert(part, image, part.Box.SelectionStart, part.Box.SelectionLength))
             Return True
         End Function
 
@@ -97,10 +90,6 @@ Namespace TXTextControl
             part.Attach(image.Range)
             part.SelectRange(position + image.Range.Length, 0)
         End Sub
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return _Owner.ActivePart.Items(Of Image)().GetEnumerator
-        End Function
     End Class
 
     Friend Module ImageHelper
@@ -117,37 +106,23 @@ Namespace TXTextControl
     Public Class TextFrame
         Friend ReadOnly Range As TrackedRange
 
-        Public Property Size As Size
-        Public Property BorderWidth As Integer = 1
+        Friend Size As Size
+        Friend BorderWidth As Integer = 1
 
         Public Sub New(ByVal size As Size)
             Range = New TrackedRange(Me)
             Me.Size = size
         End Sub
 
-        Public ReadOnly Property Selection() As Selection
-            Get
-                If Range.Part Is Nothing Then Return New Selection(0, 0)
-                Range.Part.SelectRange(Range.Start, Range.Length)
-                Return New Selection(Range.Part)
-            End Get
-        End Property
     End Class
 
     Public Class TextFrameCollection
-        Implements IEnumerable
 
         Private ReadOnly _Owner As TextControl
 
         Friend Sub New(ByVal owner As TextControl)
             _Owner = owner
         End Sub
-
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return _Owner.Body.Items(Of TextFrame)().Count
-            End Get
-        End Property
 
         Public Function GetItem() As TextFrame
             Dim part As TextPart = _Owner.Body
@@ -161,31 +136,22 @@ Namespace TXTextControl
         ' Adds the frame as a new paragraph at a text position of the main text.
         Public Function Add(ByVal textFrame As TextFrame, ByVal textPosition As Integer) As Boolean
             If textFrame Is Nothing OrElse textFrame.Range.Part IsNot Nothing Then Return False
+            _Owner.Batch(Sub() Insert(textFrame, textPosition))
+            Return True
+        End Function
+
+        Private Sub Insert(ByVal textFrame As TextFrame, ByVal textPosition As Integer)
             Dim part As TextPart = _Owner.Body
             Dim p As Integer = Math.Max(0, Math.Min(textPosition, part.Text.Length))
             Dim lead As String = If(p > 0 AndAlso part.Text(p - 1) <> ControlChars.Lf, ControlChars.Lf, String.Empty)
-            Dim n As Integer = part.ReplaceRange(p, 0, lead & " " & ControlChars.Lf)
+            part.ReplaceRange(p, 0, lead & " " & ControlChars.Lf)
             textFrame.Range.Start = p + lead.Length
             textFrame.Range.Length = 1
             part.Attach(textFrame.Range)
             part.SelectRange(textFrame.Range.Start, 1)
             part.Box.SelectionBackColor = Color.FromArgb(235, 240, 250)
             part.SelectRange(textFrame.Range.Start, 0)
-            Return True
-        End Function
-
-        Public Function Remove(ByVal textFrame As TextFrame) As Boolean
-            If textFrame Is Nothing OrElse textFrame.Range.Part Is Nothing Then Return False
-            Dim part As TextPart = textFrame.Range.Part
-            Dim start As Integer = textFrame.Range.Start, length As Integer = textFrame.Range.Length
-            part.Detach(textFrame.Range)
-            part.ReplaceRange(start, length, String.Empty)
-            Return True
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return _Owner.Body.Items(Of TextFrame)().GetEnumerator
-        End Function
+        End Sub
     End Class
 
 End Namespace

@@ -53,8 +53,10 @@ Namespace TXTextControl
             Set(ByVal value As String)
                 If Part Is Nothing Then Exit Property
                 Dim start As Integer = Part.Box.SelectionStart
-                Dim n As Integer = Part.ReplaceRange(start, Part.Box.SelectionLength, value)
-                Part.SelectRange(start + n, 0)
+                Part.Owner.Batch(Sub()
+                                     Dim n As Integer = Part.ReplaceRange(start, Part.Box.SelectionLength, value)
+                                     Part.SelectRange(start + n, 0)
+                                 End Sub)
             End Set
         End Property
 
@@ -181,7 +183,7 @@ Namespace TXTextControl
 
         Private Sub Apply(ByVal change As Action(Of ListMarker))
             If _Part Is Nothing Then Exit Sub
-            Lists.Apply(_Part, change)
+            _Part.Owner.Batch(Sub() Lists.Apply(_Part, change))
         End Sub
 
         Public Property Type() As ListType

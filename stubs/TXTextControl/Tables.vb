@@ -135,7 +135,6 @@ Namespace TXTextControl
     End Class
 
     Public Class TableCollection
-        Implements IEnumerable
 
         Private ReadOnly _Owner As TextControl
 
@@ -148,12 +147,6 @@ Namespace TXTextControl
         Private ReadOnly Property Part() As TextPart
             Get
                 Return _Owner.ActivePart
-            End Get
-        End Property
-
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return Part.Items(Of Table)().Count
             End Get
         End Property
 
@@ -175,6 +168,11 @@ Namespace TXTextControl
         ' Inserts an empty table at the input position, starting a new paragraph for it.
         Public Function Add(ByVal rows As Integer, ByVal columns As Integer) As Boolean
             If rows < 1 OrElse columns < 1 OrElse Not CanAdd Then Return False
+            _Owner.Batch(Sub() Insert(rows, columns))
+            Return True
+        End Function
+
+        Private Sub Insert(ByVal rows As Integer, ByVal columns As Integer)
             Dim part As TextPart = Me.Part
             Dim p As Integer = part.Box.SelectionStart
             If part.Box.SelectionLength > 0 Then part.ReplaceRange(p, part.Box.SelectionLength, String.Empty)
@@ -198,18 +196,13 @@ Namespace TXTextControl
             part.Attach(t.Range)
             t.ApplyTabs()
             part.SelectRange(p, 0)
-            Return True
-        End Function
+        End Sub
 
         Public Function Remove() As Boolean
             Dim t As Table = GetItem()
             If t Is Nothing Then Return False
-            t.Remove()
+            _Owner.Batch(AddressOf t.Remove)
             Return True
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Part.Items(Of Table)().GetEnumerator
         End Function
     End Class
 
@@ -221,12 +214,6 @@ Namespace TXTextControl
             _Table = table
             _Row = row
         End Sub
-
-        Public ReadOnly Property Row() As Integer
-            Get
-                Return _Row
-            End Get
-        End Property
 
         Public Sub [Select]()
             Dim start As Integer = _Table.RowStart(_Row)
@@ -267,6 +254,13 @@ Namespace TXTextControl
 
         ' Adds empty rows before or after the row at the input position.
         Public Function Add(ByVal position As TableAddPosition, ByVal count As Integer) As Boolean
+            If _Table.Part Is Nothing Then Return False
+            Dim ok As Boolean
+            _Table.Part.Owner.Batch(Sub() ok = AddRows(position, count))
+            Return ok
+        End Function
+
+        Private Function AddRows(ByVal position As TableAddPosition, ByVal count As Integer) As Boolean
             Dim row, column As Integer
             If count < 1 OrElse Not _Table.CurrentCell(row, column) Then Return False
             Dim blank As String = New String(ControlChars.Tab, _Table.ColumnCount - 1)
@@ -286,6 +280,13 @@ Namespace TXTextControl
 
         ' Removes the row at the input position; the last row removes the table.
         Public Function Remove() As Boolean
+            If _Table.Part Is Nothing Then Return False
+            Dim ok As Boolean
+            _Table.Part.Owner.Batch(Sub() ok = RemoveRow())
+            Return ok
+        End Function
+
+        Private Function RemoveRow() As Boolean
             Dim row, column As Integer
             If Not _Table.CurrentCell(row, column) Then Return False
             Dim rows() As String = _Table.RowTexts()
@@ -313,7 +314,7 @@ Namespace TXTextControl
             _Column = column
         End Sub
 
-        Public ReadOnly Property Column() As Integer
+        Friend ReadOnly Property Column() As Integer
             Get
                 Return _Column
             End Get
@@ -366,6 +367,13 @@ Namespace TXTextControl
 
         ' Adds an empty column before or after the column at the input position, as wide as it.
         Public Function Add(ByVal position As TableAddPosition) As Boolean
+            If _Table.Part Is Nothing Then Return False
+            Dim ok As Boolean
+            _Table.Part.Owner.Batch(Sub() ok = AddColumn(position))
+            Return ok
+        End Function
+
+        Private Function AddColumn(ByVal position As TableAddPosition) As Boolean
             Dim row, column As Integer
             If Not CanAdd OrElse Not _Table.CurrentCell(row, column) Then Return False
             Dim caret As Integer = _Table.Part.Box.SelectionStart
@@ -388,6 +396,13 @@ Namespace TXTextControl
 
         ' Removes the column at the input position; the last column removes the table.
         Public Function Remove() As Boolean
+            If _Table.Part Is Nothing Then Return False
+            Dim ok As Boolean
+            _Table.Part.Owner.Batch(Sub() ok = RemoveColumn())
+            Return ok
+        End Function
+
+        Private Function RemoveColumn() As Boolean
             Dim row, column As Integer
             If Not _Table.CurrentCell(row, column) Then Return False
             If _Table.ColumnCount = 1 Then
@@ -444,19 +459,6 @@ Namespace TXTextControl
             End Get
         End Property
 
-        Public Property Text() As String
-            Get
-                Dim start, length As Integer
-                _Table.CellBounds(_Row, _Column, start, length)
-                Return _Table.Part.Text.Substring(start, length)
-            End Get
-            Set(ByVal value As String)
-                Dim start, length As Integer
-                _Table.CellBounds(_Row, _Column, start, length)
-                _Table.Edit(start, length, If(value, String.Empty).Replace(ControlChars.Tab, " ").Replace(ControlChars.Lf, " "))
-            End Set
-        End Property
-
         Public Sub [Select]()
             Dim start, length As Integer
             _Table.CellBounds(_Row, _Column, start, length)
@@ -477,9 +479,6 @@ Namespace TXTextControl
             Return New TableCell(_Table, row, column)
         End Function
 
-        Public Function GetItem(ByVal row As Integer, ByVal column As Integer) As TableCell
-            Return New TableCell(_Table, row, column)
-        End Function
     End Class
 
 End Namespace

@@ -34,7 +34,7 @@ Namespace TXTextControl
     Public Class TextControl
         Inherits Control
 
-        Public Shared ReadOnly DefaultPageSize As New Size(850, 1100)
+        Friend Shared ReadOnly DefaultPageSize As New Size(850, 1100)
 
         Friend ReadOnly Body As TextPart
         Private _Active As TextPart
@@ -55,16 +55,10 @@ Namespace TXTextControl
         Private _Layout As PageLayout
         Private _ChangeDepth As Integer
         Private _ChangePending As Boolean
+        Private _SelectionPending As Boolean
 
+        ' Raised after each change of the text (the spelling checker listens to it).
         Public Event Changed As EventHandler
-        Public Event Zoomed As EventHandler
-        Public Event InputPositionChanged As EventHandler
-        Public Event HeaderFooterActivated As EventHandler(Of HeaderFooterEventArgs)
-        Public Event HeaderFooterDeactivated As EventHandler(Of HeaderFooterEventArgs)
-        Public Event ImageRightClicked As EventHandler(Of ImageEventArgs)
-        Public Event ImageDoubleClicked As EventHandler(Of ImageEventArgs)
-        Public Event TextFrameRightClicked As EventHandler(Of TextFrameEventArgs)
-        Public Event TextFrameDoubleClicked As EventHandler(Of TextFrameEventArgs)
 
         Public Sub New()
             MyBase.New()
@@ -115,10 +109,13 @@ Namespace TXTextControl
             Finally
                 _ChangeDepth -= 1
             End Try
-            If _ChangeDepth = 0 AndAlso _ChangePending Then
-                _ChangePending = False
-                OnChanged(EventArgs.Empty)
-            End If
+            If _ChangeDepth > 0 Then Exit Sub
+            Dim changed As Boolean = _ChangePending, moved As Boolean = _SelectionPending
+            _ChangePending = False
+            _SelectionPending = False
+            If changed Then OnChanged(EventArgs.Empty)
+            If changed OrElse moved Then UpdateBars()
+            If moved Then OnInputPositionChanged(EventArgs.Empty)
         End Sub
 
         Friend Sub PartChanged(ByVal part As TextPart)
@@ -133,6 +130,10 @@ Namespace TXTextControl
 
         Friend Sub PartSelectionChanged(ByVal part As TextPart)
             If part IsNot _Active Then Exit Sub
+            If _ChangeDepth > 0 Then
+                _SelectionPending = True
+                Exit Sub
+            End If
             UpdateBars()
             OnInputPositionChanged(EventArgs.Empty)
         End Sub
@@ -282,50 +283,44 @@ Namespace TXTextControl
 
 #End Region
 
-#Region " Overridable event raisers "
+#Region " Notification points (the editor overrides them) "
 
         Protected Overridable Sub OnChanged(ByVal e As EventArgs)
             RaiseEvent Changed(Me, e)
         End Sub
 
         Protected Overridable Sub OnZoomed(ByVal e As EventArgs)
-            RaiseEvent Zoomed(Me, e)
         End Sub
 
         Protected Overridable Sub OnInputPositionChanged(ByVal e As EventArgs)
-            RaiseEvent InputPositionChanged(Me, e)
         End Sub
 
         Protected Overridable Sub OnHeaderFooterActivated(ByVal e As HeaderFooterEventArgs)
-            RaiseEvent HeaderFooterActivated(Me, e)
         End Sub
 
         Protected Overridable Sub OnHeaderFooterDeactivated(ByVal e As HeaderFooterEventArgs)
-            RaiseEvent HeaderFooterDeactivated(Me, e)
         End Sub
 
         Protected Overridable Sub OnImageRightClicked(ByVal e As ImageEventArgs)
-            RaiseEvent ImageRightClicked(Me, e)
         End Sub
 
         Protected Overridable Sub OnImageDoubleClicked(ByVal e As ImageEventArgs)
-            RaiseEvent ImageDoubleClicked(Me, e)
         End Sub
 
         Protected Overridable Sub OnTextFrameRightClicked(ByVal e As TextFrameEventArgs)
-            RaiseEvent TextFrameRightClicked(Me, e)
         End Sub
 
         Protected Overridable Sub OnTextFrameDoubleClicked(ByVal e As TextFrameEventArgs)
-            RaiseEvent TextFrameDoubleClicked(Me, e)
         End Sub
 
 #End Region
 
 #Region " Headers and footers "
 
+        ' A header or footer kept from before the document was reloaded stands for the one of its type now.
         Friend Sub ActivateHeaderFooter(ByVal hf As HeaderFooter)
-            If _ActiveHeaderFooter Is hf Then Exit Sub
+            hf = _HeadersAndFooters.GetItem(hf.Type)
+            If hf Is Nothing OrElse _ActiveHeaderFooter Is hf Then Exit Sub
             If _ActiveHeaderFooter IsNot Nothing Then DeactivateHeaderFooter(_ActiveHeaderFooter)
             _ActiveHeaderFooter = hf
             _Active = hf.Part
@@ -704,10 +699,6 @@ Namespace TXTextControl
 
 #Region " Load, save and print "
 
-        Public Sub Load(ByVal path As String, ByVal streamType As StreamType)
-            Load(path, streamType, New LoadSettings)
-        End Sub
-
         ' Loads a file; foreign content throws.
         Public Sub Load(ByVal path As String, ByVal streamType As StreamType, ByVal loadSettings As LoadSettings)
             DocumentFile.LoadDocument(Me, IO.File.ReadAllBytes(path), streamType, loadSettings)
@@ -719,17 +710,12 @@ Namespace TXTextControl
             DocumentFile.LoadDocument(Me, data, CType(binaryStreamType, StreamType), New LoadSettings)
         End Sub
 
-        Public Sub Load(ByVal text As String, ByVal stringStreamType As StringStreamType)
-            DocumentFile.LoadDocument(Me, System.Text.Encoding.UTF8.GetBytes(text), CType(stringStreamType, StreamType), New LoadSettings)
-        End Sub
-
         Public Sub Save(ByVal path As String, ByVal streamType As StreamType)
             Save(path, streamType, New SaveSettings)
         End Sub
 
         Public Sub Save(ByVal path As String, ByVal streamType As StreamType, ByVal saveSettings As SaveSettings)
             IO.File.WriteAllBytes(path, DocumentFile.SaveDocument(Me, streamType, saveSettings))
-            saveSettings.SavedFile = path
         End Sub
 
         ' Save with a file dialog (used for the PDF export).

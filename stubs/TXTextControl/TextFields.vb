@@ -17,11 +17,6 @@ Namespace TXTextControl
             Range = New TrackedRange(Me)
         End Sub
 
-        Public Sub New(ByVal text As String)
-            Me.New()
-            _Text = text
-        End Sub
-
         ' 1-based position of the first character, as the editor reads it (it selects Start - 1).
         Public ReadOnly Property Start() As Integer
             Get
@@ -97,9 +92,11 @@ Namespace TXTextControl
         Public Function Add(ByVal textField As TextField) As Boolean
             If textField Is Nothing OrElse textField.Range.Part IsNot Nothing Then Return False
             Dim position As Integer = _Part.Box.SelectionStart
-            If _Part.Box.SelectionLength > 0 Then _Part.ReplaceRange(position, _Part.Box.SelectionLength, String.Empty)
-            textField.Insert(_Part, position)
-            _Part.SelectRange(position + textField.Range.Length, 0)
+            _Part.Owner.Batch(Sub()
+                                  If _Part.Box.SelectionLength > 0 Then _Part.ReplaceRange(position, _Part.Box.SelectionLength, String.Empty)
+                                  textField.Insert(_Part, position)
+                                  _Part.SelectRange(position + textField.Range.Length, 0)
+                              End Sub)
             Return True
         End Function
 
@@ -110,20 +107,9 @@ Namespace TXTextControl
             Dim length As Integer = textField.Range.Length
             Dim text As String = textField.Text
             _Part.Detach(textField.Range)
-            If length > 0 Then _Part.ReplaceRange(start, length, String.Empty)
+            If length > 0 Then _Part.Owner.Batch(Sub() _Part.ReplaceRange(start, length, String.Empty))
             textField.Text = text
             Return True
-        End Function
-
-        Public Function GetItem() As TextField
-            Return _Part.ItemAt(Of TextField)(_Part.Box.SelectionStart)
-        End Function
-
-        Public Function GetItem(ByVal id As Integer) As TextField
-            For Each f As TextField In _Part.Items(Of TextField)()
-                If f.ID = id Then Return f
-            Next
-            Return Nothing
         End Function
 
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
@@ -157,42 +143,24 @@ Namespace TXTextControl
     End Class
 
     Public Class PageNumberFieldCollection
-        Implements IEnumerable
-
         Private ReadOnly _Part As TextPart
 
         Friend Sub New(ByVal part As TextPart)
             _Part = part
         End Sub
 
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return _Part.Items(Of PageNumberField)().Count
-            End Get
-        End Property
-
         Public Function Add(ByVal pageNumberField As PageNumberField) As Boolean
             If pageNumberField Is Nothing OrElse pageNumberField.Range.Part IsNot Nothing Then Return False
             Dim r As TrackedRange = pageNumberField.Range
             Dim position As Integer = _Part.Box.SelectionStart
-            r.Start = position
-            r.Length = _Part.ReplaceRange(position, _Part.Box.SelectionLength, pageNumberField.Format(_Part.Owner.InputPosition.Page))
-            _Part.Attach(r)
-            _Part.SelectRange(position + r.Length, 0)
+            Dim text As String = pageNumberField.Format(_Part.Owner.InputPosition.Page)
+            _Part.Owner.Batch(Sub()
+                                  r.Length = _Part.ReplaceRange(position, _Part.Box.SelectionLength, text)
+                                  r.Start = position
+                                  _Part.Attach(r)
+                                  _Part.SelectRange(position + r.Length, 0)
+                              End Sub)
             Return True
-        End Function
-
-        Public Function Remove(ByVal pageNumberField As PageNumberField) As Boolean
-            If pageNumberField Is Nothing OrElse pageNumberField.Range.Part IsNot _Part Then Return False
-            Dim r As TrackedRange = pageNumberField.Range
-            Dim start As Integer = r.Start, length As Integer = r.Length
-            _Part.Detach(r)
-            _Part.ReplaceRange(start, length, String.Empty)
-            Return True
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return _Part.Items(Of PageNumberField)().GetEnumerator
         End Function
     End Class
 

@@ -5,7 +5,6 @@ Namespace TXTextControl
     Public Enum StreamType
         PlainText = 1
         InternalFormat = 2
-        HTMLFormat = 4
         RichTextFormat = 8
         MSWord = 16
         AdobePDF = 32
@@ -14,14 +13,10 @@ Namespace TXTextControl
 
     Public Enum BinaryStreamType
         InternalFormat = 2
-        MSWord = 16
-        AdobePDF = 32
     End Enum
 
     Public Enum StringStreamType
         PlainText = 1
-        HTMLFormat = 4
-        RichTextFormat = 8
     End Enum
 
     Public Enum ViewMode
@@ -43,7 +38,6 @@ Namespace TXTextControl
     Public Enum HeaderFooterStyles
         None = 0
         DifferentFirstPage = 1
-        DifferentOddAndEvenPages = 2
     End Enum
 
     Public Enum ListType
@@ -55,8 +49,6 @@ Namespace TXTextControl
 
     Public Enum ListStyle
         None = 0
-        Bulleted = 1
-        Numbered = 2
     End Enum
 
     Public Enum NumberFormat
@@ -161,8 +153,6 @@ Namespace TXTextControl
     End Class
 
     Public Class SaveSettings
-        Public Property DocumentTitle As String = String.Empty
-        Public Property SavedFile As String = String.Empty
     End Class
 
     Public Class HeaderFooterEventArgs
