@@ -16,8 +16,8 @@ Public Class EditorTests
 
     Public Sub New()
         _Data = IO.Path.Combine(NewTempFolder(), "Data")
-        For Each folder As String In {"MidaRix Support\Templates", "MidaRix Support\Sections", "Contracts", "Invoices"}
-            Directory.CreateDirectory(IO.Path.Combine(_Data, folder))
+        For Each folder As String() In {({"MidaRix Support", "Templates"}), ({"MidaRix Support", "Sections"}), ({"Contracts"}), ({"Invoices"})}
+            Directory.CreateDirectory(IO.Path.Combine(_Data, IO.Path.Combine(folder)))
         Next
         Dim source As String = IO.Path.GetFullPath(IO.Path.Combine(BinPath, "..", "..", "005_part", "data"))
         For Each file As String In Directory.GetFiles(IO.Path.Combine(source, "MidaRix Support"))

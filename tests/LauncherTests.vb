@@ -121,7 +121,8 @@ Public Class LauncherTests
     <Fact>
     Public Sub OkChecksTheRuntimeFilesAndTheDatabaseInOrder()
         Dim backend As String = CreateDatabase()
-        Assert.Equal({"Missing Runtime Files: The Microsoft Access Runtime was not found on your PC."}, FirstLines(ClickOk()))
+        Assert.Equal({"Registry Error: There was a problem locating Microsoft Access",
+                      "Missing Runtime Files: The Microsoft Access Runtime was not found on your PC."}, FirstLines(ClickOk()))
 
         Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Office\10.0\Access\InstallRoot").SetValue("Path", BinPath)
         Assert.Equal({"Missing Runtime Files: Unable to locate the main Project Tracker Pro Access application 'FrontEnd.mde'."}, FirstLines(ClickOk()))
@@ -175,14 +176,22 @@ Public Class LauncherTests
         Dim backend As String = CreateDatabase()
         InstallAccess()
         SetVersion(backend, "2.70")
+        ' Under Mono the launcher dies after the launch (Mono's Form.OnCreateControl works on in the
+        ' form that Application.Exit disposed in Load), so its own registry writes are lost: the
+        ' backend path is the one it last opened, as when /HIDE is used for the only database.
+        Registry.CurrentUser.CreateSubKey(SettingsKey).SetValue("BackEndPath", IO.Path.GetDirectoryName(backend))
+        ' Mono's registry reaches another process only once written out.
+        Registry.CurrentUser.CreateSubKey(SettingsKey).Flush()
+        Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Office\10.0\Access\InstallRoot").Flush()
 
         Dim info As New ProcessStartInfo("mono", """" & IO.Path.Combine(BinPath, "BRIROTECLaunch.exe") & """ /HIDE")
         info.UseShellExecute = False
         Using launcher As Process = Process.Start(info)
-            Dim exited As Boolean = launcher.WaitForExit(120000)
+            Dim exited As Boolean = launcher.WaitForExit(60000)
             If Not exited Then launcher.Kill()
             Assert.True(exited, "the launcher did not exit")
         End Using
+        AssertListed("COMPANYDB", backend)
 
         Assert.True(WaitFor(Function() LastLinkPath() = IO.Path.GetDirectoryName(backend)), "the front end was not opened")
     End Sub

@@ -14,8 +14,9 @@ INSERT INTO [tblProjects] ([ProjectID], [Project Name], [contact1], [Site Addres
            (2, NULL, 2, '40 Mill Road', 'Eugene', 'OR', '97401', 3500, '2005-03-08 00:00:00', NULL, 'Heavy');
 INSERT INTO [tblSiteConditions] ([ProjectID], [CategoryID], [Condition], [ConditionValue], [ConditionCoverage]) VALUES (1, 1, 'Dense', 0, 0), (2, 2, 'Heavy', 0, 0);
 INSERT INTO [Table4] ([21], [22]) VALUES (1, 1), (2, 2);
-INSERT INTO [tblInvoices] ([InvoiceID], [Project ID], [Type], [Description], [InvoiceDate], [Contract Lump/Sum Billed], [Invoiced?], [Paid?], [21])
-    VALUES (1, 1, 'Debit', 'Boundary survey', '2005-03-11 00:00:00', 1200, -1, 0, 2);
+INSERT INTO [tblInvoices] ([InvoiceID], [Project ID], [Type], [Description], [InvoiceDate], [Contract Lump/Sum Billed], [Contract Hourly Billed], [Extra Lump/Sum Billed], [Extra Hourly Billed],
+        [Contract Lump/Sum Paid], [Contract Hourly Paid], [Extra Lump/Sum Paid], [Extra Hourly Paid], [Invoiced?], [Paid?], [21])
+    VALUES (1, 1, 'Debit', 'Boundary survey', '2005-03-11 00:00:00', 1200, 0, 0, 0, 0, 0, 0, 0, -1, 0, 2);
 INSERT INTO [tblTimeBilled] ([Project ID], [Type of Work ID], [Adjusted], [51], [Verified], [Crew#], [BillingDate])
     VALUES (1, 2, 6, 95, -1, 1, '2005-03-07 00:00:00'), (2, 4, 4, 95, -1, 1, '2005-03-08 00:00:00');
 INSERT INTO [tblExpenses] ([ProjectID], [Total]) VALUES (1, 45);

@@ -65,6 +65,7 @@ Public Module AccessRuntime
                     Return 1
                 End If
             End If
+            WaitForLauncher()
             Application.Run(New FrontendForm(Path.GetFullPath(Frontend), Workgroup, User))
             Return 0
         Catch ex As Exception
@@ -98,6 +99,29 @@ Public Module AccessRuntime
             Next
         End If
     End Sub
+
+    ''' <summary>
+    ''' Mono's file registry shows a value another process wrote only once that process exits or
+    ''' about 3 s later, and the launcher writes BackEndPath just before starting this. So the front
+    ''' end waits for the launcher (its parent) to exit, 4 s at most, before it reads the registry.
+    ''' </summary>
+    Sub WaitForLauncher()
+        Dim Launcher As Integer = ParentId()
+        If Launcher = 0 Then Exit Sub
+        Dim Until As DateTime = DateTime.Now.AddSeconds(4)
+        Do While ParentId() = Launcher AndAlso DateTime.Now < Until
+            Threading.Thread.Sleep(100)
+        Loop
+    End Sub
+
+    Private Function ParentId() As Integer
+        Try
+            Dim Stat As String = File.ReadAllText("/proc/self/stat")
+            Return CInt(Stat.Substring(Stat.LastIndexOf(")"c) + 2).Split(" "c)(1))
+        Catch
+            Return 0
+        End Try
+    End Function
 
     Function IsAccount(ByVal WorkgroupFile As String, ByVal User As String) As Boolean
         Return CInt(Query(WorkgroupFile, "SELECT COUNT(*) FROM Accounts WHERE IsGroup = 0 AND Name = @Name COLLATE NOCASE", User)) > 0
