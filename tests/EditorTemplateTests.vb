@@ -80,6 +80,41 @@ Public Class EditorTemplateTests
         target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
     End Sub
 
+    ' A command of the form's menus and toolbars, as its CommandClick hands it over.
+    Private Shared Sub Command(form As DocumentForm, item As Janus.Windows.UI.CommandBars.UICommand)
+        Raise(form, "MenuToolbar_CommandClick", form, New Janus.Windows.UI.CommandBars.CommandEventArgs(item))
+    End Sub
+
+    ' A task of the Template Manager, on the template picked in the given category.
+    Private Shared Sub Task(manager As TemplateManagerDialog, key As String, Optional category As Integer = -1, Optional file As String = Nothing)
+        If category >= 0 Then manager.uxTemplateTypes.SelectedNode = manager.uxTemplateTypes.Nodes(category)
+        If file IsNot Nothing Then Assert.True(manager.uxTemplates.Find(manager.uxTemplates.RootTable.Columns("FileName"), Janus.Windows.GridEX.ConditionOperator.Equal, file, 0, 1))
+        Dim item As Janus.Windows.ExplorerBar.ExplorerBarItem = manager.uxTemplateExplorerbar.Groups.SelectMany(Function(g) g.Items).Single(Function(i) i.Key = key)
+        Raise(manager, "uxTemplateExplorerbar_ItemClick", manager.uxTemplateExplorerbar, New Janus.Windows.ExplorerBar.ItemEventArgs(item))
+    End Sub
+
+    ' A template made in the editor's own text control: text and database fields, saved as a template.
+    Private Function MakeTemplate(name As String, ParamArray parts() As String) As String
+        Dim file As String = Support("Templates", name)
+        Using host As New Form, tx As New BRIROTECTextControl
+            host.Controls.Add(tx)
+            host.Show()
+            tx.NewTemplate()
+            For i As Integer = 0 To parts.Length - 1
+                If i Mod 2 = 0 Then tx.Selection.Text = parts(i) Else tx.InsertDatabaseField(parts(i))
+            Next
+            Assert.Equal(DialogResult.OK, tx.SaveTemplate(file, TXTextControl.StreamType.InternalFormat))
+        End Using
+        Return file
+    End Function
+
+    ' What /ReadXML reads: Common.pReadXML on the Startup.xml that QUANEVEL writes beside the exe.
+    Private Shared Function ReadStartupXml(midaRix As QUANEVEL.VBAMidaRix) As TemplateData
+        midaRix.CreateXMLFile(BinPath)
+        Dim read As MethodInfo = GetType(DocumentForm).Assembly.GetType("BRIROTEC.Common").GetMethod("pReadXML", BindingFlags.NonPublic Or BindingFlags.Static)
+        Return CType(read.Invoke(Nothing, Nothing), TemplateData)
+    End Function
+
     ' ---- answering dialogs ------------------------------------------------------------------------
 
     ''' <summary>
@@ -98,7 +133,17 @@ Public Class EditorTemplateTests
                     handled.Add(dlg)
                     Dim message As FieldInfo = dlg.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                     seen.Add(dlg.Text & If(message Is Nothing, "", ": " & CStr(message.GetValue(dlg))))
-                    If pending.Count > 0 Then pending.Dequeue()(dlg) Else dlg.DialogResult = DialogResult.Cancel
+                    ' The answer runs from the dialog's own message loop, so the dialogs it opens in
+                    ' turn are answered by later ticks.
+                    Dim reply As Action(Of Form) = If(pending.Count > 0, pending.Dequeue(), Sub(f) f.DialogResult = DialogResult.Cancel)
+                    dlg.BeginInvoke(Sub()
+                                        Try
+                                            reply(dlg)
+                                        Catch ex As Exception
+                                            seen.Add("(answer failed: " & ex.Message & ")")
+                                            dlg.DialogResult = DialogResult.Cancel
+                                        End Try
+                                    End Sub)
                 End Sub
             timer.Start()
             job()
@@ -109,6 +154,27 @@ Public Class EditorTemplateTests
 
     Private Shared Function Press(caption As String) As Action(Of Form)
         Return Sub(dlg) Controls(dlg).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = caption).PerformClick()
+    End Function
+
+    ' Presses a dialog's button once the events of the answer's changes have run.
+    Private Shared Sub Accept(button As Button)
+        Application.DoEvents()
+        Assert.True(button.Enabled, button.Text & " is disabled")
+        button.PerformClick()
+    End Sub
+
+    ' A dialog of the program: the answer works on it as its own type.
+    Private Shared Function Dialog(Of T As Form)(answer As Action(Of T)) As Action(Of Form)
+        Return Sub(dlg) answer(DirectCast(dlg, T))
+    End Function
+
+    ' A file dialog: picks the filter, types the full path into the file name box and presses Open.
+    Private Shared Function PickFile(file As String, filter As Integer) As Action(Of Form)
+        Return Sub(dlg)
+                   Controls(dlg).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDownList AndAlso c.Items.Count = 2).SelectedIndex = filter - 1
+                   Controls(dlg).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                   Press("Open")(dlg)
+               End Sub
     End Function
 
     Private Shared Function Controls(parent As Control) As IEnumerable(Of Control)
@@ -143,15 +209,15 @@ Public Class EditorTemplateTests
         Assert.Equal(1, CInt(form.uxTIContact.Value))
         Assert.Equal(1, CInt(form.uxTIInvoice.Value))
 
-        ' Fields dragged into the text show as «#», or by name with Show Field Names.
+        ' Fields dragged into the text show by name, or as «#» without Show Field Names.
         form.uxTextControl.Selection.Text = "Survey for "
         Drop(form, data.DatabaseFields, "ProjectClientName")
         form.uxTextControl.Selection.Text = " at "
         Drop(form, data.DatabaseFields, "ProjectSiteAddress")
         Assert.Equal({"dbf_ProjectClientName", "dbf_ProjectSiteAddress"}, form.uxTextControl.TextFields.Cast(Of TXTextControl.TextField).Select(Function(f) f.Name))
-        Assert.Contains("Survey for «#» at «#»", Text(form.uxTextControl))
-        form.uxTIShowFieldNames.Checked = True
         Assert.Contains("Survey for «ProjectClientName» at «ProjectSiteAddress»", Text(form.uxTextControl))
+        form.uxTIShowFieldNames.Checked = False
+        Assert.Contains("Survey for «#» at «#»", Text(form.uxTextControl))
 
         ' Preview merges a copy of the template with the picked project, then shows it for print.
         Dim merged As String = Nothing
@@ -161,7 +227,8 @@ Public Class EditorTemplateTests
                 dlg.Close()
             End Sub)
         Assert.Contains("Survey for Jordan Smith at 12 Oak Lane", merged)
-        Assert.Contains("Survey for «ProjectClientName»", Text(form.uxTextControl))
+        Assert.Contains("Survey for «#»", Text(form.uxTextControl))
+        Assert.StartsWith("Print Preview", seen.Single())
     End Sub
 
     ' ---- database fields --------------------------------------------------------------------------
@@ -266,6 +333,131 @@ Public Class EditorTemplateTests
         saved.ReadXml(Support("DatabaseSections.xml"))
         Assert.Null(saved.DatabaseSections.FindBySectionKey("Terms"))
         Assert.False(IO.File.Exists(Support("Sections", "Terms.pts")))
+    End Sub
+
+    ' ---- templates --------------------------------------------------------------------------------
+
+    <Fact>
+    Public Sub TemplatesAreSavedOpenedAndManaged()
+        ' Save As Template: the new template goes to MidaRix Support\Templates with its tblTemplates row.
+        Dim form As DocumentForm = Shown(New DocumentForm(True))
+        form.uxTextControl.Selection.Text = "Invoice for "
+        Drop(form, form.ucDatabaseDataset.DatabaseFields, "ProjectClientName")
+        Dim seen As List(Of String) = Answer(Sub() Command(form, form.umFileSave),
+            Dialog(Of SaveTemplateDialog)(Sub(d)
+                                              d.TemplateDescription = "Survey invoice"
+                                              d.TemplateName = "SurveyInvoice"
+                                              d.uxTemplateType.SelectedIndex = 4
+                                              Accept(d.uxAcceptButton)
+                                          End Sub))
+        Assert.Equal({"Save As Template"}, seen)
+        Assert.Equal("SurveyInvoice.ptt", form.Text)
+        Dim row As BRIROTEC.DatabaseDataset.TemplateListRow = BRIROTEC.Database.GetTemplateList(BackendFile).Cast(Of BRIROTEC.DatabaseDataset.TemplateListRow).Single()
+        Assert.Equal({"SurveyInvoice.ptt", "Survey invoice", "4"}, {row.Filename, row.Description, CStr(row.Type)})
+
+        ' Open Template: category and template picked in the dialog, opened in a fresh window.
+        form.Dispose()
+        form = Shown(New DocumentForm())
+        seen = Answer(Sub() Command(form, form.umFileOpenTemplate),
+            Dialog(Of OpenTemplateDialog)(Sub(d)
+                                              d.uxTemplateTypes.SelectedNode = d.uxTemplateTypes.Nodes(4)
+                                              d.uxTemplates.Row = 0
+                                              Accept(d.uxAcceptButton)
+                                          End Sub))
+        Assert.Equal({"Open Template"}, seen)
+        Assert.Equal("SurveyInvoice.ptt", form.Text)
+        Assert.True(form.uxTextControl.IsTemplate)
+        Assert.Equal("dbf_ProjectClientName", form.uxTextControl.TextFields.Cast(Of TXTextControl.TextField).Single().Name)
+
+        ' Template Manager: change a type, import a template with its info file and a document,
+        ' delete one (kept in Templates\Backup) and edit another in the window.
+        Dim outside As String = NewTempFolder()
+        IO.File.Copy(Support("Templates", "SurveyInvoice.ptt"), IO.Path.Combine(outside, "Fax.ptt"))
+        Dim info As New BRIROTEC.DatabaseDataset
+        info.TemplateList.AddTemplateListRow(0, 2, "Fax.ptt", "Fax cover")
+        info.WriteXml(IO.Path.Combine(outside, "Fax.xml"))
+        Dim letter As String = IO.Path.Combine(outside, "Letter.doc")
+        Using host As New Form, tx As New BRIROTECTextControl
+            host.Controls.Add(tx)
+            host.Show()
+            tx.Selection.Text = "Dear client,"
+            tx.Save(letter, TXTextControl.StreamType.InternalUnicodeFormat)
+        End Using
+        ' The file dialog of Windows leaves the current folder at the chosen file.
+        Dim current As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = outside
+        Try
+            seen = Answer(Sub() Command(form, form.umFileTemplateManager),
+                Dialog(Of TemplateManagerDialog)(Sub(m)
+                                                     Task(m, "Category", 4, "SurveyInvoice.ptt")
+                                                     Task(m, "Import")
+                                                     Task(m, "Import")
+                                                     Task(m, "Delete", 2, "Fax.ptt")
+                                                     Task(m, "Edit", 3, "Letter.ptt")
+                                                 End Sub),
+                Dialog(Of ChangeTemplateTypeDialog)(Sub(d)
+                                                        Assert.Equal(4, d.TemplateType)
+                                                        d.uxTemplateType.SelectedIndex = 3
+                                                        Accept(d.uxAcceptButton)
+                                                    End Sub),
+                PickFile(IO.Path.Combine(outside, "Fax.ptt"), 2), Press("OK"),
+                PickFile(letter, 1),
+                Dialog(Of SaveTemplateDialog)(Sub(d)
+                                                  d.TemplateDescription = "Letter"
+                                                  d.TemplateName = "Letter"
+                                                  d.uxTemplateType.SelectedIndex = 3
+                                                  Accept(d.uxAcceptButton)
+                                              End Sub), Press("OK"),
+                Press("Yes"))
+        Finally
+            Environment.CurrentDirectory = current
+        End Try
+        Assert.Equal(9, seen.Count)
+        Assert.DoesNotContain(seen, Function(s) s.Contains("failed") OrElse s.Contains("Error"))
+        Dim rows = BRIROTEC.Database.GetTemplateList(BackendFile).Cast(Of BRIROTEC.DatabaseDataset.TemplateListRow).Select(Function(r) r.Filename & " " & r.Type)
+        Assert.Equal({"Letter.ptt 3", "SurveyInvoice.ptt 3"}, rows.OrderBy(Function(r) r))
+        Assert.True(IO.File.Exists(Support("Templates", "Letter.ptt")))
+        Assert.False(IO.File.Exists(Support("Templates", "Fax.ptt")))
+        Assert.True(IO.File.Exists(Support("Templates", "Backup", "Fax.ptt")))
+        Assert.True(IO.File.Exists(Support("Templates", "Backup", "Fax.xml")))
+        Assert.Equal("Letter.ptt", form.Text)
+        Assert.Contains("Dear client,", Text(form.uxTextControl))
+    End Sub
+
+    ' ---- mail merge -------------------------------------------------------------------------------
+
+    <Fact>
+    Public Sub ReportsMergeTheDatabaseAndAreFiledByTemplateType()
+        ' An invoice: the project, contact and calculated invoice fields; saved to Invoices\.
+        Dim template As String = MakeTemplate("Invoice.ptt", "Invoice for ", "ProjectClientName", " at ", "ProjectSiteAddress",
+                                              ": ", "InvoiceDetails", "Due ", "InvoiceAmountDue", " of ", "InvoiceContractAmount")
+        Dim data As TemplateData = ReadStartupXml(New QUANEVEL.VBAMidaRix With {
+            .CreateReport = True, .ReportName = template, .ProjectID = 1, .ContactID = 1, .InvoiceID = 1,
+            .TemplateType = TemplateData.TemplateTypes.ProjectInvoice})
+        Dim form As DocumentForm = Nothing
+        Dim seen As List(Of String) = Answer(Sub() form = Shown(New DocumentForm(data)))
+        Assert.Empty(seen)
+        Dim report As String = IO.Path.Combine(_Data, "Invoices", "1-1.doc")
+        Assert.True(IO.File.Exists(report))
+        Assert.Equal("1-1.doc", form.Text)
+        Dim merged As String = Text(form.uxTextControl)
+        Assert.Contains("Invoice for Jordan Smith at 12 Oak Lane", merged)
+        Assert.Contains("Boundary survey: $1,200.00", merged)
+        Assert.Contains("Due $1,200.00 of $1,815.00", merged)
+        Assert.Equal("2|1|1|1-1.doc", String.Join("|", {"DocTypeID", "ProjectID", "InvoiceID", "File"}.Select(Function(c) CStr(Scalar("SELECT [" & c & "] FROM tblDocuments")))))
+
+        ' A letter (the envelope type) is merged and shown but never saved.
+        form.Dispose()
+        _Form = Nothing
+        template = MakeTemplate("Envelope.ptt", "To: ", "EnvelopeMailingAddress", " from ", "CompanyName")
+        data = ReadStartupXml(New QUANEVEL.VBAMidaRix With {
+            .CreateReport = True, .ReportName = template, .ProjectID = 2, .ContactID = 2,
+            .EnvelopeMailingAddress = "Dana Lee, 40 Mill Road", .TemplateType = TemplateData.TemplateTypes.Letter})
+        seen = Answer(Sub() form = Shown(New DocumentForm(data)))
+        Assert.Empty(seen)
+        Assert.Contains("To: Dana Lee, 40 Mill Road from Demo Company Name", Text(form.uxTextControl))
+        Assert.Empty(Directory.GetFiles(IO.Path.Combine(_Data, "Contracts")))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM tblDocuments")))
     End Sub
 
 End Class

@@ -35,7 +35,7 @@ Public Class LauncherTests
     <Fact>
     Public Sub StartsWithTheDefaultRowThenWithTheSavedList()
         ' The version gate in App.Main lets the main form open.
-        Assert.Equal(App.CurrentVersion, Library("Database").LibraryVersion)
+        Assert.Equal(BRIROTECLaunch.App.CurrentVersion, Database.LibraryVersion)
         Dim backend As String = CreateDatabase()
         File.Delete(IO.Path.Combine(BinPath, "Databases.xml"))
         Registry.CurrentUser.CreateSubKey(SettingsKey).SetValue("BackEndPath", IO.Path.GetDirectoryName(backend))
@@ -176,9 +176,9 @@ Public Class LauncherTests
         Dim backend As String = CreateDatabase()
         InstallAccess()
         SetVersion(backend, "2.70")
-        ' Under Mono the launcher dies after the launch (Mono's Form.OnCreateControl works on in the
-        ' form that Application.Exit disposed in Load), so its own registry writes are lost: the
-        ' backend path is the one it last opened, as when /HIDE is used for the only database.
+        ' Under Mono the launcher process dies right after the launch (Mono's Application.Run goes on
+        ' showing the form that Application.Exit disposed in Load) before Mono writes its registry
+        ' changes out, so the backend path is set here as an earlier Ok on this database left it.
         Registry.CurrentUser.CreateSubKey(SettingsKey).SetValue("BackEndPath", IO.Path.GetDirectoryName(backend))
         ' Mono's registry reaches another process only once written out.
         Registry.CurrentUser.CreateSubKey(SettingsKey).Flush()
@@ -363,29 +363,18 @@ Public Class LauncherTests
         Return seen.Select(Function(s) s.Split({vbCr, vbLf}, StringSplitOptions.None)(0)).ToArray
     End Function
 
-    ''' <summary>
-    ''' An object of the database library, late bound: the tests don't compile against the library,
-    ''' whose global module App would hide System.IO.Path here.
-    ''' </summary>
-    Private Shared Function Library(typeName As String) As Object
-        Return Activator.CreateInstance(Assembly.Load("BRIROTECDatabaseLib").GetType(typeName, True))
-    End Function
-
-    Private Shared Function DatabaseOf(backend As String) As Object
-        Dim db As Object = Library("Database")
-        db.BackendDB = backend
-        db.SystemDB = IO.Path.Combine(BinPath, "Project Tracker Pro.mdw")
-        Return db
+    Private Shared Function DatabaseOf(backend As String) As Database
+        Return New Database With {.BackendDB = backend, .SystemDB = IO.Path.Combine(BinPath, "Project Tracker Pro.mdw")}
     End Function
 
     ''' <summary>The library's own OleDb connection (the Jet stand-in), as PTPADO takes it.</summary>
     Private Shared Function Connection(file As String) As IDbConnection
-        Dim type As Type = Assembly.Load("BRIROTECDatabaseLib").GetType("System.Data.OleDb.OleDbConnection", True)
+        Dim type As Type = GetType(Database).Assembly.GetType("System.Data.OleDb.OleDbConnection", True)
         Return DirectCast(Activator.CreateInstance(type, BRIROTECLaunch.App.ConnectionString(file)), IDbConnection)
     End Function
 
     Private Shared Sub SetVersion(backend As String, version As String)
-        Library("PTPADO").DatabaseVersion(Connection(backend)) = version
+        PTPADO.DatabaseVersion(Connection(backend)) = version
     End Sub
 
     Private Shared Sub ExecuteSql(file As String, sql As String)

@@ -127,6 +127,8 @@ Class BRIROTECTextControl
             .IgnoreXML = True
             .ThirdPartyTextComponentToCheck = CType(Me._SpellCheckTXTextControlAdapter, ISpellCheckableTextComponent)
         End With
+        Me._ThesaurusCheckTXTextControlAdapter = New ThesaurusTXAdapter(Me)
+        Me._ThesaurusCheck = New Thesaurus With {.TextComponent = Me._ThesaurusCheckTXTextControlAdapter}
 
         Me._PageCountField.Name = "doc_PageCount"
         Me._CurrentFileNameField.Name = "doc_CurrentFileName"
@@ -3174,7 +3176,7 @@ Class BRIROTECTextControl
 
                 '*******************************************************************
             Case Keys.Control Or Keys.P
-                Me.PrintDocument(True)
+                Me.PrintDocument(False)
                 Return True
 
                 '*******************************************************************

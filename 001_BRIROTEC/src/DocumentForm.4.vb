@@ -430,7 +430,7 @@ Partial Friend Class DocumentForm
                 ' The document filter has only one entry, so index 1 maps to MSWord. Any other
                 ' index would leave the type at its default.
                 Select Case tOpenFileDialog.FilterIndex
-                    Case 1 : tFileType = StreamType.MSWord
+                    Case 1 : tFileType = StreamType.InternalUnicodeFormat
                 End Select
 
                 ' Nothing is opened if the text control does not confirm the file type.
@@ -561,10 +561,10 @@ Partial Friend Class DocumentForm
         Try
             ' The first matching type decides Previous and Next. From the footer, Next is enabled
             ' only when a first-page footer exists.
-            If uxTextControl.IsHeaderFooterActive(HeaderFooterType.DifferentFirstPage) Then
+            If uxTextControl.IsHeaderFooterActive(HeaderFooterType.FirstPageHeader) Then
                 umHeaderFooterPrevious.Enabled = CJBool(False)
                 umHeaderFooterNext.Enabled = CJBool(True)
-            ElseIf uxTextControl.IsHeaderFooterActive(HeaderFooterType.DifferentOddAndEvenPages) Then
+            ElseIf uxTextControl.IsHeaderFooterActive(HeaderFooterType.Header) Then
                 umHeaderFooterPrevious.Enabled = CJBool(False)
                 umHeaderFooterNext.Enabled = CJBool(True)
             ElseIf uxTextControl.IsHeaderFooterActive(HeaderFooterType.Footer) Then
@@ -619,7 +619,7 @@ Partial Friend Class DocumentForm
     Private Sub pUpdateTableMenu()
 
         Try
-            umTableInsertMenu.Enabled = CJBool(uxTextControl.CanInsertTable)
+            umTableInsertTable.Enabled = CJBool(uxTextControl.CanInsertTable)
             umTableInsertRows.Enabled = CJBool(uxTextControl.CanInsertTableRow)
             umTableInsertColumns.Enabled = CJBool(uxTextControl.CanInsertTableColumn)
             umTableSelectMenu.Enabled = CJBool(uxTextControl.IsTableActive)

@@ -141,8 +141,8 @@ Partial Friend Class DocumentForm
                 Case "InsertImage"
                     uxTextControl.InsertImage()
 
-                Case "InsertTextField"
-
+                Case "InsertField"
+                    uxTextControl.TextFields.Add(New TXTextControl.TextField)
 
                 Case "InsertTextFrame"
                     uxTextControl.InsertTextFrame()

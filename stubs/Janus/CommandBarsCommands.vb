@@ -275,6 +275,7 @@ Namespace Janus.Windows.UI.CommandBars
                     End If
             End Select
 
+            Item.Name = Command.Key
             Instance.Items.Add(Me)
             If Command IsNot Instance Then Command.Items.Add(Me)
             Refresh()

@@ -31,6 +31,7 @@ Namespace TXTextControl
                 Dim ws As New XmlWriterSettings
                 ws.Encoding = New System.Text.UTF8Encoding(False)
                 ws.Indent = True
+                ws.CheckCharacters = False ' a page break (form feed) is written as &#xC;
                 Using w As XmlWriter = XmlWriter.Create(ms, ws)
                     w.WriteStartElement(RootName)
                     w.WriteAttributeString("version", "1")
@@ -61,6 +62,7 @@ Namespace TXTextControl
             End If
             w.WriteElementString("Rtf", part.Box.Rtf)
             w.WriteElementString("Text", part.Text)
+            w.WriteElementString("Alignments", part.Alignments)
             For Each r As TrackedRange In part.Ranges
                 If TypeOf r.Item Is TextField Then
                     Dim f As TextField = DirectCast(r.Item, TextField)
@@ -120,7 +122,7 @@ Namespace TXTextControl
             If data Is Nothing OrElse data.Length = 0 Then Throw New IO.InvalidDataException("The document is empty.")
             Dim doc As New XmlDocument
             Using ms As New IO.MemoryStream(data)
-                doc.Load(ms)
+                doc.Load(XmlReader.Create(ms, New XmlReaderSettings With {.CheckCharacters = False}))
             End Using
             If doc.DocumentElement Is Nothing OrElse doc.DocumentElement.Name <> RootName Then
                 Throw New IO.InvalidDataException("The data is not a document of this format.")
@@ -211,6 +213,8 @@ Namespace TXTextControl
                     ' the RTF gave no text back: keep the text, lose the formatting
                     part.SetContent(Nothing, plain)
                 End If
+                Dim alignments As XmlNode = el.SelectSingleNode("Alignments")
+                If alignments IsNot Nothing Then part.Alignments = alignments.InnerText
             Else
                 If rtf.Length > 0 Then
                     part.InsertRtf(offset, part.Box.SelectionLength, rtf)
@@ -221,7 +225,7 @@ Namespace TXTextControl
             Dim text As String = part.Text
             For Each child As XmlNode In el.ChildNodes
                 Dim r As XmlElement = TryCast(child, XmlElement)
-                If r Is Nothing OrElse r.Name = "Rtf" OrElse r.Name = "Text" Then Continue For
+                If r Is Nothing OrElse r.Name = "Rtf" OrElse r.Name = "Text" OrElse r.Name = "Alignments" Then Continue For
                 Dim start As Integer = offset + CInt(r.GetAttribute("start"))
                 Dim length As Integer = CInt(r.GetAttribute("length"))
                 start = Fit(text, start, length, r.GetAttribute("text"))

@@ -56,6 +56,12 @@ Namespace TXTextControl
         Private _ChangeDepth As Integer
         Private _ChangePending As Boolean
         Private _SelectionPending As Boolean
+        ' Undo and redo keep the whole document as saved before each change (RichTextBox's own undo
+        ' does nothing under Mono); _Snapshot is the document as it is now.
+        Private ReadOnly _Undo As New Stack(Of Byte())
+        Private ReadOnly _Redo As New Stack(Of Byte())
+        Private _Snapshot As Byte()
+        Private _Restoring As Boolean
 
         ' Raised after each change of the text (the spelling checker listens to it).
         Public Event Changed As EventHandler
@@ -77,6 +83,7 @@ Namespace TXTextControl
             HookBox(Body.Box)
             AddHandler _Page.Resize, Sub(s, e) Relayout()
             Relayout()
+            _Snapshot = Snapshot()
         End Sub
 
 #Region " Parts, layout and change notification "
@@ -113,7 +120,10 @@ Namespace TXTextControl
             Dim changed As Boolean = _ChangePending, moved As Boolean = _SelectionPending
             _ChangePending = False
             _SelectionPending = False
-            If changed Then OnChanged(EventArgs.Empty)
+            If changed Then
+                RecordUndo()
+                OnChanged(EventArgs.Empty)
+            End If
             If changed OrElse moved Then UpdateBars()
             If moved Then OnInputPositionChanged(EventArgs.Empty)
         End Sub
@@ -124,6 +134,7 @@ Namespace TXTextControl
                 _ChangePending = True
                 Exit Sub
             End If
+            RecordUndo()
             OnChanged(EventArgs.Empty)
             UpdateBars()
         End Sub
@@ -540,50 +551,63 @@ Namespace TXTextControl
 
         Public ReadOnly Property CanUndo() As Boolean
             Get
-                Return _Active.Box.CanUndo
+                Return _Undo.Count > 0
             End Get
         End Property
 
         Public ReadOnly Property CanRedo() As Boolean
             Get
-                Try
-                    Return _Active.Box.CanRedo
-                Catch
-                    Return False
-                End Try
+                Return _Redo.Count > 0
             End Get
         End Property
 
         Public ReadOnly Property UndoActionName() As String
             Get
-                If Not CanUndo Then Return Nothing
-                Try
-                    Dim name As String = _Active.Box.UndoActionName
-                    Return If(String.IsNullOrEmpty(name), "Typing", name)
-                Catch
-                    Return "Typing"
-                End Try
+                Return If(CanUndo, "Typing", Nothing)
             End Get
         End Property
 
         Public ReadOnly Property RedoActionName() As String
             Get
-                If Not CanRedo Then Return Nothing
-                Try
-                    Dim name As String = _Active.Box.RedoActionName
-                    Return If(String.IsNullOrEmpty(name), "Typing", name)
-                Catch
-                    Return "Typing"
-                End Try
+                Return If(CanRedo, "Typing", Nothing)
             End Get
         End Property
 
         Public Sub Undo()
-            _Active.Box.Undo()
+            If CanUndo Then Restore(_Undo.Pop, _Redo)
         End Sub
 
         Public Sub Redo()
-            _Active.Box.Redo()
+            If CanRedo Then Restore(_Redo.Pop, _Undo)
+        End Sub
+
+        Private Function Snapshot() As Byte()
+            Return DocumentFile.SaveDocument(Me, StreamType.InternalFormat, New SaveSettings)
+        End Function
+
+        Private Sub RecordUndo()
+            If _Restoring Then Exit Sub
+            Dim now As Byte() = Snapshot()
+            If _Snapshot IsNot Nothing AndAlso Not now.SequenceEqual(_Snapshot) Then
+                _Undo.Push(_Snapshot)
+                _Redo.Clear()
+            End If
+            _Snapshot = now
+        End Sub
+
+        ' Puts the document back as it was; the state left goes on the other stack.
+        Private Sub Restore(ByVal data As Byte(), ByVal other As Stack(Of Byte()))
+            other.Push(If(_Snapshot, Snapshot()))
+            Dim caret As Integer = Body.Box.SelectionStart
+            If _ActiveHeaderFooter IsNot Nothing Then DeactivateHeaderFooter(_ActiveHeaderFooter)
+            _Restoring = True
+            Try
+                DocumentFile.LoadDocument(Me, data, StreamType.InternalFormat, New LoadSettings)
+            Finally
+                _Restoring = False
+            End Try
+            _Snapshot = data
+            Body.SelectRange(caret, 0)
         End Sub
 
         Public Sub Cut()
@@ -599,7 +623,9 @@ Namespace TXTextControl
         End Sub
 
         Public Sub ClearUndo()
-            _Active.Box.ClearUndo()
+            _Undo.Clear()
+            _Redo.Clear()
+            _Snapshot = Snapshot()
         End Sub
 
         Public Sub SelectAll()
@@ -702,12 +728,14 @@ Namespace TXTextControl
         ' Loads a file; foreign content throws.
         Public Sub Load(ByVal path As String, ByVal streamType As StreamType, ByVal loadSettings As LoadSettings)
             DocumentFile.LoadDocument(Me, IO.File.ReadAllBytes(path), streamType, loadSettings)
+            ClearUndo()
             loadSettings.LoadedFile = path
             loadSettings.LoadedStreamType = streamType
         End Sub
 
         Public Sub Load(ByVal data As Byte(), ByVal binaryStreamType As BinaryStreamType)
             DocumentFile.LoadDocument(Me, data, CType(binaryStreamType, StreamType), New LoadSettings)
+            ClearUndo()
         End Sub
 
         Public Sub Save(ByVal path As String, ByVal streamType As StreamType)

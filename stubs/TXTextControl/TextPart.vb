@@ -169,6 +169,41 @@ Namespace TXTextControl
             Return inserted
         End Function
 
+        ' The paragraph alignments, which the RTF of Mono's RichTextBox leaves out: "start:alignment"
+        ' for each paragraph not aligned left, separated by spaces.
+        Public Property Alignments() As String
+            Get
+                Dim result As New List(Of String)
+                Dim selStart As Integer = Box.SelectionStart, selLength As Integer = Box.SelectionLength
+                _Suppress += 1
+                Try
+                    Dim p As Integer = 0
+                    Do
+                        Box.Select(p, 0)
+                        If Box.SelectionAlignment <> HorizontalAlignment.Left Then result.Add(p & ":" & CInt(Box.SelectionAlignment))
+                        p = _LastText.IndexOf(ControlChars.Lf, p) + 1
+                    Loop While p > 0
+                    Box.Select(selStart, selLength)
+                Finally
+                    _Suppress -= 1
+                End Try
+                Return String.Join(" ", result)
+            End Get
+            Set(ByVal value As String)
+                _Suppress += 1
+                Try
+                    For Each item As String In value.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+                        Dim pair() As String = item.Split(":"c)
+                        Box.Select(Math.Min(CInt(pair(0)), Box.TextLength), 0)
+                        Box.SelectionAlignment = CType(CInt(pair(1)), HorizontalAlignment)
+                    Next
+                    Box.Select(0, 0)
+                Finally
+                    _Suppress -= 1
+                End Try
+            End Set
+        End Property
+
         ' Replaces the whole content with RTF (or plain text) and drops all ranges.
         Public Sub SetContent(ByVal rtf As String, ByVal plain As String)
             _Suppress += 1
@@ -178,6 +213,11 @@ Namespace TXTextControl
                 Next
                 If rtf IsNot Nothing AndAlso rtf.Length > 0 Then
                     Box.Rtf = rtf
+                    ' the RTF reader ends the text with a paragraph mark the saved text did not have
+                    If plain IsNot Nothing AndAlso Box.TextLength = plain.Length + 1 AndAlso Box.Text.EndsWith(ControlChars.Lf) Then
+                        Box.Select(plain.Length, 1)
+                        Box.SelectedText = String.Empty
+                    End If
                 Else
                     Box.Clear()
                     If plain IsNot Nothing Then Box.Text = plain
