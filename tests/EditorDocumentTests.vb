@@ -659,11 +659,10 @@ Public Class EditorDocumentTests
         Click("TableDeleteColumns")
         Assert.Equal(3, table.Columns.Count)
 
-        Dim saved As TextControl = SaveAs("table.doc")
-        saved.Selection = New Selection(BodyText(saved).Replace(vbCrLf, vbLf).IndexOf("Item"), 0)
-        Assert.Equal(3, saved.Tables.GetItem.Rows.Count)
-        Assert.Equal(3, saved.Tables.GetItem.Columns.Count)
-        SelectText("Item")
+        ' the first row went with Delete Rows: three empty rows of three cells are left
+        Assert.Equal("Prices" & vbLf & String.Concat(Enumerable.Repeat(vbTab & vbTab & vbLf, 3)), BodyText(SaveAs("table.doc")).Replace(vbCrLf, vbLf))
+        Assert.Contains("<Table ", IO.File.ReadAllText(IO.Path.Combine(_Data, "table.doc")))
+        Editor.Selection = New Selection(7, 0)
         Click("TableDeleteTable")
         Assert.Null(Editor.Tables.GetItem)
     End Sub
