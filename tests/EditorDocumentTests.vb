@@ -71,6 +71,7 @@ Public Class EditorDocumentTests
     End Function
 
     Private Function Open(form As DocumentForm) As DocumentForm
+        If _Form IsNot Nothing AndAlso _Form IsNot form Then _Form.Dispose()
         _Form = form
         Pump()
         Assert.True(form.Visible)
