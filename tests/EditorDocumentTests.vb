@@ -511,6 +511,7 @@ Public Class EditorDocumentTests
         Assert.Contains("<Image ", xml)
         Assert.Contains("<Frame ", xml)
         Assert.Equal(2, saved.Pages)
+        Assert.Equal(1, saved.TextFields.Count)
     End Sub
 
     ' ---- Format -------------------------------------------------------------------------------------
@@ -536,6 +537,9 @@ Public Class EditorDocumentTests
                                             End Sub)
         Assert.Equal(5, Editor.FormatListStyle)
         Assert.StartsWith("i)" & vbTab & "First", BodyText(Editor))
+        Click("InsertImage", PickFile(MakePicture()))
+        Editor.Selection = New Selection(Editor.Selection.Start - 1, 1)
+        Click("FormatImage", Press("OK"))
 
         SelectText("First")
         Click("FormatCharacter", Sub(d)
@@ -555,6 +559,7 @@ Public Class EditorDocumentTests
         Assert.Equal(Color.Yellow.ToArgb, Editor.Selection.TextBackColor.ToArgb)
         Click("FormatParagraph", Sub(d)
                                      Field(Of ComboBox)(d).SelectedIndex = 2
+                                     Field(Of NumericUpDown)(d).Value = 0.5D
                                      Press("OK")(d)
                                  End Sub)
         Click("FormatTabs", Sub(d)
@@ -577,6 +582,11 @@ Public Class EditorDocumentTests
         Assert.Contains(":" & CInt(HorizontalAlignment.Center) & "</Alignments>", xml)
         Assert.Equal(1440, saved.HeadersAndFooters.GetItem(HeaderFooterType.Header).Distance)
         Assert.Equal(ListType.Numbered, saved.Selection.ListFormat.Type)
+        Assert.StartsWith("i)" & vbTab & "First point", BodyText(saved))
+        Assert.Contains("<Paragraphs>0:48,0,0,144</Paragraphs>", xml)
+        Assert.Equal(720, saved.Selection.ListFormat.LeftIndent)
+        saved.Selection = New Selection(3, 5)
+        Assert.Equal(Color.Yellow.ToArgb, saved.Selection.TextBackColor.ToArgb)
     End Sub
 
     ' Keys and mouse in the text.

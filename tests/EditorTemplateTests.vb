@@ -55,15 +55,16 @@ Public Class EditorTemplateTests
         End Using
     End Function
 
-    ' The form as the user sees it, with every group of the template panel opened.
-    Private Function Shown(form As DocumentForm) As DocumentForm
-        _Form = form
-        For Each group As Janus.Windows.ExplorerBar.ExplorerBarGroup In form.uxTemplateExplorerbar.Groups
+    ' The form as the user sees it, with every group of the template panel opened; it opens no dialog.
+    Private Function Shown(open As Func(Of DocumentForm)) As DocumentForm
+        If _Form IsNot Nothing Then _Form.Dispose()
+        Assert.Empty(Answer(Sub() _Form = open()))
+        For Each group As Janus.Windows.ExplorerBar.ExplorerBarGroup In _Form.uxTemplateExplorerbar.Groups
             group.Expanded = True
         Next
         Application.DoEvents()
-        Assert.True(form.Visible)
-        Return form
+        Assert.True(_Form.Visible)
+        Return _Form
     End Function
 
     Private Shared Function Text(tx As TXTextControl.TextControl) As String
@@ -83,8 +84,8 @@ Public Class EditorTemplateTests
         target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
     End Sub
 
-    ' A command of the form's menus and toolbars, as its CommandClick hands it over.
-    Private Shared Sub Command(form As DocumentForm, item As Janus.Windows.UI.CommandBars.UICommand)
+    ' A command of a form's (or the section editor's) menus and toolbars, as its CommandClick hands it over.
+    Private Shared Sub Command(form As Control, item As Janus.Windows.UI.CommandBars.UICommand)
         Raise(form, "MenuToolbar_CommandClick", form, New Janus.Windows.UI.CommandBars.CommandEventArgs(item))
     End Sub
 
@@ -153,6 +154,11 @@ Public Class EditorTemplateTests
             job()
             Application.DoEvents()
         End Using
+        ' The program leaves its closed dialogs to the finalizer, which under Mono would lay out
+        ' their owner again while the domain unloads.
+        For Each dlg As Form In handled
+            dlg.Dispose()
+        Next
         Return seen
     End Function
 
@@ -189,7 +195,7 @@ Public Class EditorTemplateTests
 
     <Fact>
     Public Sub TemplatePanelListsTheDatabaseAndPreviewsTheMergedTemplate()
-        Dim form As DocumentForm = Shown(New DocumentForm(True))
+        Dim form As DocumentForm = Shown(Function() New DocumentForm(True))
         Dim data As BRIROTEC.DatabaseDataset = form.ucDatabaseDataset
 
         Assert.Equal(BackendFile, form.uxTIDatabase.SelectedValue)
@@ -239,11 +245,21 @@ Public Class EditorTemplateTests
 
     <Fact>
     Public Sub NewFieldIsTestedAgainstTheDatabaseSavedEditedAndDeleted()
-        Dim form As DocumentForm = Shown(New DocumentForm(True))
+        Dim form As DocumentForm = Shown(Function() New DocumentForm(True))
         form.uxTIProject.Value = 2
 
-        Dim results As Integer = -1
-        Dim seen As List(Of String) = Answer(Sub() form.uxTINewField.PerformClick(),
+        ' A stock field opens locked: only custom fields may be changed, tested or deleted.
+        Assert.True(form.uxTIFields.Find(form.uxTIFields.RootTable.Columns("FieldKey"), Janus.Windows.GridEX.ConditionOperator.Equal, "CompanyName", 0, 1))
+        Dim seen As List(Of String) = Answer(Sub() Raise(form, "uxTIFields_ColumnButtonClick", form.uxTIFields, New Janus.Windows.GridEX.ColumnActionEventArgs(form.uxTIFields.RootTable.Columns("FieldKey"))),
+            Dialog(Of DatabaseFieldDialog)(Sub(field)
+                                               Assert.Equal("Company Information", field.FieldCategory)
+                                               Assert.True(field.uxSQLStatement.ReadOnly)
+                                               Assert.False(field.uxTestSQL.Enabled Or field.uxDelete.Enabled Or field.uxAcceptButton.Enabled)
+                                               Press("Cancel")(field)
+                                           End Sub))
+        Assert.Equal({"Database Field"}, seen)
+
+        seen = Answer(Sub() form.uxTINewField.PerformClick(),
             Sub(dlg)
                 Dim field As DatabaseFieldDialog = DirectCast(dlg, DatabaseFieldDialog)
                 Assert.Equal("Custom Fields", field.FieldCategory)
@@ -256,13 +272,11 @@ Public Class EditorTemplateTests
                 field.uxSQLStatement.AppendText(")")
                 Assert.False(field.uxAcceptButton.Enabled)
                 field.uxTestSQL.PerformClick()
-                results = DirectCast(field.uxResults.DataSource, DataTable).Rows.Count
-                Assert.Equal("Eugene", DirectCast(field.uxResults.DataSource, DataTable).Rows(0)(0))
-                field.uxAcceptButton.PerformClick()
+                Assert.Equal("Eugene", DirectCast(field.uxResults.DataSource, DataTable).Rows.Cast(Of DataRow).Single()(0))
+                Accept(field.uxAcceptButton)
             End Sub,
             Press("OK"))
         Assert.Equal({"Database Field", "SQL Statement Test Succeeded.: SQL Statement succesfully executed."}, seen)
-        Assert.Equal(1, results)
 
         Dim saved As New BRIROTEC.DatabaseDataset
         saved.ReadXml(Support("DatabaseFields.xml"))
@@ -279,7 +293,7 @@ Public Class EditorTemplateTests
                 field.uxDelete.PerformClick()
             End Sub,
             Press("Yes"))
-        Assert.Equal(2, seen.Count)
+        Assert.Equal({"Database Field", "Confirm Delete"}, seen.Select(Function(s) s.Split(":"c)(0)))
         saved = New BRIROTEC.DatabaseDataset
         saved.ReadXml(Support("DatabaseFields.xml"))
         Assert.Null(saved.DatabaseFields.FindByFieldKey("ClientCity"))
@@ -291,7 +305,7 @@ Public Class EditorTemplateTests
 
     <Fact>
     Public Sub NewSectionIsSavedWithItsFileMergedAndDeleted()
-        Dim form As DocumentForm = Shown(New DocumentForm(True))
+        Dim form As DocumentForm = Shown(Function() New DocumentForm(True))
 
         Dim seen As List(Of String) = Answer(Sub() form.uxTINewSection.PerformClick(),
             Sub(dlg)
@@ -302,9 +316,12 @@ Public Class EditorTemplateTests
                 section.SectionKey = "Terms"
                 section.SectionCaption = "Payment Terms"
                 editor.uxPageWidth.SelectedIndex = 1
+                Assert.Equal(New Size(1100, 850), editor.uxTextControl.PageSize)
                 editor.uxTextControl.Selection.Text = "Payable to "
                 editor.uxTextControl.InsertDatabaseField("CompanyName")
-                section.uxAcceptButton.PerformClick()
+                Command(editor, editor.umFormatListStyleFormat6)
+                Assert.Equal(6, editor.uxTextControl.FormatListStyle)
+                Accept(section.uxAcceptButton)
             End Sub)
         Assert.Equal({"Database Section"}, seen)
 
@@ -332,7 +349,7 @@ Public Class EditorTemplateTests
                 section.uxDelete.PerformClick()
             End Sub,
             Press("Yes"))
-        Assert.Equal(2, seen.Count)
+        Assert.Equal({"Database Section", "Confirm Delete"}, seen.Select(Function(s) s.Split(":"c)(0)))
         saved = New BRIROTEC.DatabaseDataset
         saved.ReadXml(Support("DatabaseSections.xml"))
         Assert.Null(saved.DatabaseSections.FindBySectionKey("Terms"))
@@ -344,7 +361,7 @@ Public Class EditorTemplateTests
     <Fact>
     Public Sub TemplatesAreSavedOpenedAndManaged()
         ' Save As Template: the new template goes to MidaRix Support\Templates with its tblTemplates row.
-        Dim form As DocumentForm = Shown(New DocumentForm(True))
+        Dim form As DocumentForm = Shown(Function() New DocumentForm(True))
         form.uxTextControl.Selection.Text = "Invoice for "
         Drop(form, form.ucDatabaseDataset.DatabaseFields, "ProjectClientName")
         Dim seen As List(Of String) = Answer(Sub() Command(form, form.umFileSave),
@@ -360,8 +377,7 @@ Public Class EditorTemplateTests
         Assert.Equal({"SurveyInvoice.ptt", "Survey invoice", "4"}, {row.Filename, row.Description, CStr(row.Type)})
 
         ' Open Template: category and template picked in the dialog, opened in a fresh window.
-        form.Dispose()
-        form = Shown(New DocumentForm())
+        form = Shown(Function() New DocumentForm())
         seen = Answer(Sub() Command(form, form.umFileOpenTemplate),
             Dialog(Of OpenTemplateDialog)(Sub(d)
                                               d.uxTemplateTypes.SelectedNode = d.uxTemplateTypes.Nodes(4)
@@ -416,7 +432,8 @@ Public Class EditorTemplateTests
         Finally
             Environment.CurrentDirectory = current
         End Try
-        Assert.True(seen.Count = 9, String.Join(" | ", seen))
+        Assert.Equal({"Template Manager", "Change Template Type", "Open", "Import Successfull", "Open", "Save As Template", "Import Successfull", "Cofirm Delete"},
+                     seen.Select(Function(s) s.Split(":"c)(0)))
         Dim rows = BRIROTEC.Database.GetTemplateList(BackendFile).Cast(Of BRIROTEC.DatabaseDataset.TemplateListRow).Select(Function(r) r.Filename & " " & r.Type)
         Assert.Equal({"Letter.ptt 3", "SurveyInvoice.ptt 3"}, rows.OrderBy(Function(r) r))
         Assert.True(IO.File.Exists(Support("Templates", "Letter.ptt")))
@@ -437,9 +454,7 @@ Public Class EditorTemplateTests
         Dim data As TemplateData = ReadStartupXml(New QUANEVEL.VBAMidaRix With {
             .CreateReport = True, .ReportName = template, .ProjectID = 1, .ContactID = 1, .InvoiceID = 1,
             .TemplateType = TemplateData.TemplateTypes.ProjectInvoice})
-        Dim form As DocumentForm = Nothing
-        Dim seen As List(Of String) = Answer(Sub() form = Shown(New DocumentForm(data)))
-        Assert.Empty(seen)
+        Dim form As DocumentForm = Shown(Function() New DocumentForm(data))
         Dim report As String = IO.Path.Combine(_Data, "Invoices", "1-1.doc")
         Assert.True(IO.File.Exists(report))
         Assert.Equal("1-1.doc", form.Text)
@@ -450,14 +465,11 @@ Public Class EditorTemplateTests
         Assert.Equal("2|1|1|1-1.doc", String.Join("|", {"DocTypeID", "ProjectID", "InvoiceID", "File"}.Select(Function(c) CStr(Scalar("SELECT [" & c & "] FROM tblDocuments")))))
 
         ' A letter (the envelope type) is merged and shown but never saved.
-        form.Dispose()
-        _Form = Nothing
         template = MakeTemplate("Envelope.ptt", "To: ", "EnvelopeMailingAddress", " from ", "CompanyName")
         data = ReadStartupXml(New QUANEVEL.VBAMidaRix With {
             .CreateReport = True, .ReportName = template, .ProjectID = 2, .ContactID = 2,
             .EnvelopeMailingAddress = "Dana Lee, 40 Mill Road", .TemplateType = TemplateData.TemplateTypes.Letter})
-        seen = Answer(Sub() form = Shown(New DocumentForm(data)))
-        Assert.Empty(seen)
+        form = Shown(Function() New DocumentForm(data))
         Assert.Contains("To: Dana Lee, 40 Mill Road from Demo Company Name", Text(form.uxTextControl))
         Assert.Empty(Directory.GetFiles(IO.Path.Combine(_Data, "Contracts")))
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM tblDocuments")))

@@ -76,6 +76,7 @@ Public Class EditorTests
         Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\VB and VBA Program Settings\Project Tracker Pro\Settings")
             key.SetValue("BackEndPath", _Data)
             key.SetValue("LastUser", employeeID)
+            key.Flush() ' on disk now, for the editor started as its own process
         End Using
     End Sub
 

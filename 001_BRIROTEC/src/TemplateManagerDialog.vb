@@ -235,7 +235,7 @@ Public Class TemplateManagerDialog
                     ' extension. FilterIndex is 1-based, and with two filters it is always 1 or 2.
                     Select Case _OpenDialog.FilterIndex
                         Case 1 'Word documents
-                            _StreamType = StreamType.MSWord
+                            _StreamType = StreamType.InternalUnicodeFormat
                         Case 2 'BRIROTEC Word Templates
                             _StreamType = StreamType.InternalFormat
                     End Select

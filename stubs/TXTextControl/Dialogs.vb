@@ -85,19 +85,26 @@ Namespace TXTextControl
             End Using
         End Function
 
+        ' Indents and tabs are kept by the part (Mono's RichTextBox ignores them) and set on the box too.
         Public Function Paragraph(ByVal tc As TextControl) As DialogResult
             Dim box As RichTextBox = tc.ActivePart.Box
+            Dim now As ParagraphFormat = tc.ActivePart.FormatAt(box.SelectionStart)
             Using f As New FieldForm("Paragraph")
                 Dim align As ComboBox = f.Choice("Alignment", New String() {"Left", "Right", "Center"}, CInt(box.SelectionAlignment))
-                Dim left As NumericUpDown = f.Number("Left indent (in)", CDec(box.SelectionIndent / 96), 0, 10, 2)
-                Dim right As NumericUpDown = f.Number("Right indent (in)", CDec(box.SelectionRightIndent / 96), 0, 10, 2)
-                Dim hanging As NumericUpDown = f.Number("Hanging indent (in)", CDec(box.SelectionHangingIndent / 96), -5, 5, 2)
+                Dim left As NumericUpDown = f.Number("Left indent (in)", CDec(now.LeftIndent / 96), 0, 10, 2)
+                Dim right As NumericUpDown = f.Number("Right indent (in)", CDec(now.RightIndent / 96), 0, 10, 2)
+                Dim hanging As NumericUpDown = f.Number("Hanging indent (in)", CDec(now.HangingIndent / 96), -5, 5, 2)
                 Dim result As DialogResult = f.Run(tc)
                 If result = DialogResult.OK Then
                     box.SelectionAlignment = CType(align.SelectedIndex, HorizontalAlignment)
                     box.SelectionIndent = CInt(left.Value * 96)
                     box.SelectionRightIndent = CInt(right.Value * 96)
                     box.SelectionHangingIndent = CInt(hanging.Value * 96)
+                    tc.ActivePart.SetFormat(box.SelectionStart, box.SelectionLength, Sub(pf)
+                                                                                          pf.LeftIndent = CInt(left.Value * 96)
+                                                                                          pf.RightIndent = CInt(right.Value * 96)
+                                                                                          pf.HangingIndent = CInt(hanging.Value * 96)
+                                                                                      End Sub)
                     tc.PartChanged(tc.ActivePart)
                 End If
                 Return result
@@ -108,12 +115,9 @@ Namespace TXTextControl
             Dim box As RichTextBox = tc.ActivePart.Box
             Using f As New FieldForm("Tabs")
                 Dim stops As New List(Of String)
-                Try
-                    For Each t As Integer In box.SelectionTabs
-                        stops.Add((t / 96).ToString("0.##", Globalization.CultureInfo.InvariantCulture))
-                    Next
-                Catch
-                End Try
+                For Each t As Integer In tc.ActivePart.FormatAt(box.SelectionStart).Tabs
+                    stops.Add((t / 96).ToString("0.##", Globalization.CultureInfo.InvariantCulture))
+                Next
                 Dim list As TextBox = f.Add("Tab stops (in, comma separated)", New TextBox With {.Text = String.Join(", ", stops)})
                 Dim result As DialogResult = f.Run(tc)
                 If result = DialogResult.OK Then
@@ -124,6 +128,7 @@ Namespace TXTextControl
                     Next
                     values.Sort()
                     box.SelectionTabs = values.ToArray
+                    tc.ActivePart.SetFormat(box.SelectionStart, box.SelectionLength, Sub(pf) pf.Tabs = values.ToArray)
                     tc.PartChanged(tc.ActivePart)
                 End If
                 Return result

@@ -1,7 +1,8 @@
 ' Stand-in for TX Text Control .NET: reading and writing documents. The stand-in's own formats
 ' (InternalFormat, InternalUnicodeFormat, binary InternalFormat) are an XML file holding the page
-' setup, the RTF of the main text and of each header and footer, and the places of text fields,
-' page number fields, tables, images and text frames. RTF and MSWord are written as RTF.
+' setup, the RTF of the main text and of each header and footer, the paragraph alignments, indents
+' and tab stops, and the places of text fields, page number fields, tables, images, text frames
+' and highlights. RTF and MSWord are written as RTF.
 Imports System.Xml
 
 Namespace TXTextControl
@@ -63,6 +64,7 @@ Namespace TXTextControl
             w.WriteElementString("Rtf", part.Box.Rtf)
             w.WriteElementString("Text", part.Text)
             w.WriteElementString("Alignments", part.Alignments)
+            w.WriteElementString("Paragraphs", part.ParagraphFormats)
             For Each r As TrackedRange In part.Ranges
                 If TypeOf r.Item Is TextField Then
                     Dim f As TextField = DirectCast(r.Item, TextField)
@@ -102,6 +104,11 @@ Namespace TXTextControl
                     w.WriteAttributeString("width", fr.Size.Width.ToString)
                     w.WriteAttributeString("height", fr.Size.Height.ToString)
                     w.WriteAttributeString("border", fr.BorderWidth.ToString)
+                    w.WriteEndElement()
+                ElseIf TypeOf r.Item Is Highlight Then
+                    w.WriteStartElement("Highlight")
+                    WriteRange(w, r)
+                    w.WriteAttributeString("color", DirectCast(r.Item, Highlight).Color.ToArgb.ToString)
                     w.WriteEndElement()
                 End If
             Next
@@ -213,8 +220,11 @@ Namespace TXTextControl
                     ' the RTF gave no text back: keep the text, lose the formatting
                     part.SetContent(Nothing, plain)
                 End If
+                MendLineBreaks(part, plain)
                 Dim alignments As XmlNode = el.SelectSingleNode("Alignments")
                 If alignments IsNot Nothing Then part.Alignments = alignments.InnerText
+                Dim paragraphs As XmlNode = el.SelectSingleNode("Paragraphs")
+                If paragraphs IsNot Nothing Then part.ParagraphFormats = paragraphs.InnerText
             Else
                 If rtf.Length > 0 Then
                     part.InsertRtf(offset, part.Box.SelectionLength, rtf)
@@ -223,9 +233,10 @@ Namespace TXTextControl
                 End If
             End If
             Dim text As String = part.Text
+            Dim selStart As Integer = part.Box.SelectionStart, selLength As Integer = part.Box.SelectionLength
             For Each child As XmlNode In el.ChildNodes
                 Dim r As XmlElement = TryCast(child, XmlElement)
-                If r Is Nothing OrElse r.Name = "Rtf" OrElse r.Name = "Text" OrElse r.Name = "Alignments" Then Continue For
+                If r Is Nothing OrElse Not r.HasAttribute("start") Then Continue For
                 Dim start As Integer = offset + CInt(r.GetAttribute("start"))
                 Dim length As Integer = CInt(r.GetAttribute("length"))
                 start = Fit(text, start, length, r.GetAttribute("text"))
@@ -255,6 +266,10 @@ Namespace TXTextControl
                         Dim fr As New TextFrame(New Size(CInt(r.GetAttribute("width")), CInt(r.GetAttribute("height"))))
                         fr.BorderWidth = CInt(r.GetAttribute("border"))
                         range = fr.Range
+                    Case "Highlight"
+                        range = New Highlight(Color.FromArgb(CInt(r.GetAttribute("color")))).Range
+                        part.Box.Select(start, length)
+                        part.Box.SelectionBackColor = DirectCast(range.Item, Highlight).Color
                 End Select
                 If range Is Nothing Then Continue For
                 range.Start = start
@@ -267,13 +282,34 @@ Namespace TXTextControl
                     End While
                 End If
             Next
+            part.Box.Select(selStart, selLength)
+        End Sub
+
+        ' Mono's RTF writer leaves out the paragraph marks of lines that came in as RTF (an inserted
+        ' file), so the loaded text can lack line breaks the saved text has: where it differs from
+        ' the saved text in line breaks only, they are put back (or taken out) one by one.
+        Private Sub MendLineBreaks(ByVal part As TextPart, ByVal plain As String)
+            Dim text As String = part.Text
+            If text = plain OrElse text.Replace(ControlChars.Lf, "") <> plain.Replace(ControlChars.Lf, "") Then Exit Sub
+            Dim i As Integer = 0
+            While i < Math.Max(text.Length, plain.Length)
+                If i < text.Length AndAlso i < plain.Length AndAlso text(i) = plain(i) Then
+                    i += 1
+                ElseIf i < plain.Length AndAlso plain(i) = ControlChars.Lf Then
+                    part.ReplaceRange(i, 0, ControlChars.Lf)
+                    text = part.Text
+                Else
+                    part.ReplaceRange(i, 1, String.Empty)
+                    text = part.Text
+                End If
+            End While
         End Sub
 
         ' Where a saved range really is in the loaded text: its place, or the nearest place holding
         ' its text; -1 when the text is gone.
         Private Function Fit(ByVal text As String, ByVal start As Integer, ByVal length As Integer, ByVal expected As String) As Integer
             If start >= 0 AndAlso start + length <= text.Length AndAlso text.Substring(start, length) = expected Then Return start
-            If expected.Length = 0 Then Return If(start <= text.Length, start, -1)
+            If expected.Length = 0 Then Return If(start >= 0, Math.Min(start, text.Length), -1)
             Dim best As Integer = -1
             Dim i As Integer = text.IndexOf(expected, StringComparison.Ordinal)
             While i >= 0

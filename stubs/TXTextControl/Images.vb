@@ -2,7 +2,11 @@
 Namespace TXTextControl
 
     ' A picture in the text, one character wide; it keeps its PNG bytes for saving and printing.
+    ' Mono's RichTextBox puts a picture from RTF at the start of the line (not where it is
+    ' inserted) and loses it on saving, so the text holds a space for it (as for a text frame).
     Public Class Image
+        Friend Const Placeholder As Char = " "c
+
         Friend ReadOnly Range As TrackedRange
         Friend Data As Byte()
         Private _Size As Size
@@ -21,7 +25,7 @@ Namespace TXTextControl
             End Get
             Set(ByVal value As Size)
                 _Size = value
-                If Range.Part IsNot Nothing Then ImageHelper.Reinsert(Me)
+                If Range.Part IsNot Nothing Then Range.Part.Owner.PartChanged(Range.Part)
             End Set
         End Property
 
@@ -31,16 +35,6 @@ Namespace TXTextControl
             End Using
         End Function
 
-        Friend Function Rtf() As String
-            Using bmp As Bitmap = ToBitmap()
-                Dim hex As New System.Text.StringBuilder(Data.Length * 2)
-                For Each b As Byte In Data
-                    hex.Append(b.ToString("x2"))
-                Next
-                Return "{\rtf1{\pict\pngblip\picw" & bmp.Width & "\pich" & bmp.Height & "\picwgoal" & _Size.Width & _
-                    "\pichgoal" & _Size.Height & " " & hex.ToString & "}}"
-            End Using
-        End Function
     End Class
 
     Public Class ImageCollection
@@ -84,22 +78,13 @@ Namespace TXTextControl
         End Function
 
         Friend Shared Sub Insert(ByVal part As TextPart, ByVal image As Image, ByVal position As Integer, ByVal replace As Integer)
-            Dim n As Integer = part.InsertRtf(position, replace, image.Rtf)
+            part.ReplaceRange(position, replace, Image.Placeholder)
             image.Range.Start = position
-            image.Range.Length = Math.Max(1, n)
+            image.Range.Length = 1
             part.Attach(image.Range)
             part.SelectRange(position + image.Range.Length, 0)
         End Sub
     End Class
-
-    Friend Module ImageHelper
-        Public Sub Reinsert(ByVal image As Image)
-            Dim part As TextPart = image.Range.Part
-            Dim start As Integer = image.Range.Start, length As Integer = image.Range.Length
-            part.Detach(image.Range)
-            ImageCollection.Insert(part, image, start, length)
-        End Sub
-    End Module
 
     ' A framed block of text. In this stand-in the frame's text stays in the flow of the main text,
     ' marked by a shaded background; its size (in twips) is kept for printing the frame around it.

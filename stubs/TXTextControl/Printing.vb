@@ -1,6 +1,7 @@
 ' Stand-in for TX Text Control .NET: lays the main text out in pages (page size, margins, page
 ' breaks, tables, images) and draws the pages with their headers and footers for printing, print
-' preview and PDF export. Text is drawn in the control's font, without character formatting.
+' preview and PDF export. Text is drawn in the control's font, without character formatting, with
+' the indents and tab stops of its paragraphs.
 Imports System.Drawing.Printing
 
 Namespace TXTextControl
@@ -13,6 +14,7 @@ Namespace TXTextControl
         Public Top As Single
         Public Height As Single
         Public TabStops As Single()
+        Public Indent As Single
         Public Image As Image
     End Class
 
@@ -46,9 +48,16 @@ Namespace TXTextControl
                     Do
                         Dim paraEnd As Integer = text.IndexOfAny(New Char() {ControlChars.Lf, ChrW(12)}, p)
                         If paraEnd < 0 Then paraEnd = text.Length
+                        ' indents and tab stops in 1/100 inch; tab stops count from the indent here
+                        Dim pf As ParagraphFormat = part.FormatAt(p)
+                        Dim indent As Single = pf.LeftIndent / 0.96F, hanging As Single = pf.HangingIndent / 0.96F
                         Dim stops As Single() = Nothing
+                        If pf.Tabs.Length > 0 Then stops = pf.Tabs.Select(Function(t) t / 0.96F - indent).Where(Function(t) t > 0).ToArray
+                        Dim room As Single = Math.Max(50, Width - Math.Max(indent, indent + hanging) - pf.RightIndent / 0.96F)
+                        Dim inTable As Boolean = False
                         For Each t As Table In tables
                             If p >= t.Range.Start AndAlso p <= t.Range.Start + t.Range.Length Then
+                                inTable = True
                                 Dim x As Single = 0
                                 Dim list As New List(Of Single)
                                 For Each w As Integer In t.ColumnWidths
@@ -58,8 +67,9 @@ Namespace TXTextControl
                                 stops = list.ToArray
                             End If
                         Next
-                        For Each seg As Integer() In Wrap(text, p, paraEnd, measure, stops)
+                        For Each seg As Integer() In Wrap(text, p, paraEnd, measure, stops, room, inTable)
                             Dim line As New LayoutLine
+                            line.Indent = If(seg(0) = p, indent, indent + hanging)
                             line.Start = seg(0)
                             line.Length = seg(1)
                             line.Text = text.Substring(seg(0), seg(1))
@@ -92,17 +102,17 @@ Namespace TXTextControl
             End Using
         End Sub
 
-        ' Breaks a paragraph into lines at spaces so each fits the text width (table rows stay whole).
-        Private Function Wrap(ByVal text As String, ByVal start As Integer, ByVal [end] As Integer, ByVal measure As TextMeasure, ByVal stops As Single()) As List(Of Integer())
+        ' Breaks a paragraph into lines at spaces so each fits the width (table rows stay whole).
+        Private Function Wrap(ByVal text As String, ByVal start As Integer, ByVal [end] As Integer, ByVal measure As TextMeasure, ByVal stops As Single(), ByVal width As Single, ByVal whole As Boolean) As List(Of Integer())
             Dim result As New List(Of Integer())
             Dim lineStart As Integer = start
             Dim x As Single = 0
             Dim tabIndex As Integer = 0
             Dim i As Integer = start
-            While i < [end] AndAlso stops Is Nothing
+            While i < [end] AndAlso Not whole
                 If text(i) = ControlChars.Tab Then
                     tabIndex += 1
-                    x = TextMeasure.NextStop(x, tabIndex, Nothing)
+                    x = TextMeasure.NextStop(x, tabIndex, stops)
                     i += 1
                     Continue While
                 End If
@@ -116,7 +126,7 @@ Namespace TXTextControl
                     j += 1
                 End While
                 Dim wordWidth As Single = measure.Plain(text.Substring(i, wordEnd - i))
-                If x + wordWidth > Width AndAlso i > lineStart Then
+                If x + wordWidth > width AndAlso i > lineStart Then
                     result.Add(New Integer() {lineStart, i - lineStart})
                     lineStart = i
                     x = 0
@@ -316,13 +326,13 @@ Namespace TXTextControl
                     Dim cut As Integer = Math.Max(0, Math.Min(line.Text.Length, im.Range.Start - line.Start))
                     Dim before As String = line.Text.Substring(0, cut)
                     Dim after As String = line.Text.Substring(Math.Min(line.Text.Length, cut + im.Range.Length))
-                    Dim x As Single = _Layout.Left + canvas.MeasureText(before)
+                    Dim x As Single = _Layout.Left + line.Indent + canvas.MeasureText(before)
                     Dim w As Single = im.Size.Width / 14.4F
                     canvas.DrawImage(im, x, y, w, im.Size.Height / 14.4F)
-                    DrawLine(canvas, before, _Layout.Left, y + line.Height - lh, Nothing)
+                    DrawLine(canvas, before, _Layout.Left + line.Indent, y + line.Height - lh, Nothing)
                     DrawLine(canvas, after, x + w, y + line.Height - lh, Nothing)
                 Else
-                    DrawLine(canvas, line.Text, _Layout.Left, y, line.TabStops)
+                    DrawLine(canvas, line.Text, _Layout.Left + line.Indent, y, line.TabStops)
                 End If
                 For Each frame As Object() In _Frames
                     If CInt(frame(0)) = line.Start Then

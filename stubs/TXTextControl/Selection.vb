@@ -120,11 +120,13 @@ Namespace TXTextControl
         Public Property TextBackColor() As Color
             Get
                 If Part Is Nothing Then Return Color.White
-                Return Part.Box.SelectionBackColor
+                Dim h As Highlight = Part.ItemAt(Of Highlight)(Part.Box.SelectionStart)
+                Return If(h Is Nothing, Part.Box.BackColor, h.Color)
             End Get
             Set(ByVal value As Color)
                 If Part Is Nothing Then Exit Property
                 Part.Box.SelectionBackColor = value
+                Part.SetHighlight(Part.Box.SelectionStart, Part.Box.SelectionLength, value)
                 Part.Owner.PartChanged(Part)
             End Set
         End Property
@@ -218,26 +220,28 @@ Namespace TXTextControl
             End Set
         End Property
 
-        ' Indents in twips (1/1440 inch); the RichTextBox keeps them in pixels.
+        ' Indents in twips (1/1440 inch); the part keeps them in pixels.
         Public Property LeftIndent() As Integer
             Get
                 If _Part Is Nothing Then Return 0
-                Return _Part.Box.SelectionIndent * 15
+                Return _Part.FormatAt(_Part.Box.SelectionStart).LeftIndent * 15
             End Get
             Set(ByVal value As Integer)
                 If _Part Is Nothing Then Exit Property
                 _Part.Box.SelectionIndent = Math.Max(0, value \ 15)
+                _Part.SetFormat(_Part.Box.SelectionStart, _Part.Box.SelectionLength, Sub(pf) pf.LeftIndent = Math.Max(0, value \ 15))
             End Set
         End Property
 
         Public Property HangingIndent() As Integer
             Get
                 If _Part Is Nothing Then Return 0
-                Return _Part.Box.SelectionHangingIndent * 15
+                Return _Part.FormatAt(_Part.Box.SelectionStart).HangingIndent * 15
             End Get
             Set(ByVal value As Integer)
                 If _Part Is Nothing Then Exit Property
                 _Part.Box.SelectionHangingIndent = value \ 15
+                _Part.SetFormat(_Part.Box.SelectionStart, _Part.Box.SelectionLength, Sub(pf) pf.HangingIndent = value \ 15)
             End Set
         End Property
     End Class

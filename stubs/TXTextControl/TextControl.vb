@@ -214,6 +214,7 @@ Namespace TXTextControl
             If e.Button = MouseButtons.Right Then
                 Dim p As Integer = box.GetCharIndexFromPosition(e.Location)
                 If p < box.SelectionStart OrElse p > box.SelectionStart + box.SelectionLength Then part.SelectRange(p, 0)
+                p = CharAt(box, e.Location)
                 Dim image As Image = part.ItemAt(Of Image)(p)
                 If image IsNot Nothing Then
                     part.SelectRange(image.Range.Start, image.Range.Length)
@@ -233,7 +234,7 @@ Namespace TXTextControl
         Private Sub Box_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs)
             Dim box As RichTextBox = DirectCast(sender, RichTextBox)
             Dim part As TextPart = PartOf(box)
-            Dim p As Integer = box.GetCharIndexFromPosition(e.Location)
+            Dim p As Integer = CharAt(box, e.Location)
             Dim image As Image = part.ItemAt(Of Image)(p)
             If image IsNot Nothing Then
                 part.SelectRange(image.Range.Start, image.Range.Length)
@@ -243,6 +244,14 @@ Namespace TXTextControl
             Dim frame As TextFrame = part.ItemAt(Of TextFrame)(p)
             If frame IsNot Nothing Then OnTextFrameDoubleClicked(New TextFrameEventArgs(frame))
         End Sub
+
+        ' The character under a point: Mono's RichTextBox gives the nearest caret position, which is
+        ' after the character when the point is on its right half.
+        Private Shared Function CharAt(ByVal box As RichTextBox, ByVal pt As Point) As Integer
+            Dim p As Integer = box.GetCharIndexFromPosition(pt)
+            If p > 0 AndAlso box.GetPositionFromCharIndex(p).X > pt.X Then p -= 1
+            Return p
+        End Function
 
         ' Tab and Shift+Tab move between table cells.
         Private Sub Box_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
@@ -678,11 +687,17 @@ Namespace TXTextControl
             box.SelectionIndent = 0
             box.SelectionRightIndent = 0
             box.SelectionHangingIndent = 0
+            _Active.SetFormat(box.SelectionStart, box.SelectionLength, Sub(pf)
+                                                                           pf.LeftIndent = 0
+                                                                           pf.RightIndent = 0
+                                                                           pf.HangingIndent = 0
+                                                                       End Sub)
         End Sub
 
         Public Sub ResetTextBackColor()
             Dim box As RichTextBox = _Active.Box
             box.SelectionBackColor = box.BackColor
+            _Active.SetHighlight(box.SelectionStart, box.SelectionLength, box.BackColor)
         End Sub
 
 #End Region

@@ -1,9 +1,9 @@
 ' Stand-in for TX Text Control .NET: one editable text part (the main text or a header/footer) on a
-' RichTextBox, with the ranges (text fields, page number fields, tables, images, text frames) that
-' follow the text as it is edited.
+' RichTextBox, with the ranges (text fields, page number fields, tables, images, text frames,
+' highlights) that follow the text as it is edited, and the paragraph indents and tab stops.
 Namespace TXTextControl
 
-    ' A range of characters in a part: Start is 0-based. Item is the field, table, image or frame.
+    ' A range of characters in a part: Start is 0-based. Item is the field, table, image, frame or highlight.
     Friend Class TrackedRange
         Public Start As Integer
         Public Length As Integer
@@ -15,10 +15,36 @@ Namespace TXTextControl
         End Sub
     End Class
 
+    ' The indents and tab stops of a paragraph in pixels (1/96 inch), which Mono's RichTextBox ignores.
+    Friend Class ParagraphFormat
+        Public LeftIndent As Integer
+        Public RightIndent As Integer
+        Public HangingIndent As Integer
+        Public Tabs As Integer() = New Integer() {}
+
+        Public Function Clone() As ParagraphFormat
+            Return DirectCast(MemberwiseClone(), ParagraphFormat)
+        End Function
+    End Class
+
+    ' A highlighted run of text. Mono's RichTextBox shows a back colour but neither reads it back
+    ' nor saves it, so the part keeps it.
+    Friend Class Highlight
+        Public ReadOnly Range As TrackedRange
+        Public ReadOnly Color As Color
+
+        Public Sub New(ByVal color As Color)
+            Range = New TrackedRange(Me)
+            Me.Color = color
+        End Sub
+    End Class
+
     Friend Class TextPart
         Public ReadOnly Owner As TextControl
         Public ReadOnly Box As RichTextBox
         Public ReadOnly Ranges As New List(Of TrackedRange)
+        ' The format of each paragraph by its number (Nothing: no indents or tabs).
+        Public ReadOnly Paragraphs As New List(Of ParagraphFormat)
         Public HeaderFooter As HeaderFooter
         Public UnderlineStyle As FontUnderlineStyle = FontUnderlineStyle.Single
         Private _LastText As String = String.Empty
@@ -66,15 +92,17 @@ Namespace TXTextControl
             While s < minLen - p AndAlso oldText(oldText.Length - 1 - s) = newText(newText.Length - 1 - s)
                 s += 1
             End While
+            Adjust(p, oldText.Length - p - s, newText.Length - p - s, Nothing)
             _LastText = newText
             _LastSelStart = Box.SelectionStart
-            Adjust(p, oldText.Length - p - s, newText.Length - p - s, Nothing)
             Owner.PartChanged(Me)
         End Sub
 
         ' Moves, grows, shrinks or drops ranges after an edit at editStart that removed and inserted
-        ' the given numbers of characters. A range that the edit cuts into from outside is dropped.
+        ' the given numbers of characters. A range that the edit cuts into from outside is dropped (a
+        ' highlight keeps what is left of it); paragraph formats follow the paragraph marks.
         Public Sub Adjust(ByVal editStart As Integer, ByVal removed As Integer, ByVal inserted As Integer, ByVal keep As TrackedRange)
+            AdjustParagraphs(editStart, removed, inserted)
             Dim delta As Integer = inserted - removed
             For Each r As TrackedRange In Ranges.ToArray
                 Dim rEnd As Integer = r.Start + r.Length
@@ -88,10 +116,115 @@ Namespace TXTextControl
                 ElseIf editStart >= r.Start AndAlso editStart + removed <= rEnd Then
                     r.Length += delta
                     If r.Length <= 0 Then Detach(r)
+                ElseIf TypeOf r.Item Is Highlight AndAlso editStart > r.Start Then
+                    ' a highlight keeps what the edit left of it
+                    r.Length = editStart - r.Start
+                ElseIf TypeOf r.Item Is Highlight AndAlso editStart + removed < rEnd Then
+                    r.Length = rEnd - editStart - removed
+                    r.Start = editStart + inserted
                 Else
                     Detach(r)
                 End If
             Next
+        End Sub
+
+        ' Paragraph marks the edit removed join their paragraphs to the one it starts in; those it
+        ' inserted start paragraphs with that paragraph's format.
+        Private Sub AdjustParagraphs(ByVal editStart As Integer, ByVal removed As Integer, ByVal inserted As Integer)
+            If Paragraphs.Count = 0 Then Exit Sub
+            Dim index As Integer = Breaks(_LastText, 0, editStart)
+            If index >= Paragraphs.Count Then Exit Sub
+            Dim format As ParagraphFormat = Paragraphs(index)
+            For i As Integer = 1 To Breaks(_LastText, editStart, removed)
+                If index + 1 < Paragraphs.Count Then Paragraphs.RemoveAt(index + 1)
+            Next
+            For i As Integer = 1 To Breaks(Box.Text, editStart, inserted)
+                Paragraphs.Insert(index + 1, If(format Is Nothing, Nothing, format.Clone))
+            Next
+        End Sub
+
+        Private Shared Function Breaks(ByVal text As String, ByVal start As Integer, ByVal length As Integer) As Integer
+            Dim n As Integer = 0
+            For i As Integer = Math.Max(0, start) To Math.Min(text.Length, start + length) - 1
+                If text(i) = ControlChars.Lf Then n += 1
+            Next
+            Return n
+        End Function
+
+        ' The format of the paragraph holding a position (a new one when it has none).
+        Public Function FormatAt(ByVal position As Integer) As ParagraphFormat
+            If Paragraphs.Count = 0 Then Return New ParagraphFormat
+            Dim index As Integer = Breaks(_LastText, 0, position)
+            If index < Paragraphs.Count AndAlso Paragraphs(index) IsNot Nothing Then Return Paragraphs(index)
+            Return New ParagraphFormat
+        End Function
+
+        ' Changes the format of every paragraph the range touches.
+        Public Sub SetFormat(ByVal start As Integer, ByVal length As Integer, ByVal change As Action(Of ParagraphFormat))
+            Dim first As Integer = Breaks(_LastText, 0, start)
+            Dim last As Integer = first + Breaks(_LastText, start, Math.Max(0, length - 1))
+            For index As Integer = first To last
+                While Paragraphs.Count <= index
+                    Paragraphs.Add(Nothing)
+                End While
+                Dim format As ParagraphFormat = If(Paragraphs(index), New ParagraphFormat)
+                change(format)
+                Paragraphs(index) = format
+            Next
+        End Sub
+
+        ' The paragraph formats for saving: "number:left,right,hanging,tab;tab" for each paragraph
+        ' that has indents or tabs, separated by spaces.
+        Public Property ParagraphFormats() As String
+            Get
+                Dim result As New List(Of String)
+                For index As Integer = 0 To Paragraphs.Count - 1
+                    Dim f As ParagraphFormat = Paragraphs(index)
+                    If f Is Nothing OrElse (f.LeftIndent = 0 AndAlso f.RightIndent = 0 AndAlso f.HangingIndent = 0 AndAlso f.Tabs.Length = 0) Then Continue For
+                    result.Add(index & ":" & f.LeftIndent & "," & f.RightIndent & "," & f.HangingIndent & "," & String.Join(";", f.Tabs))
+                Next
+                Return String.Join(" ", result)
+            End Get
+            Set(ByVal value As String)
+                Paragraphs.Clear()
+                For Each item As String In value.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+                    Dim pair() As String = item.Split(":"c)
+                    Dim v() As String = pair(1).Split(","c)
+                    Dim f As New ParagraphFormat With {.LeftIndent = CInt(v(0)), .RightIndent = CInt(v(1)), .HangingIndent = CInt(v(2))}
+                    f.Tabs = v(3).Split(New Char() {";"c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(t) CInt(t)).ToArray
+                    While Paragraphs.Count <= CInt(pair(0))
+                        Paragraphs.Add(Nothing)
+                    End While
+                    Paragraphs(CInt(pair(0))) = f
+                Next
+            End Set
+        End Property
+
+        ' Highlights a range in a colour: the highlights it overlaps keep only their parts outside it,
+        ' and the box's own back colour highlights nothing.
+        Public Sub SetHighlight(ByVal start As Integer, ByVal length As Integer, ByVal color As Color)
+            Dim [end] As Integer = start + length
+            For Each r As TrackedRange In Ranges.ToArray
+                Dim rEnd As Integer = r.Start + r.Length
+                If Not TypeOf r.Item Is Highlight OrElse r.Start >= [end] OrElse rEnd <= start Then Continue For
+                If r.Start < start AndAlso rEnd > [end] Then AddHighlight([end], rEnd - [end], DirectCast(r.Item, Highlight).Color)
+                If r.Start < start Then
+                    r.Length = start - r.Start
+                ElseIf rEnd > [end] Then
+                    r.Start = [end]
+                    r.Length = rEnd - [end]
+                Else
+                    Detach(r)
+                End If
+            Next
+            If length > 0 AndAlso color.ToArgb <> Box.BackColor.ToArgb Then AddHighlight(start, length, color)
+        End Sub
+
+        Public Sub AddHighlight(ByVal start As Integer, ByVal length As Integer, ByVal color As Color)
+            Dim h As New Highlight(color)
+            h.Range.Start = start
+            h.Range.Length = length
+            Attach(h.Range)
         End Sub
 
         Public Sub Attach(ByVal r As TrackedRange)
@@ -212,6 +345,7 @@ Namespace TXTextControl
                 For Each r As TrackedRange In Ranges.ToArray
                     Detach(r)
                 Next
+                Paragraphs.Clear()
                 If rtf IsNot Nothing AndAlso rtf.Length > 0 Then
                     Box.Rtf = rtf
                     ' the RTF reader ends the text with a paragraph mark the saved text did not have
