@@ -6,7 +6,7 @@ Imports TXTextControl
 
 ' The editor's document jobs (DocumentForm.MenuToolbar_CommandClick and BRIROTECTextControl): each
 ' test clicks the commands of one menu in the rendered menu bar or toolbar of a DocumentForm, on a
-' database made from 005's schema and demo SQL, and answers the dialogs they open from a timer.
+' demo database laid by the library, and answers the dialogs they open from a timer.
 ' Saved documents are loaded back into a fresh text control to see what was done to them.
 Public Class EditorDocumentTests
     Implements IDisposable
@@ -20,23 +20,7 @@ Public Class EditorDocumentTests
 
     Public Sub New()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
-        _Data = IO.Path.Combine(NewTempFolder(), "Data")
-        For Each folder As String In {"MidaRix Support\Templates", "MidaRix Support\Sections", "Contracts", "Invoices"}
-            Directory.CreateDirectory(IO.Path.Combine(_Data, folder))
-        Next
-        Dim source As String = IO.Path.GetFullPath(IO.Path.Combine(BinPath, "..", "..", "005_part", "data"))
-        For Each file As String In Directory.GetFiles(IO.Path.Combine(source, "MidaRix Support"))
-            IO.File.Copy(file, IO.Path.Combine(_Data, "MidaRix Support", IO.Path.GetFileName(file)))
-        Next
-        Sqlite(IO.File.ReadAllText(IO.Path.Combine(source, "schema.sql")) & IO.File.ReadAllText(IO.Path.Combine(source, "demo.sql")) &
-               "UPDATE [tblEmployees] SET [EditTemplates] = -1 WHERE [EmployeeID] = 1;")
-        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\VB and VBA Program Settings\Project Tracker Pro\Settings")
-            key.SetValue("BackEndPath", _Data)
-            key.SetValue("LastUser", 1)
-        End Using
-        IO.File.WriteAllText(IO.Path.Combine(BinPath, "Databases.xml"),
-            "<Databases><Databases><Index>0</Index><Caption>Demo</Caption><Path>" & BackendFile &
-            "</Path><Selected>true</Selected></Databases></Databases>")
+        _Data = NewEditorDatabase()
         AddHandler _Timer.Tick, AddressOf AnswerDialog
         _Timer.Start()
         _Form = Open(New DocumentForm())
@@ -55,20 +39,6 @@ Public Class EditorDocumentTests
             Return IO.Path.Combine(_Data, "Backend.mdb")
         End Get
     End Property
-
-    Private Function Sqlite(sql As String) As String
-        Dim info As New ProcessStartInfo("sqlite3", """" & BackendFile & """")
-        info.UseShellExecute = False
-        info.RedirectStandardInput = True
-        info.RedirectStandardOutput = True
-        Using proc As Process = Process.Start(info)
-            proc.StandardInput.Write(sql)
-            proc.StandardInput.Close()
-            Dim output As String = proc.StandardOutput.ReadToEnd()
-            proc.WaitForExit()
-            Return output.Trim()
-        End Using
-    End Function
 
     Private Function Open(form As DocumentForm) As DocumentForm
         If _Form IsNot Nothing AndAlso _Form IsNot form Then _Form.Dispose()
@@ -260,12 +230,6 @@ Public Class EditorDocumentTests
         End Try
     End Sub
 
-    Private Shared Function Describe(dlg As Form) As String
-        Dim text As FieldInfo = dlg.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-        If text Is Nothing Then Return dlg.Text.Trim
-        Return dlg.Text.Trim & ": " & CStr(text.GetValue(dlg))
-    End Function
-
     Private Shared Function Press(caption As String) As Action(Of Form)
         Return Sub(dlg As Form) Button(dlg, caption).PerformClick()
     End Function
@@ -348,7 +312,7 @@ Public Class EditorDocumentTests
         Dim filed As String = IO.Path.Combine(_Data, "Associated Documents\2", "notes.doc")
         Assert.Contains("Site visit notes", BodyText(Reload(filed)))
         Assert.Equal("-1|2|0|" & filed & "|Attached by BRIROTEC Word",
-                     Sqlite("SELECT IsBRIROTECDoc, ProjectID, InvoiceID, File, Description FROM tblDocuments;"))
+                     Sqlite(BackendFile, "SELECT IsBRIROTECDoc, ProjectID, InvoiceID, File, Description FROM tblDocuments;"))
         Assert.Equal("notes.doc", _Form.Text)
     End Sub
 
@@ -367,7 +331,7 @@ Public Class EditorDocumentTests
                                                                                           d.uxAcceptButton.PerformClick()
                                                                                       End Sub)))
         Dim file As String = IO.Path.Combine(_Data, "MidaRix Support", "Templates", "quote.ptt")
-        Assert.Equal("Price quote|quote.ptt|3", Sqlite("SELECT Description, FileName, Type FROM tblTemplates WHERE FileName = 'quote.ptt';"))
+        Assert.Equal("Price quote|quote.ptt|3", Sqlite(BackendFile, "SELECT Description, FileName, Type FROM tblTemplates WHERE FileName = 'quote.ptt';"))
         Type(" on request")
         Assert.Empty(Click("FileSave"))
         Dim saved As TextControl = Reload(file, StreamType.InternalFormat)

@@ -9,19 +9,8 @@ Imports BRIROTEC
 Public Class EditorTemplateTests
     Implements IDisposable
 
-    Private ReadOnly _Data As String = NewTempFolder()
+    Private ReadOnly _Data As String = NewEditorDatabase()
     Private _Form As DocumentForm
-
-    Public Sub New()
-        Assert.True(New Database().ExtractDemoDatabase(Nothing, _Data))
-        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(BRIROTEC.Database.REGISTRYPATH_VBA)
-            key.SetValue("BackEndPath", _Data)
-            key.SetValue("LastUser", 1)
-        End Using
-        IO.File.WriteAllText(IO.Path.Combine(BinPath, "Databases.xml"),
-            "<Databases><Databases><Index>0</Index><Caption>Demo</Caption><Path>" & BackendFile &
-            "</Path><Selected>true</Selected></Databases></Databases>")
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If _Form IsNot Nothing Then _Form.Dispose()

@@ -4,7 +4,7 @@ Imports Microsoft.Win32
 Imports BRIROTEC
 
 ' The editor's start modes (Common.Main): each test builds the DocumentForm the way Main does for its
-' switch, on a database made from 005's schema and demo SQL, with the registry and Databases.xml a
+' switch, on a demo database laid by the library, with the registry and Databases.xml a
 ' launcher install leaves. Message boxes are closed by a timer and counted: a clean start shows none.
 Public Class EditorTests
     Implements IDisposable
@@ -15,20 +15,7 @@ Public Class EditorTests
     Private _Form As DocumentForm
 
     Public Sub New()
-        _Data = IO.Path.Combine(NewTempFolder(), "Data")
-        For Each folder As String() In {({"MidaRix Support", "Templates"}), ({"MidaRix Support", "Sections"}), ({"Contracts"}), ({"Invoices"})}
-            Directory.CreateDirectory(IO.Path.Combine(_Data, IO.Path.Combine(folder)))
-        Next
-        Dim source As String = IO.Path.GetFullPath(IO.Path.Combine(BinPath, "..", "..", "005_part", "data"))
-        For Each file As String In Directory.GetFiles(IO.Path.Combine(source, "MidaRix Support"))
-            IO.File.Copy(file, IO.Path.Combine(_Data, "MidaRix Support", IO.Path.GetFileName(file)))
-        Next
-        Sqlite(IO.File.ReadAllText(IO.Path.Combine(source, "schema.sql")) & IO.File.ReadAllText(IO.Path.Combine(source, "demo.sql")) &
-               "UPDATE [tblEmployees] SET [EditTemplates] = -1 WHERE [EmployeeID] = 1;")
-        SetUser(1)
-        IO.File.WriteAllText(IO.Path.Combine(BinPath, "Databases.xml"),
-            "<Databases><Databases><Index>0</Index><Caption>Demo</Caption><Path>" & BackendFile &
-            "</Path><Selected>true</Selected></Databases></Databases>")
+        _Data = NewEditorDatabase()
 
         AddHandler _Closer.Tick, AddressOf CloseMessageBoxes
         _Closer.Start()
@@ -56,28 +43,6 @@ Public Class EditorTests
                 Exit For
             End If
         Next
-    End Sub
-
-    Private Function Sqlite(sql As String) As String
-        Dim info As New ProcessStartInfo("sqlite3", """" & BackendFile & """")
-        info.UseShellExecute = False
-        info.RedirectStandardInput = True
-        info.RedirectStandardOutput = True
-        Using proc As Process = Process.Start(info)
-            proc.StandardInput.Write(sql)
-            proc.StandardInput.Close()
-            Dim output As String = proc.StandardOutput.ReadToEnd()
-            proc.WaitForExit()
-            Return output.Trim()
-        End Using
-    End Function
-
-    Private Sub SetUser(employeeID As Integer)
-        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\VB and VBA Program Settings\Project Tracker Pro\Settings")
-            key.SetValue("BackEndPath", _Data)
-            key.SetValue("LastUser", employeeID)
-            key.Flush() ' on disk now, for the editor started as its own process
-        End Using
     End Sub
 
     ' A document and a template (with two database fields) as the editor saves them.
@@ -142,7 +107,7 @@ Public Class EditorTests
 
     <Fact>
     Public Sub TemplateCommandsAreHiddenFromUsersWhoMayNotEditTemplates()
-        SetUser(2)
+        SetEditorUser(_Data, 2)
         Dim form As DocumentForm = Shown(New DocumentForm())
 
         Assert.Equal(Janus.Windows.UI.InheritableBoolean.False, form.umFileNewTemplate.Visible)
@@ -212,12 +177,12 @@ Public Class EditorTests
             Dim waited As New Stopwatch
             waited.Start()
             Do While waited.Elapsed.TotalSeconds < 60 AndAlso
-                    Sqlite("SELECT COUNT(*) FROM tblDocuments;") = "0"
+                    Sqlite(BackendFile, "SELECT COUNT(*) FROM tblDocuments;") = "0"
                 If editor Is Nothing Then editor = ChildEditor()
                 Threading.Thread.Sleep(250)
             Loop
             Assert.NotNull(editor)
-            Assert.Equal("-1|1|1|1A.doc", Sqlite("SELECT IsBRIROTECDoc, DocTypeID, ProjectID, File FROM tblDocuments;"))
+            Assert.Equal("-1|1|1|1A.doc", Sqlite(BackendFile, "SELECT IsBRIROTECDoc, DocTypeID, ProjectID, File FROM tblDocuments;"))
             Assert.Contains("Contract for 12 Oak Lane by Demo Company Name", IO.File.ReadAllText(report))
         Finally
             If editor Is Nothing Then editor = ChildEditor()

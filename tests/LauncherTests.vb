@@ -454,12 +454,6 @@ Public Class LauncherTests
         Return seen
     End Function
 
-    Private Shared Function Describe(dlg As Form) As String
-        Dim text As FieldInfo = dlg.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-        If text Is Nothing Then Return dlg.Text.Trim
-        Return dlg.Text.Trim & ": " & CStr(text.GetValue(dlg))
-    End Function
-
     Private Shared Function Press(caption As String) As Action(Of Form)
         Return Sub(dlg As Form)
                    Dim button As Button = AllControls(dlg).OfType(Of Button).First(Function(b) String.Equals(b.Text.Replace("&", ""), caption, StringComparison.OrdinalIgnoreCase))
