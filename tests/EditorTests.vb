@@ -179,7 +179,9 @@ Public Class EditorTests
             Do While waited.Elapsed.TotalSeconds < 60 AndAlso
                     Sqlite(BackendFile, "SELECT COUNT(*) FROM tblDocuments;") = "0"
                 If editor Is Nothing Then editor = ChildEditor()
-                Threading.Thread.Sleep(250)
+                ' X11 asks the clipboard's owner, maybe this process, for what it holds: keep answering.
+                Application.DoEvents()
+                Threading.Thread.Sleep(100)
             Loop
             Assert.NotNull(editor)
             Assert.Equal("-1|1|1|1A.doc", Sqlite(BackendFile, "SELECT IsBRIROTECDoc, DocTypeID, ProjectID, File FROM tblDocuments;"))
