@@ -170,6 +170,7 @@ Namespace Janus.Windows.UI.CommandBars
             End Get
             Set(ByVal value As System.Windows.Forms.Control)
                 _control = value
+                Changed()
             End Set
         End Property
 
@@ -222,11 +223,13 @@ Namespace Janus.Windows.UI.CommandBars
 
     ' One shown ToolStripItem for one command instance: builds the item (with its drop-down for a
     ' command that has sub-commands), keeps it in step with the instance and the registered command
-    ' and reports clicks to the manager.
+    ' and reports clicks to the manager. A control command hosts its Control; until it has one it
+    ' holds a hidden empty place, and a Control set later takes that place in the strip.
     Friend Class CommandItem
         Public ReadOnly Instance As UICommand
         Public ReadOnly Command As UICommand
-        Public ReadOnly Item As ToolStripItem
+        Private _item As ToolStripItem
+        Private _hosted As System.Windows.Forms.Control
         Private ReadOnly _manager As UICommandManager
         Private ReadOnly _shortcuts As Boolean
         Private ReadOnly _children As New List(Of CommandItem)
@@ -240,7 +243,6 @@ Namespace Janus.Windows.UI.CommandBars
             Me.Instance = instance
             Command = If(manager Is Nothing, instance, manager.Resolve(instance))
             Dim subCommands As UICommandCollection = If(instance.Commands.Count > 0, instance.Commands, Command.Commands)
-            Dim hosted As System.Windows.Forms.Control = If(instance.Control, Command.Control)
 
             Select Case EffectiveType
                 Case CommandType.Separator
@@ -248,15 +250,8 @@ Namespace Janus.Windows.UI.CommandBars
                 Case CommandType.Static
                     Item = New ToolStripLabel
                 Case CommandType.Control, CommandType.ControlContainer
-                    ' Without a control to host there is nothing to show.
-                    If hosted Is Nothing Then Return
-                    Dim host As New ToolStripControlHost(hosted)
-                    Dim width As Integer = If(instance.ControlWidth > 0, instance.ControlWidth, Command.ControlWidth)
-                    If width > 0 Then
-                        host.AutoSize = False
-                        host.Width = width
-                    End If
-                    Item = host
+                    _hosted = If(instance.Control, Command.Control)
+                    Item = NewHost()
                 Case Else
                     If subCommands.Count > 0 AndAlso depth < 16 Then
                         Dim dropDownItem As ToolStripDropDownItem = If(asMenuItem, CType(New ToolStripMenuItem, ToolStripDropDownItem), New ToolStripDropDownButton)
@@ -280,6 +275,20 @@ Namespace Janus.Windows.UI.CommandBars
             If Command IsNot Instance Then Command.Items.Add(Me)
             Refresh()
         End Sub
+
+        Public Property Item() As ToolStripItem
+            Get
+                Return _item
+            End Get
+            Private Set(ByVal value As ToolStripItem)
+                _item = value
+            End Set
+        End Property
+
+        ' The host of the control, or of an empty control while there is none.
+        Private Function NewHost() As ToolStripControlHost
+            Return New ToolStripControlHost(If(_hosted, New System.Windows.Forms.Control))
+        End Function
 
         Public ReadOnly Property EffectiveType() As CommandType
             Get
@@ -310,8 +319,16 @@ Namespace Janus.Windows.UI.CommandBars
             Dim shortcut As Shortcut = If(Instance.Shortcut <> Shortcut.None, Instance.Shortcut, Command.Shortcut)
             Dim image As Image = If(_manager Is Nothing, Nothing, _manager.GetImage(imageIndex))
 
+            Dim wasAvailable As Boolean = Item.Available
+            Dim resized As Boolean = TypeOf Item Is ToolStripControlHost AndAlso RefreshHost()
             Item.Enabled = Instance.Enabled <> InheritableBoolean.False AndAlso Command.Enabled <> InheritableBoolean.False
-            Item.Available = Instance.Visible <> InheritableBoolean.False AndAlso Command.Visible <> InheritableBoolean.False
+            Item.Available = Instance.Visible <> InheritableBoolean.False AndAlso Command.Visible <> InheritableBoolean.False AndAlso
+                (_hosted IsNot Nothing OrElse Not TypeOf Item Is ToolStripControlHost)
+            ' A toolbar shows or hides itself and its rebar lays out again when an item comes, goes or
+            ' changes its size.
+            If (resized OrElse Item.Available <> wasAvailable) AndAlso Item.Owner IsNot Nothing AndAlso TypeOf Item.Owner.Parent Is UICommandBar Then
+                CType(Item.Owner.Parent, UICommandBar).ItemsChanged()
+            End If
             If TypeOf Item Is ToolStripSeparator OrElse TypeOf Item Is ToolStripControlHost Then Return
 
             Item.Text = text
@@ -339,6 +356,36 @@ Namespace Janus.Windows.UI.CommandBars
                 If TypeOf Item Is ToolStripButton Then CType(Item, ToolStripButton).Checked = IsChecked
             End If
         End Sub
+
+        ' Puts a newly set control in place of the one hosted so far and sizes its host; True when
+        ' either changed.
+        Private Function RefreshHost() As Boolean
+            Dim hosted As System.Windows.Forms.Control = If(Instance.Control, Command.Control)
+            Dim changed As Boolean = hosted IsNot _hosted
+            If changed Then
+                Dim old As ToolStripItem = Item
+                Dim oldWasEmpty As Boolean = _hosted Is Nothing
+                _hosted = hosted
+                Item = NewHost()
+                Item.Name = old.Name
+                Item.Available = old.Available
+                If old.Owner IsNot Nothing Then
+                    Dim items As ToolStripItemCollection = old.Owner.Items
+                    Dim index As Integer = items.IndexOf(old)
+                    items.Remove(old)
+                    items.Insert(index, Item)
+                End If
+                ' An empty place goes with its empty control; a control hosted before stays undisposed.
+                If oldWasEmpty Then old.Dispose()
+            End If
+            Dim width As Integer = If(Instance.ControlWidth > 0, Instance.ControlWidth, Command.ControlWidth)
+            If width > 0 AndAlso _hosted IsNot Nothing AndAlso (Item.AutoSize OrElse Item.Width <> width) Then
+                Item.AutoSize = False
+                Item.Width = width
+                changed = True
+            End If
+            Return changed
+        End Function
 
         Private Sub OnDropDownOpening(ByVal sender As Object, ByVal e As EventArgs)
             Command.OnPopup()

@@ -203,11 +203,22 @@ Namespace Janus.Windows.UI.CommandBars
             End If
         End Sub
 
+        ' Whether any item of the strip is to be shown.
         Friend ReadOnly Property HasItems() As Boolean
             Get
-                Return _strip IsNot Nothing AndAlso _strip.Items.Count > 0
+                If _strip Is Nothing Then Return False
+                For Each item As ToolStripItem In _strip.Items
+                    If item.Available Then Return True
+                Next
+                Return False
             End Get
         End Property
+
+        ' An item came or went: the bar shows only with items, and the rebar lays it out again.
+        Friend Sub ItemsChanged()
+            MyBase.Visible = _visible AndAlso HasItems
+            If Parent IsNot Nothing Then Parent.PerformLayout()
+        End Sub
 
         Friend ReadOnly Property Vertical() As Boolean
             Get
