@@ -163,12 +163,17 @@ Public Class LauncherTests
         SetVersion(backend, "2.70")
         File.Delete(IO.Path.Combine(BinPath, "Databases.xml"))
 
+        Registry.CurrentUser.CreateSubKey(SettingsKey).DeleteValue("LastUser", False)
+        Registry.CurrentUser.CreateSubKey(SettingsKey).Flush()
+
         Dim seen = ClickOk()
         Assert.Empty(seen)
-        Assert.True(_Form.IsDisposed OrElse Not _Form.Visible)
+        Assert.True(WaitFor(Function() _Form.IsDisposed), "the launcher did not close")
         ' The list was saved, and the Access stand-in opened the front end and relinked it to the backend.
         AssertListed("COMPANYDB", backend)
         Assert.True(WaitFor(Function() LastLinkPath() = IO.Path.GetDirectoryName(backend)), "the front end was not opened")
+        ' The employee signed in there (the new database's only one) is the editor's user.
+        Assert.True(WaitFor(Function() StoredSetting("LastUser") = "1"), "no employee signed in")
     End Sub
 
     <Fact>
@@ -176,10 +181,7 @@ Public Class LauncherTests
         Dim backend As String = CreateDatabase()
         InstallAccess()
         SetVersion(backend, "2.70")
-        ' Under Mono the launcher process dies right after the launch (Mono's Application.Run goes on
-        ' showing the form that Application.Exit disposed in Load) before Mono writes its registry
-        ' changes out, so the backend path is set here as an earlier Ok on this database left it.
-        Registry.CurrentUser.CreateSubKey(SettingsKey).SetValue("BackEndPath", IO.Path.GetDirectoryName(backend))
+        ' The registry's backend is another folder: the launcher itself stores this one before it exits.
         ' Mono's registry reaches another process only once written out.
         Registry.CurrentUser.CreateSubKey(SettingsKey).Flush()
         Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Office\10.0\Access\InstallRoot").Flush()
@@ -190,6 +192,7 @@ Public Class LauncherTests
             Dim exited As Boolean = launcher.WaitForExit(60000)
             If Not exited Then launcher.Kill()
             Assert.True(exited, "the launcher did not exit")
+            Assert.Equal(0, launcher.ExitCode)
         End Using
         AssertListed("COMPANYDB", backend)
 
@@ -261,15 +264,19 @@ Public Class LauncherTests
     <Fact>
     Public Sub ReAppliesTheChosenUpdateAndShowsWhyOneFails()
         Dim backend As String = CreateDatabase()
+        InstallAccess() ' the 3.00 step secures the database with the workgroup file
         Dim chosen As Action(Of Form) =
             Sub(dlg As Form)
                 Assert.Equal("313", DirectCast(dlg, DBUpdatesDialog).Version)
-                DirectCast(dlg, DBUpdatesDialog).Version = "323"
+                DirectCast(dlg, DBUpdatesDialog).Version = "300"
                 Press("OK")(dlg)
             End Sub
         Dim seen = Answer(Sub() _Form.mniReApplyDBUpdate.PerformClick(), chosen, Press("Yes"))
         Assert.Equal({"Run Database Update", "Confirm Update"}, FirstLines(seen).Select(Function(s) s.Split(":"c)(0)))
         Assert.Single(Directory.GetFiles(IO.Path.Combine(IO.Path.GetDirectoryName(backend), "Backups"), "Backend_3.50_*.mdb"))
+        ' Its folders and files go beside the chosen database, not into the registry's backend folder.
+        Assert.True(Directory.Exists(IO.Path.Combine(IO.Path.GetDirectoryName(backend), "Project Image Maps")))
+        Assert.False(Directory.Exists(IO.Path.Combine(BinPath, "Data", "Project Image Maps")))
 
         ' While the database is in use (its lock file is there) the update fails with its message.
         File.WriteAllText(IO.Path.Combine(IO.Path.GetDirectoryName(backend), "Backend.ldb"), "")
@@ -400,9 +407,19 @@ Public Class LauncherTests
                 If condition() Then Return True
             Catch
             End Try
+            Application.DoEvents()
             Threading.Thread.Sleep(250)
         Loop While DateTime.Now < until
         Return False
+    End Function
+
+    ''' <summary>A setting as another process wrote it out to Mono's registry (this process keeps its own copy).</summary>
+    Private Shared Function StoredSetting(name As String) As String
+        Dim values As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), ".mono", "registry", "CurrentUser",
+                                               SettingsKey.ToLowerInvariant.Replace("\", "/"), "values.xml")
+        Dim doc As New Xml.XmlDocument
+        doc.Load(values)
+        Return doc.SelectSingleNode("/values/value[@name='" & name & "']").InnerText
     End Function
 
     ''' <summary>Ends the Access stand-in and the editor a test's launch started from this folder.</summary>

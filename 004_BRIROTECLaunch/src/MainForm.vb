@@ -514,6 +514,7 @@ Public Class MainForm
                     Application.DoEvents()
                     If _Database Is Nothing Then _Database = New Database
                     _Database.BackendDB = SelectedDBRow.Item("Path").ToString
+                    BRIROTECRegistry.BackendPath = IO.Path.GetDirectoryName(_Database.BackendDB)
                     _Database.SystemDB = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Project Tracker Pro.mdw")
                     If Not _Database.Update(dlg.Version, True) Then
                         MessageBox.Show(_Database.FailedMessage)
@@ -807,7 +808,7 @@ Public Class MainForm
             If Not Cancel Then
                 ' The list is saved so the launched database is preselected next time.
                 Me.pSaveDBList()
-                Application.Exit()
+                _CloseTimer = New Timer With {.Interval = 1, .Enabled = True}
             End If
         End Try
     End Sub

@@ -2,7 +2,8 @@
 ' /RUNTIME <front end> /WrkGrp <workgroup file> /User <name> /Pwd <password>. It opens the front end
 ' and the workgroup file (SQLite files here, as the Jet stand-in keeps .mde/.mdw/.mdb), shows what
 ' it opened, relinks the front end to the backend folder in the registry and, as the front end's
-' VBA does, hands over to the editor through QUANEVEL's VBAMidaRix.StartMidaRix.
+' VBA does, signs an employee of the backend in (registry LastUser, the editor's user) and hands
+' over to the editor through QUANEVEL's VBAMidaRix.StartMidaRix.
 ' "MSACCESS.exe /INSTALL" is its setup: it registers the runtime under the Office 10.0 InstallRoot
 ' key and lays Frontend.mde and Project Tracker Pro.mdw beside itself (the install folder).
 Imports System.IO
@@ -141,6 +142,13 @@ Public Module AccessRuntime
         End Using
     End Function
 
+    Function Table(ByVal File As String, ByVal Sql As String) As DataTable
+        Using Adapter As New SqliteDataAdapter(Sql, "Data Source=" & File)
+            Table = New DataTable
+            Adapter.Fill(Table)
+        End Using
+    End Function
+
     Private Function Prepare(ByVal Conn As SqliteConnection, ByVal Sql As String, ByVal Values() As String) As SqliteCommand
         Dim Cmd As New SqliteCommand(Sql, Conn)
         If Values.Length > 0 Then Cmd.Parameters.AddWithValue("@Name", Values(0))
@@ -151,27 +159,30 @@ Public Module AccessRuntime
 End Module
 
 ''' <summary>
-''' The opened front end: what was opened, the backend it links to, and the hand-over to MidaRix.
+''' The opened front end: what was opened, the backend it links to, the employee signed in and the
+''' hand-over to MidaRix.
 ''' </summary>
 Public Class FrontendForm
     Inherits Form
 
     Private ReadOnly _Frontend As String
     Private ReadOnly lstInfo As New ListBox
+    Private ReadOnly cboEmployee As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
     Private WithEvents btnMidaRix As New Button
     Private WithEvents btnClose As New Button
 
     Public Sub New(ByVal Frontend As String, ByVal Workgroup As String, ByVal User As String)
         _Frontend = Frontend
         Me.Text = "Project Tracker Pro - " & Path.GetFileName(Frontend)
-        Me.ClientSize = New Size(520, 230)
+        Me.ClientSize = New Size(520, 260)
         lstInfo.SetBounds(8, 8, 504, 180)
+        cboEmployee.SetBounds(80, 196, 432, 24)
         lstInfo.HorizontalScrollbar = True
-        btnMidaRix.SetBounds(8, 196, 100, 26)
+        btnMidaRix.SetBounds(8, 228, 100, 26)
         btnMidaRix.Text = "&MidaRix"
-        btnClose.SetBounds(412, 196, 100, 26)
+        btnClose.SetBounds(412, 228, 100, 26)
         btnClose.Text = "&Close"
-        Me.Controls.AddRange(New Control() {lstInfo, btnMidaRix, btnClose})
+        Me.Controls.AddRange(New Control() {lstInfo, New Label With {.Text = "Employee:", .Bounds = New Rectangle(8, 199, 70, 20)}, cboEmployee, btnMidaRix, btnClose})
 
         lstInfo.Items.Add("Front end: " & Frontend)
         lstInfo.Items.Add("Workgroup: " & If(Workgroup, "(none)"))
@@ -199,6 +210,20 @@ Public Class FrontendForm
             AccessRuntime.Execute(_Frontend, "UPDATE Settings SET SettingValue = @Value WHERE SettingName = @Name", "LastLinkPath", Backend)
             lstInfo.Items.Add("Tables relinked from " & LastLink & " to " & Backend)
         End If
+        If btnMidaRix.Enabled Then pListEmployees(Path.Combine(Backend, "Backend.mdb"))
+    End Sub
+
+    ''' <summary>
+    ''' The sign-in: the employees of the linked backend, the one signed in last preselected.
+    ''' </summary>
+    Private Sub pListEmployees(ByVal Backend As String)
+        cboEmployee.DisplayMember = "Name"
+        cboEmployee.ValueMember = "EmployeeID"
+        cboEmployee.DataSource = AccessRuntime.Table(Backend, "SELECT EmployeeID, TRIM(IFNULL(FirstName, '') || ' ' || IFNULL(LastName, '')) AS Name FROM tblEmployees ORDER BY EmployeeID")
+        Dim LastUser As Object = Registry.CurrentUser.CreateSubKey(AccessRuntime.SETTINGS_KEY).GetValue("LastUser")
+        If LastUser IsNot Nothing Then cboEmployee.SelectedValue = CLng(LastUser)
+        If cboEmployee.SelectedIndex < 0 AndAlso cboEmployee.Items.Count > 0 Then cboEmployee.SelectedIndex = 0
+        btnMidaRix.Enabled = cboEmployee.SelectedIndex >= 0
     End Sub
 
     Private Sub FrontendForm_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
@@ -206,11 +231,17 @@ Public Class FrontendForm
     End Sub
 
     ''' <summary>
-    ''' What the front end's VBA does to open the editor: StartMidaRix writes Startup.xml beside the
-    ''' front end and starts MidaRix.exe /ReadXML from there.
+    ''' What the front end's VBA does to open the editor: the employee signed in becomes the editor's
+    ''' user (LastUser), then StartMidaRix writes Startup.xml beside the front end and starts
+    ''' MidaRix.exe /ReadXML from there.
     ''' </summary>
     Private Sub btnMidaRix_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnMidaRix.Click
         Dim Editor As New QUANEVEL.VBAMidaRix
+        Using Settings As RegistryKey = Registry.CurrentUser.CreateSubKey(AccessRuntime.SETTINGS_KEY)
+            Settings.SetValue("LastUser", CInt(cboEmployee.SelectedValue))
+            Settings.Flush() ' on disk before the editor reads it
+        End Using
+        lstInfo.Items.Add("Signed in: " & cboEmployee.Text)
         Editor.GeneralProgram = True
         If Editor.StartMidaRix(Path.GetDirectoryName(_Frontend)) Then
             lstInfo.Items.Add("MidaRix started.")
