@@ -246,6 +246,11 @@ Public Class EditorDocumentTests
                End Sub
     End Function
 
+    ' A margin's box in the page setup dialog.
+    Private Shared Function MarginBox(dlg As Form, side As String) As TextBox
+        Return AllControls(dlg).OfType(Of TextBox).First(Function(b) b.Name = "textbox_" & side)
+    End Function
+
     ' A dialog of the program: the answer works on it as its own type.
     Private Shared Function Dialog(Of T As Form)(answer As Action(Of T)) As Action(Of Form)
         Return Sub(dlg As Form) answer(DirectCast(dlg, T))
@@ -309,11 +314,20 @@ Public Class EditorDocumentTests
 
         Assert.Equal(AttachPrompt, seen(0))
         Assert.Equal(3, seen.Count)
-        Dim filed As String = IO.Path.Combine(_Data, "Associated Documents\2", "notes.doc")
+        Dim filed As String = IO.Path.Combine(_Data, "Associated Documents", "2", "notes.doc")
         Assert.Contains("Site visit notes", BodyText(Reload(filed)))
         Assert.Equal("-1|2|0|" & filed & "|Attached by BRIROTEC Word",
                      Sqlite(BackendFile, "SELECT IsBRIROTECDoc, ProjectID, InvoiceID, File, Description FROM tblDocuments;"))
         Assert.Equal("notes.doc", _Form.Text)
+
+        ' Saved straight into the folder offered for the project.
+        filed = IO.Path.Combine(_Data, "Associated Documents", "1", "visit.doc")
+        Assert.Equal(3, Click("FileSaveAs", Press("Yes"), Dialog(Of AttachDocumentDialog)(Sub(d)
+                                                                                           d.uxTIProject.Value = 1
+                                                                                           d.uxAcceptButton.PerformClick()
+                                                                                       End Sub), PickFile(filed)).Count)
+        Assert.Contains("Site visit notes", BodyText(Reload(filed)))
+        Assert.Equal("1|" & filed, Sqlite(BackendFile, "SELECT ProjectID, File FROM tblDocuments WHERE ProjectID = 1;"))
     End Sub
 
     <Fact>
@@ -352,6 +366,22 @@ Public Class EditorDocumentTests
                                    Press("OK")(d)
                                End Sub)
         Assert.Equal(New Size(1100, 850), Editor.PageSize)
+        ' Margins left alone are kept as shown and a changed one as entered, in a metric region and not.
+        For Each culture As String In {"de-DE", "en-US"}
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(culture)
+            GetType(Globalization.RegionInfo).GetField("currentRegion", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, Nothing)
+            Dim shown As String = Nothing, kept As String = Nothing
+            Click("FilePageSetup", Sub(d)
+                                       shown = MarginBox(d, "top").Text
+                                       MarginBox(d, "left").Text = "30"
+                                       Press("OK")(d)
+                                   End Sub)
+            Click("FilePageSetup", Sub(d)
+                                       kept = MarginBox(d, "left").Text & " " & MarginBox(d, "top").Text
+                                       Press("OK")(d)
+                                   End Sub)
+            Assert.Equal("30 " & shown, kept)
+        Next
 
         Assert.Equal({"Print Preview - (untitled)"}, Click("FilePrintPreview", Sub(d) d.Close()))
 

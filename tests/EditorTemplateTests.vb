@@ -392,35 +392,28 @@ Public Class EditorTemplateTests
             tx.Selection.Text = "Dear client,"
             tx.Save(letter, TXTextControl.StreamType.InternalUnicodeFormat)
         End Using
-        ' The file dialog of Windows leaves the current folder at the chosen file.
-        Dim current As String = Environment.CurrentDirectory
-        Environment.CurrentDirectory = outside
-        Try
-            seen = Answer(Sub() Command(form, form.umFileTemplateManager),
-                Dialog(Of TemplateManagerDialog)(Sub(m)
-                                                     Task(m, "Category", 4, "SurveyInvoice.ptt")
-                                                     Task(m, "Import")
-                                                     Task(m, "Import")
-                                                     Task(m, "Delete", 2, "Fax.ptt")
-                                                     Task(m, "Edit", 3, "Letter.ptt")
-                                                 End Sub),
-                Dialog(Of ChangeTemplateTypeDialog)(Sub(d)
-                                                        Assert.Equal(4, d.TemplateType)
-                                                        d.uxTemplateType.SelectedIndex = 3
-                                                        Accept(d.uxAcceptButton)
-                                                    End Sub),
-                PickFile(IO.Path.Combine(outside, "Fax.ptt"), 2), Press("OK"),
-                PickFile(letter, 1),
-                Dialog(Of SaveTemplateDialog)(Sub(d)
-                                                  d.TemplateDescription = "Letter"
-                                                  d.TemplateName = "Letter"
-                                                  d.uxTemplateType.SelectedIndex = 3
-                                                  Accept(d.uxAcceptButton)
-                                              End Sub), Press("OK"),
-                Press("Yes"))
-        Finally
-            Environment.CurrentDirectory = current
-        End Try
+        seen = Answer(Sub() Command(form, form.umFileTemplateManager),
+            Dialog(Of TemplateManagerDialog)(Sub(m)
+                                                 Task(m, "Category", 4, "SurveyInvoice.ptt")
+                                                 Task(m, "Import")
+                                                 Task(m, "Import")
+                                                 Task(m, "Delete", 2, "Fax.ptt")
+                                                 Task(m, "Edit", 3, "Letter.ptt")
+                                             End Sub),
+            Dialog(Of ChangeTemplateTypeDialog)(Sub(d)
+                                                    Assert.Equal(4, d.TemplateType)
+                                                    d.uxTemplateType.SelectedIndex = 3
+                                                    Accept(d.uxAcceptButton)
+                                                End Sub),
+            PickFile(IO.Path.Combine(outside, "Fax.ptt"), 2), Press("OK"),
+            PickFile(letter, 1),
+            Dialog(Of SaveTemplateDialog)(Sub(d)
+                                              d.TemplateDescription = "Letter"
+                                              d.TemplateName = "Letter"
+                                              d.uxTemplateType.SelectedIndex = 3
+                                              Accept(d.uxAcceptButton)
+                                          End Sub), Press("OK"),
+            Press("Yes"))
         Assert.Equal({"Template Manager", "Change Template Type", "Open", "Import Successfull", "Open", "Save As Template", "Import Successfull", "Cofirm Delete"},
                      seen.Select(Function(s) s.Split(":"c)(0)))
         Dim rows = BRIROTEC.Database.GetTemplateList(BackendFile).Cast(Of BRIROTEC.DatabaseDataset.TemplateListRow).Select(Function(r) r.Filename & " " & r.Type)

@@ -1269,7 +1269,7 @@ Class BRIROTECTextControl
 
                                     '** set up a save dialog to get a new filename
                                     projectDir = System.IO.Path.Combine(System.IO.Path.GetDirectoryName _
-                                        (selectProjectDialog.DatabasePath), "Associated Documents\" & _
+                                        (selectProjectDialog.DatabasePath), "Associated Documents" & System.IO.Path.DirectorySeparatorChar & _
                                         selectProjectDialog.ProjectID)
 
                                     '** if the directory doesn't exist, create it
@@ -1706,7 +1706,7 @@ Class BRIROTECTextControl
                 .PageSettings.Landscape = isLandscape
             End With
 
-            If RegionInfo.CurrentRegion.IsMetric Then
+            If RegionInfo.CurrentRegion.IsMetric AndAlso System.Type.GetType("Mono.Runtime") Is Nothing Then ' Windows' dialog only; Mono's converts itself
                 margins.Left = Me.PageMargins.Left * 10 / 2.54
                 margins.Right = Me.PageMargins.Right * 10 / 2.54
                 margins.Top = Me.PageMargins.Top * 10 / 2.54

@@ -1005,10 +1005,9 @@ Friend Class Database
         Dim sql As String
         Dim cmd As OleDb.OleDbCommand
         Dim saveFilePath As String = IO.Path.Combine(IO.Path.GetDirectoryName(databasePath), "MidaRix Support\Templates\") & IO.Path.GetFileName(filePath)
-        ' The info file name keeps no folder, so it is looked up relative to the process's current
-        ' directory, not beside the template being imported. For "C:\x\Letter.dot" it is
-        ' "Letter.xml".
-        Dim saveInfoPath As String = IO.Path.GetFileNameWithoutExtension(filePath) & ".xml"
+        ' The info file lies beside the template being imported. For "C:\x\Letter.dot" it is
+        ' "C:\x\Letter.xml".
+        Dim saveInfoPath As String = IO.Path.ChangeExtension(filePath, ".xml")
         Try
             '*** TEST FOR INFO FILE - WITHOUT THIS THE IMPORT FAILS ***'
             Dim [set] As DatabaseDataset

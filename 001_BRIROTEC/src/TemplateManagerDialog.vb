@@ -241,7 +241,7 @@ Public Class TemplateManagerDialog
                     End Select
 
                     'Determine the related xml filename
-                    _XmlFilename = Path.GetFileNameWithoutExtension(_FileName) & ".xml"
+                    _XmlFilename = Path.ChangeExtension(_FileName, ".xml")
 
                     'Check to see if the template already exists
                     If File.Exists(_XmlFilename) Then
