@@ -310,6 +310,8 @@ Public Class EditorTemplateTests
                 editor.uxTextControl.InsertDatabaseField("CompanyName")
                 Command(editor, editor.umFormatListStyleFormat6)
                 Assert.Equal(6, editor.uxTextControl.FormatListStyle)
+                editor.uxTextControl.Selection = New TXTextControl.Selection(editor.uxTextControl.TextChars.Count, 0)
+                editor.uxTextControl.Selection.Text = vbLf & "within 30 days"
                 Accept(section.uxAcceptButton)
             End Sub)
         Assert.Equal({"Database Section"}, seen)
@@ -320,7 +322,9 @@ Public Class EditorTemplateTests
         Assert.True(IO.File.Exists(Support("Sections", "Terms.pts")))
         Assert.Equal("Terms", form.uxTISections.GetValue("SectionKey"))
 
-        ' The section dragged into a template merges with its fields.
+        ' The section dragged into a line of a template merges with its fields, its lines in its place.
+        form.uxTextControl.Selection.Text = "Terms: . Thank you."
+        form.uxTextControl.Selection = New TXTextControl.Selection(7, 0)
         Drop(form, form.ucDatabaseDataset.DatabaseSections, "Terms")
         Dim merged As String = Nothing
         Answer(Sub() form.uxTIShowData.PerformClick(),
@@ -328,7 +332,8 @@ Public Class EditorTemplateTests
                 merged = Text(form.uxTextControl.Controls.OfType(Of BRIROTECTextControl).Single())
                 dlg.Close()
             End Sub)
-        Assert.Contains("Payable to Demo Company Name", merged)
+        Assert.StartsWith("Terms: ", merged)
+        Assert.Contains("Payable to Demo Company Name" & vbCrLf & "within 30 days. Thank you.", merged)
 
         ' The ellipsis opens it again with its text; Delete removes the entry and the file.
         seen = Answer(Sub() Raise(form, "uxTISections_ColumnButtonClick", form.uxTISections, New Janus.Windows.GridEX.ColumnActionEventArgs(form.uxTISections.RootTable.Columns("SectionKey"))),

@@ -283,19 +283,30 @@ Namespace TXTextControl
             Return inserted
         End Function
 
-        ' Inserts RTF at a position by program and returns the number of characters it added.
+        ' Inserts RTF at a position by program and returns the number of characters it added. Mono's
+        ' RichTextBox puts the paragraphs after the first one behind the rest of the current line, so
+        ' the rest first goes to a line of its own behind a marker character. The RTF then ends just
+        ' before the marker, with a paragraph mark there when its last paragraph is closed; that mark
+        ' and the marker are taken out, joining the last paragraph to the rest of the line.
         Public Function InsertRtf(ByVal start As Integer, ByVal length As Integer, ByVal rtf As String) As Integer
             start = Math.Max(0, Math.Min(start, Box.TextLength))
             length = Math.Max(0, Math.Min(length, Box.TextLength - start))
-            Dim before As Integer = Box.TextLength
+            Dim inserted As Integer
             _Suppress += 1
             Try
                 Box.Select(start, length)
+                Box.SelectedText = ControlChars.Lf & "|"
+                Dim rest As Integer = Box.TextLength - start - 2
+                Box.Select(start, 0)
                 Box.SelectedRtf = rtf
+                Dim marker As Integer = Box.TextLength - rest - 1
+                inserted = marker - start
+                If inserted > 0 AndAlso Box.Text(marker - 1) = ControlChars.Lf Then inserted -= 1
+                Box.Select(start + inserted, marker + 1 - start - inserted)
+                Box.SelectedText = String.Empty
             Finally
                 _Suppress -= 1
             End Try
-            Dim inserted As Integer = Box.TextLength - (before - length)
             Adjust(start, length, inserted, Nothing)
             _LastText = Box.Text
             _LastSelStart = Box.SelectionStart
