@@ -594,14 +594,18 @@ Public Class EditorDocumentTests
     Public Sub TableCommands()
         Type("Prices")
         Click("TableInsertTable", Dialog(Of InsertTableDialog)(Sub(d)
-                                                                   d.uxRows.Value = 2
+                                                                   d.uxRows.Value = 1
                                                                    d.uxColumns.Value = 3
                                                                    d.uxAcceptButton.PerformClick()
                                                                End Sub))
         Dim table As Table = Editor.Tables.GetItem
-        Assert.Equal(2, table.Rows.Count)
         Assert.Equal(3, table.Columns.Count)
         Editor.Selection.Text = "Item"
+        ' text typed in the last cell is the table's; Tab there adds a row
+        Editor.Selection = New Selection(Editor.TextChars.Count - 1, 0)
+        Editor.Selection.Text = "Total"
+        Assert.True(Key(Keys.Tab))
+        Assert.Equal(2, table.Rows.Count)
         SelectText("Item")
         Click("TableInsertRows", Dialog(Of InsertTableColumnRowDialog)(Sub(d)
                                                                            d.uxValue.Value = 2
@@ -620,7 +624,7 @@ Public Class EditorDocumentTests
         Click("TableSelectRow")
         Assert.StartsWith("Item" & vbTab, Editor.Selection.Text)
         Click("TableSelectTable")
-        Assert.True(Editor.Selection.Text.Length > 12)
+        Assert.Contains("Total", Editor.Selection.Text)
         Editor.Selection = New Selection(Editor.Selection.Start, 0)
         Click("TableGridLines")
         Assert.False(Editor.Tables.GridLines)
@@ -637,9 +641,11 @@ Public Class EditorDocumentTests
         ' the first row went with Delete Rows: three empty rows of three cells are left
         Assert.Equal("Prices" & vbLf & String.Concat(Enumerable.Repeat(vbTab & vbTab & vbLf, 3)), BodyText(SaveAs("table.doc")).Replace(vbCrLf, vbLf))
         Assert.Contains("<Table ", IO.File.ReadAllText(IO.Path.Combine(_Data, "table.doc")))
-        Editor.Selection = New Selection(7, 0)
+        Editor.Selection = New Selection(Editor.TextChars.Count - 1, 0)
+        Editor.Selection.Text = "Sum"
         Click("TableDeleteTable")
         Assert.Null(Editor.Tables.GetItem)
+        Assert.Equal("Prices" & vbLf, BodyText(Editor).Replace(vbCrLf, vbLf))
     End Sub
 
     ' ---- Header/footer toolbar ----------------------------------------------------------------------

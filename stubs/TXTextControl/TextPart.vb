@@ -108,8 +108,8 @@ Namespace TXTextControl
                 Dim rEnd As Integer = r.Start + r.Length
                 If r Is keep Then
                     r.Length += delta
-                ElseIf editStart >= rEnd Then
-                    ' edit after the range
+                ElseIf editStart > rEnd OrElse (editStart = rEnd AndAlso Not (TypeOf r.Item Is Table AndAlso removed = 0)) Then
+                    ' edit after the range (text typed at the end of a table goes into its last cell)
                 ElseIf editStart + removed <= r.Start AndAlso Not (TypeOf r.Item Is Table AndAlso removed = 0 AndAlso editStart = r.Start) Then
                     ' text typed at the start of a table goes into its first cell
                     r.Start += delta
