@@ -208,11 +208,14 @@ Public Class EditorTemplateTests
         Assert.Equal(1, CInt(form.uxTIContact.Value))
         Assert.Equal(1, CInt(form.uxTIInvoice.Value))
 
-        ' Fields dragged into the text show by name, or as «#» without Show Field Names.
+        ' Fields dragged into the text show by name, or as «#» without Show Field Names. One dropped
+        ' on a field lands beside it.
         form.uxTextControl.Selection.Text = "Survey for "
         Drop(form, data.DatabaseFields, "ProjectClientName")
-        form.uxTextControl.Selection.Text = " at "
+        form.uxTextControl.Selection = New TXTextControl.Selection(Text(form.uxTextControl).IndexOf("Name»"), 0)
         Drop(form, data.DatabaseFields, "ProjectSiteAddress")
+        form.uxTextControl.Selection = New TXTextControl.Selection(Text(form.uxTextControl).IndexOf("»«") + 1, 0)
+        form.uxTextControl.Selection.Text = " at "
         Assert.Equal({"dbf_ProjectClientName", "dbf_ProjectSiteAddress"}, form.uxTextControl.TextFields.Cast(Of TXTextControl.TextField).Select(Function(f) f.Name))
         Assert.Contains("Survey for «ProjectClientName» at «ProjectSiteAddress»", Text(form.uxTextControl))
         form.uxTIShowFieldNames.Checked = False

@@ -88,12 +88,18 @@ Namespace TXTextControl
             End Get
         End Property
 
-        ' Inserts the field's text at the input position; the caret ends after it.
+        ' Inserts the field's text at the input position; the caret ends after it. A position inside
+        ' another field moves to that field's nearer end, so both stay whole.
         Public Function Add(ByVal textField As TextField) As Boolean
             If textField Is Nothing OrElse textField.Range.Part IsNot Nothing Then Return False
             Dim position As Integer = _Part.Box.SelectionStart
             _Part.Owner.Batch(Sub()
                                   If _Part.Box.SelectionLength > 0 Then _Part.ReplaceRange(position, _Part.Box.SelectionLength, String.Empty)
+                                  Dim outer As TextField = _Part.ItemAt(Of TextField)(position)
+                                  If outer IsNot Nothing AndAlso position > outer.Range.Start Then
+                                      Dim [end] As Integer = outer.Range.Start + outer.Range.Length
+                                      position = If(position - outer.Range.Start < [end] - position, outer.Range.Start, [end])
+                                  End If
                                   textField.Insert(_Part, position)
                                   _Part.SelectRange(position + textField.Range.Length, 0)
                               End Sub)
