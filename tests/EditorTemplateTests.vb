@@ -208,11 +208,14 @@ Public Class EditorTemplateTests
         Assert.Equal(1, CInt(form.uxTIContact.Value))
         Assert.Equal(1, CInt(form.uxTIInvoice.Value))
 
-        ' Fields dragged into the text show by name, or as «#» without Show Field Names.
+        ' Fields dragged into the text show by name, or as «#» without Show Field Names. One dropped
+        ' on a field lands beside it.
         form.uxTextControl.Selection.Text = "Survey for "
         Drop(form, data.DatabaseFields, "ProjectClientName")
-        form.uxTextControl.Selection.Text = " at "
+        form.uxTextControl.Selection = New TXTextControl.Selection(Text(form.uxTextControl).IndexOf("Name»"), 0)
         Drop(form, data.DatabaseFields, "ProjectSiteAddress")
+        form.uxTextControl.Selection = New TXTextControl.Selection(Text(form.uxTextControl).IndexOf("»«") + 1, 0)
+        form.uxTextControl.Selection.Text = " at "
         Assert.Equal({"dbf_ProjectClientName", "dbf_ProjectSiteAddress"}, form.uxTextControl.TextFields.Cast(Of TXTextControl.TextField).Select(Function(f) f.Name))
         Assert.Contains("Survey for «ProjectClientName» at «ProjectSiteAddress»", Text(form.uxTextControl))
         form.uxTIShowFieldNames.Checked = False
@@ -310,6 +313,8 @@ Public Class EditorTemplateTests
                 editor.uxTextControl.InsertDatabaseField("CompanyName")
                 Command(editor, editor.umFormatListStyleFormat6)
                 Assert.Equal(6, editor.uxTextControl.FormatListStyle)
+                editor.uxTextControl.Selection = New TXTextControl.Selection(editor.uxTextControl.TextChars.Count, 0)
+                editor.uxTextControl.Selection.Text = vbLf & "within 30 days"
                 Accept(section.uxAcceptButton)
             End Sub)
         Assert.Equal({"Database Section"}, seen)
@@ -320,7 +325,9 @@ Public Class EditorTemplateTests
         Assert.True(IO.File.Exists(Support("Sections", "Terms.pts")))
         Assert.Equal("Terms", form.uxTISections.GetValue("SectionKey"))
 
-        ' The section dragged into a template merges with its fields.
+        ' The section dragged into a line of a template merges with its fields, its lines in its place.
+        form.uxTextControl.Selection.Text = "Terms: . Thank you."
+        form.uxTextControl.Selection = New TXTextControl.Selection(7, 0)
         Drop(form, form.ucDatabaseDataset.DatabaseSections, "Terms")
         Dim merged As String = Nothing
         Answer(Sub() form.uxTIShowData.PerformClick(),
@@ -328,7 +335,8 @@ Public Class EditorTemplateTests
                 merged = Text(form.uxTextControl.Controls.OfType(Of BRIROTECTextControl).Single())
                 dlg.Close()
             End Sub)
-        Assert.Contains("Payable to Demo Company Name", merged)
+        Assert.StartsWith("Terms: ", merged)
+        Assert.Contains("Payable to Demo Company Name" & vbCrLf & "within 30 days. Thank you.", merged)
 
         ' The ellipsis opens it again with its text; Delete removes the entry and the file.
         seen = Answer(Sub() Raise(form, "uxTISections_ColumnButtonClick", form.uxTISections, New Janus.Windows.GridEX.ColumnActionEventArgs(form.uxTISections.RootTable.Columns("SectionKey"))),
