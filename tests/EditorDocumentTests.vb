@@ -678,13 +678,14 @@ Public Class EditorDocumentTests
 
     <Fact>
     Public Sub ToolsCommands()
-        Type("The sentnce is good." & vbLf & "Last line")
+        Type("The sentnce is good news." & vbLf & "Last line")
         Assert.Equal({"Spell Check", "Spell Check: The spelling check is complete."}, Click("ToolsSpellCheck", Press("Change"), Press("OK")))
-        Assert.StartsWith("The sentence is good.", BodyText(Editor))
+        Assert.StartsWith("The sentence is good news.", BodyText(Editor))
 
-        SelectText("good")
+        SelectText("good ")
         Assert.Equal({"Thesaurus - good"}, Click("ToolsThesuarusCheck", Press("Replace")))
         Assert.DoesNotContain("good", BodyText(Editor))
+        Assert.Contains(" news.", BodyText(Editor))
 
         Dim counts As String = Nothing
         Click("ToolsDocumentStatistics", Dialog(Of DocumentStatisticsDialog)(Sub(d)

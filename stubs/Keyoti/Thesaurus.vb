@@ -20,14 +20,17 @@ Namespace Keyoti.Thesaurus.Windows
         End Property
     End Class
 
-    ' Lists the synonyms of the selected word; Replace puts the chosen one in its place.
+    ' Lists the synonyms of the selected word; Replace puts the chosen one in its place and keeps
+    ' the spaces selected around the word.
     Public Class Thesaurus
         Inherits System.ComponentModel.Component
 
         Public Property TextComponent() As ThesaurusTXAdapter
 
         Public Function ShowDialog() As DialogResult
-            Dim word As String = TextComponent.SelectedText.Trim()
+            Dim selected As String = TextComponent.SelectedText
+            Dim word As String = selected.Trim()
+            Dim lead As Integer = selected.Length - selected.TrimStart().Length
             Using form As New Form, list As New ListBox, replace As New Button, cancel As New Button
                 form.Text = "Thesaurus - " & word
                 form.FormBorderStyle = FormBorderStyle.FixedDialog
@@ -47,7 +50,9 @@ Namespace Keyoti.Thesaurus.Windows
                 form.CancelButton = cancel
                 list.SelectedIndex = 0
                 Dim result As DialogResult = form.ShowDialog()
-                If result = DialogResult.OK Then TextComponent.SelectedText = CStr(list.SelectedItem)
+                If result = DialogResult.OK Then
+                    TextComponent.SelectedText = selected.Substring(0, lead) & CStr(list.SelectedItem) & selected.Substring(lead + word.Length)
+                End If
                 Return result
             End Using
         End Function
