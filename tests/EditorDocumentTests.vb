@@ -278,8 +278,10 @@ Public Class EditorDocumentTests
 
     <Fact>
     Public Sub SaveAsSaveOpenAndCloseWithTheSavePrompt()
-        Type("Dear customer,")
-        Assert.Contains("Dear customer,", BodyText(SaveAs("letter.doc")))
+        Type("Dear customer, € — ü ő")
+        Click("FormatListStyleFormat6")
+        Const Letter As String = "•" & vbTab & "Dear customer, € — ü ő"
+        Assert.Contains(Letter, BodyText(SaveAs("letter.doc")))
         Assert.False(Editor.IsDirty)
 
         Type(" thank you.")
@@ -293,7 +295,7 @@ Public Class EditorDocumentTests
         Open(New DocumentForm())
         Assert.Equal({"Open"}, Click("FileOpenDocument", PickFile(IO.Path.Combine(_Data, "letter.doc"))))
         Assert.Equal("letter.doc", _Form.Text)
-        Assert.Contains("Dear customer, thank you. Regards", BodyText(Editor))
+        Assert.Contains(Letter & " thank you. Regards", BodyText(Editor))
     End Sub
 
 

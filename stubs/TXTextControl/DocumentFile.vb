@@ -17,7 +17,7 @@ Namespace TXTextControl
                 Case StreamType.InternalFormat, StreamType.InternalUnicodeFormat
                     Return SaveInternal(tc, settings)
                 Case StreamType.RichTextFormat, StreamType.MSWord
-                    Return System.Text.Encoding.UTF8.GetBytes(tc.Body.Box.Rtf)
+                    Return System.Text.Encoding.UTF8.GetBytes(RtfOf(tc.Body))
                 Case StreamType.PlainText
                     Return System.Text.Encoding.UTF8.GetBytes(tc.Body.Text.Replace(ControlChars.Lf, ControlChars.CrLf))
                 Case StreamType.AdobePDF
@@ -61,7 +61,7 @@ Namespace TXTextControl
                 w.WriteAttributeString("type", CInt(hf.Type).ToString)
                 w.WriteAttributeString("distance", hf.Distance.ToString)
             End If
-            w.WriteElementString("Rtf", part.Box.Rtf)
+            w.WriteElementString("Rtf", RtfOf(part))
             w.WriteElementString("Text", part.Text)
             w.WriteElementString("Alignments", part.Alignments)
             w.WriteElementString("Paragraphs", part.ParagraphFormats)
@@ -114,6 +114,62 @@ Namespace TXTextControl
             Next
             w.WriteEndElement()
         End Sub
+
+        ' The RTF of a part as readers take it back. Mono's RichTextBox writes each character past
+        ' U+007F as \' and its whole hex code (\'2022 for a bullet; \\'2022 in a run that has a
+        ' backslash), which a reader takes as one byte and text: the RTF is walked along the part's
+        ' text and those characters are written as \uN?.
+        Public Function RtfOf(ByVal part As TextPart) As String
+            Dim rtf As String = part.Box.Rtf
+            Dim text As String = part.Box.Text
+            Dim result As New System.Text.StringBuilder(rtf.Length)
+            Dim depth As Integer = 0 ' the text is in the outer group; font and colour tables are inside it
+            Dim p As Integer = 0 ' position in the text
+            Dim i As Integer = 0
+            While i < rtf.Length
+                Dim c As Char = rtf(i)
+                Dim [end] As Integer = i + 1
+                Dim counts As Boolean = True ' the token is a character of the text
+                If c = "{"c OrElse c = "}"c Then
+                    depth += If(c = "{"c, 1, -1)
+                    counts = False
+                ElseIf c = ControlChars.Cr OrElse c = ControlChars.Lf Then
+                    counts = False
+                ElseIf c = "\"c AndAlso i + 1 < rtf.Length AndAlso Char.IsLetter(rtf(i + 1)) Then
+                    ' a control word: letters, a number, a space ending it
+                    While [end] < rtf.Length AndAlso Char.IsLetter(rtf([end]))
+                        [end] += 1
+                    End While
+                    Dim word As String = rtf.Substring(i + 1, [end] - i - 1)
+                    If [end] < rtf.Length AndAlso rtf([end]) = "-"c Then [end] += 1
+                    While [end] < rtf.Length AndAlso Char.IsDigit(rtf([end]))
+                        [end] += 1
+                    End While
+                    If [end] < rtf.Length AndAlso rtf([end]) = " "c Then [end] += 1
+                    counts = word = "par" OrElse word = "tab" OrElse word = "line"
+                ElseIf c = "\"c Then
+                    Dim code As Integer = If(depth = 1 AndAlso p < text.Length, AscW(text(p)), 0)
+                    Dim hexAt As Integer = -1
+                    If String.CompareOrdinal(rtf, i, "\'", 0, 2) = 0 Then
+                        hexAt = i + 2
+                    ElseIf String.CompareOrdinal(rtf, i, "\\'", 0, 3) = 0 Then
+                        hexAt = i + 3
+                    End If
+                    If code > &H7F AndAlso hexAt > 0 AndAlso String.Compare(rtf, hexAt, Hex(code), 0, Hex(code).Length, StringComparison.OrdinalIgnoreCase) = 0 Then
+                        ' \u takes a signed 16-bit number
+                        result.Append("\u" & If(code > &H7FFF, code - &H10000, code) & "?")
+                        i = hexAt + Hex(code).Length
+                        p += 1
+                        Continue While
+                    End If
+                    [end] = If(hexAt = i + 2, i + 4, i + 2)
+                End If
+                If counts AndAlso depth = 1 Then p += 1
+                result.Append(rtf, i, Math.Min([end], rtf.Length) - i)
+                i = [end]
+            End While
+            Return result.ToString
+        End Function
 
         Private Sub WriteRange(ByVal w As XmlWriter, ByVal r As TrackedRange)
             w.WriteAttributeString("start", r.Start.ToString)
