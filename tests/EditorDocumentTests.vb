@@ -414,10 +414,20 @@ Public Class EditorDocumentTests
         Assert.False(Editor.StatusBar.Visible)
         Click("ViewRulerbar")
         Assert.False(Editor.RulerBar.Visible)
+        ' the text is shown at the zoom, the document keeps its sizes
+        Type("Zoomed text")
+        Dim box As RichTextBox = AllControls(Editor).OfType(Of RichTextBox).First()
+        Dim width As Func(Of Integer) = Function() box.GetPositionFromCharIndex(6).X - box.GetPositionFromCharIndex(0).X
+        Dim shown As Integer = width()
+        Dim data As Byte() = Nothing
+        Editor.Save(data, BinaryStreamType.InternalFormat)
+        Dim sizes As Func(Of String, String) = Function(xml) String.Join(" ", Text.RegularExpressions.Regex.Matches(xml, "\\fs\d+").Cast(Of Text.RegularExpressions.Match).Select(Function(m) m.Value).Distinct())
+        Dim real As String = sizes(Text.Encoding.UTF8.GetString(data))
         For Each zoom As Integer In {25, 50, 75, 100, 150, 200, 300}
             Click("ViewZoom" & zoom)
             Assert.Equal(zoom, Editor.ZoomFactor)
         Next
+        Assert.InRange(width(), shown * 5 \ 2, shown * 7 \ 2)
         Click("ViewZoomPageWidth")
         Assert.True(Editor.IsZoomedPageWidth)
         Assert.Equal((Editor.Width - 100) * 100 \ 850, Editor.ZoomFactor)
@@ -434,6 +444,7 @@ Public Class EditorDocumentTests
         Type("Body")
         Dim saved As TextControl = SaveAs("view.doc")
         Assert.Equal("Letterhead", PartText(saved.HeadersAndFooters.GetItem(HeaderFooterType.Header)))
+        Assert.Equal(real, sizes(IO.File.ReadAllText(IO.Path.Combine(_Data, "view.doc"))))
     End Sub
 
     ' ---- Insert -------------------------------------------------------------------------------------

@@ -73,10 +73,10 @@ Namespace TXTextControl
             WithBox(Sub(box)
                         Dim f As Font = SelectionFontOf(box)
                         Dim size As Single
-                        If Not Single.TryParse(_FontSize.Text, size) OrElse size <= 0 Then size = f.Size
+                        If Not Single.TryParse(_FontSize.Text, size) OrElse size <= 0 Then size = f.Size / box.ZoomFactor
                         Dim name As String = If(_FontName.Text.Length > 0, _FontName.Text, f.FontFamily.Name)
                         Try
-                            box.SelectionFont = New Font(name, size, f.Style)
+                            box.SelectionFont = New Font(name, size * box.ZoomFactor, f.Style)
                         Catch
                         End Try
                     End Sub)
@@ -87,7 +87,7 @@ Namespace TXTextControl
             Dim f As Font = SelectionFontOf(box)
             _Updating = True
             _FontName.Text = f.FontFamily.Name
-            _FontSize.Text = f.SizeInPoints.ToString("0.#")
+            _FontSize.Text = (f.SizeInPoints / box.ZoomFactor).ToString("0.#")
             _Bold.Checked = f.Bold
             _Italic.Checked = f.Italic
             _Underline.Checked = f.Underline

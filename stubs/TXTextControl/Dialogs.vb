@@ -73,11 +73,11 @@ Namespace TXTextControl
             Dim box As RichTextBox = tc.ActivePart.Box
             Using dlg As New System.Windows.Forms.FontDialog
                 dlg.ShowColor = True
-                dlg.Font = SelectionFontOf(box)
+                dlg.Font = ScaledFont(SelectionFontOf(box), 1 / box.ZoomFactor)
                 dlg.Color = box.SelectionColor
                 Dim result As DialogResult = dlg.ShowDialog(tc.TopLevelControl)
                 If result = DialogResult.OK Then
-                    box.SelectionFont = dlg.Font
+                    box.SelectionFont = ScaledFont(dlg.Font, box.ZoomFactor)
                     box.SelectionColor = dlg.Color
                     tc.PartChanged(tc.ActivePart)
                 End If
@@ -179,7 +179,7 @@ Namespace TXTextControl
                         Case Else : newFont = baseFont
                     End Select
                     box.Select(ps, pe - ps)
-                    box.SelectionFont = newFont
+                    box.SelectionFont = ScaledFont(newFont, box.ZoomFactor)
                     box.Select(s, e - s)
                     tc.PartChanged(tc.ActivePart)
                 End If

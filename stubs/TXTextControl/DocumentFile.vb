@@ -115,13 +115,25 @@ Namespace TXTextControl
             w.WriteEndElement()
         End Sub
 
-        ' The RTF of a part as readers take it back. Mono's RichTextBox writes each character past
-        ' U+007F as \' and its whole hex code (\'2022 for a bullet; \\'2022 in a run that has a
-        ' backslash), which a reader takes as one byte and text: the RTF is walked along the part's
-        ' text and those characters are written as \uN?.
+        ' The RTF of a part as readers take it back, with the font sizes (\fs, in half points) at their
+        ' real size: the body box holds the fonts at the zoom.
         Public Function RtfOf(ByVal part As TextPart) As String
-            Dim rtf As String = part.Box.Rtf
-            Dim text As String = part.Box.Text
+            Dim zoom As Single = part.Box.ZoomFactor
+            Dim runs As SortedList(Of Integer, Font) = If(zoom = 1, Nothing, part.FontRuns)
+            Return WalkRtf(part.Box.Rtf, part.Box.Text, Function(word, p)
+                                                             If runs Is Nothing OrElse Not word.StartsWith("\fs") Then Return word
+                                                             Dim size As Double = CInt(word.Substring(3).Trim) / 2 / zoom
+                                                             If runs.ContainsKey(p) Then size = runs(p).SizeInPoints / zoom
+                                                             Return "\fs" & Math.Floor(size * 2 + 0.01) & " "
+                                                         End Function)
+        End Function
+
+        ' Walks RTF as Mono's RichTextBox writes it along the text it was written from. Mono writes each
+        ' character past U+007F as \' and its whole hex code (\'2022 for a bullet; \\'2022 in a run
+        ' that has a backslash), which a reader takes as one byte and text: those are written as \uN?.
+        ' Each control word of the text is passed to edit with its position in the text, and what edit
+        ' gives is written for it.
+        Public Function WalkRtf(ByVal rtf As String, ByVal text As String, ByVal edit As Func(Of String, Integer, String)) As String
             Dim result As New System.Text.StringBuilder(rtf.Length)
             Dim depth As Integer = 0 ' the text is in the outer group; font and colour tables are inside it
             Dim p As Integer = 0 ' position in the text
@@ -140,13 +152,19 @@ Namespace TXTextControl
                     While [end] < rtf.Length AndAlso Char.IsLetter(rtf([end]))
                         [end] += 1
                     End While
-                    Dim word As String = rtf.Substring(i + 1, [end] - i - 1)
                     If [end] < rtf.Length AndAlso rtf([end]) = "-"c Then [end] += 1
                     While [end] < rtf.Length AndAlso Char.IsDigit(rtf([end]))
                         [end] += 1
                     End While
                     If [end] < rtf.Length AndAlso rtf([end]) = " "c Then [end] += 1
-                    counts = word = "par" OrElse word = "tab" OrElse word = "line"
+                    Dim word As String = rtf.Substring(i, [end] - i)
+                    counts = IsCharacter(word)
+                    If depth = 1 Then
+                        result.Append(edit(word, p))
+                        If counts Then p += 1
+                        i = [end]
+                        Continue While
+                    End If
                 ElseIf c = "\"c Then
                     Dim code As Integer = If(depth = 1 AndAlso p < text.Length, AscW(text(p)), 0)
                     Dim hexAt As Integer = -1
@@ -169,6 +187,12 @@ Namespace TXTextControl
                 i = [end]
             End While
             Return result.ToString
+        End Function
+
+        ' A control word that stands for a character of the text.
+        Public Function IsCharacter(ByVal word As String) As Boolean
+            Dim name As String = word.TrimEnd(" "c)
+            Return name = "\par" OrElse name = "\tab" OrElse name = "\line"
         End Function
 
         Private Sub WriteRange(ByVal w As XmlWriter, ByVal r As TrackedRange)

@@ -26,7 +26,7 @@ Namespace TXTextControl
         Public ReadOnly Left As Single, Top As Single, Width As Single, Height As Single
 
         Public Sub New(ByVal tc As TextControl)
-            Font = tc.Body.Box.Font
+            Font = tc.Font ' the text box holds it at the zoom
             LineHeight = Font.GetHeight(100)
             Left = CSng(tc.PageMargins.Left)
             Top = CSng(tc.PageMargins.Top)

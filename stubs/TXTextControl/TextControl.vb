@@ -298,7 +298,7 @@ Namespace TXTextControl
 
         Protected Overrides Sub OnFontChanged(ByVal e As EventArgs)
             MyBase.OnFontChanged(e)
-            Body.Box.Font = Font
+            Body.Box.Font = ScaledFont(Font, Body.Box.ZoomFactor)
         End Sub
 
 #End Region
@@ -476,11 +476,7 @@ Namespace TXTextControl
             Set(ByVal value As Integer)
                 value = Math.Max(10, Math.Min(400, value))
                 _ZoomFactor = value
-                Try
-                    Body.Box.ZoomFactor = CSng(value / 100)
-                Catch
-                    ' some RichTextBox builds do not scale
-                End Try
+                Body.SetZoom(CSng(value / 100))
                 Relayout()
                 OnZoomed(EventArgs.Empty)
             End Set
@@ -664,7 +660,7 @@ Namespace TXTextControl
         Public Sub ResetContents()
             _HeadersAndFooters.RemoveAll()
             Body.SetContent(Nothing, String.Empty)
-            Body.Box.Font = Font
+            Body.Box.Font = ScaledFont(Font, Body.Box.ZoomFactor)
             _Layout = Nothing
             PartChanged(Body)
         End Sub

@@ -296,11 +296,80 @@ Namespace TXTextControl
                 _Suppress -= 1
             End Try
             Dim inserted As Integer = Box.TextLength - (before - length)
+            ScaleFonts(start, inserted, Box.ZoomFactor)
             Adjust(start, length, inserted, Nothing)
             _LastText = Box.Text
             _LastSelStart = Box.SelectionStart
             Owner.PartChanged(Me)
             Return inserted
+        End Function
+
+        ' Shows the text at a zoom (1: real size). Mono's RichTextBox only stores its ZoomFactor, so
+        ' the fonts in the box are scaled instead: the document's sizes are the box's over its zoom.
+        Public Sub SetZoom(ByVal zoom As Single)
+            Dim factor As Single = zoom / Box.ZoomFactor
+            Box.ZoomFactor = zoom
+            If Box.TextLength = 0 Then Box.Font = ScaledFont(Box.Font, factor)
+            ScaleFonts(0, Box.TextLength, factor)
+        End Sub
+
+        ' Scales the fonts of a stretch of the text, run by run.
+        Private Sub ScaleFonts(ByVal start As Integer, ByVal length As Integer, ByVal factor As Single)
+            If factor = 1 OrElse length = 0 Then Exit Sub
+            Dim runs As SortedList(Of Integer, Font) = FontRuns()
+            Dim selStart As Integer = Box.SelectionStart, selLength As Integer = Box.SelectionLength
+            _Suppress += 1
+            Try
+                For k As Integer = 0 To runs.Count - 1
+                    Dim a As Integer = Math.Max(start, runs.Keys(k))
+                    Dim b As Integer = Math.Min(start + length, If(k + 1 < runs.Count, runs.Keys(k + 1), Box.TextLength))
+                    If b <= a Then Continue For
+                    Box.Select(a, b - a)
+                    Box.SelectionFont = ScaledFont(runs.Values(k), factor)
+                Next
+                Box.Select(selStart, selLength)
+            Finally
+                _Suppress -= 1
+            End Try
+        End Sub
+
+        ' The runs of text of one format in the box (where its RTF has control words) by their start,
+        ' each with its font. Mono's RichTextBox tells the font inside a run, at its edges at times
+        ' that of the run next to it: a run of one character takes the one of the size its RTF has.
+        Public Function FontRuns() As SortedList(Of Integer, Font)
+            Dim starts As New List(Of Integer), sizes As New List(Of Integer)
+            Dim size As Integer
+            DocumentFile.WalkRtf(Box.Rtf, Box.Text, Function(word, p)
+                                                        If word.StartsWith("\fs") Then size = CInt(word.Substring(3).Trim)
+                                                        If starts.Count > 0 AndAlso starts(starts.Count - 1) = p Then
+                                                            sizes(sizes.Count - 1) = size
+                                                        ElseIf Not DocumentFile.IsCharacter(word) Then
+                                                            starts.Add(p)
+                                                            sizes.Add(size)
+                                                        End If
+                                                        Return word
+                                                    End Function)
+            Dim runs As New SortedList(Of Integer, Font)
+            Dim selStart As Integer = Box.SelectionStart, selLength As Integer = Box.SelectionLength
+            _Suppress += 1
+            Try
+                For k As Integer = 0 To starts.Count - 1
+                    Dim a As Integer = starts(k), b As Integer = If(k + 1 < starts.Count, starts(k + 1), Box.TextLength)
+                    If b <= a Then Continue For
+                    Box.Select(a + 1, 0)
+                    If b - a = 1 Then
+                        For Each at As Integer In New Integer() {a, a + 1}
+                            Box.Select(at, a + 1 - at)
+                            If Math.Floor(SelectionFontOf(Box).SizeInPoints * 2 + 0.01) = sizes(k) Then Exit For
+                        Next
+                    End If
+                    runs(a) = SelectionFontOf(Box)
+                Next
+                Box.Select(selStart, selLength)
+            Finally
+                _Suppress -= 1
+            End Try
+            Return runs
         End Function
 
         ' The paragraph alignments, which the RTF of Mono's RichTextBox leaves out: "start:alignment"
@@ -353,6 +422,7 @@ Namespace TXTextControl
                         Box.Select(plain.Length, 1)
                         Box.SelectedText = String.Empty
                     End If
+                    ScaleFonts(0, Box.TextLength, Box.ZoomFactor)
                 Else
                     Box.Clear()
                     If plain IsNot Nothing Then Box.Text = plain
@@ -386,6 +456,12 @@ Namespace TXTextControl
             Catch
             End Try
             Return box.Font
+        End Function
+
+        ' A font at a scale (the body box holds the document's fonts at the zoom, see TextPart.SetZoom).
+        Public Function ScaledFont(ByVal f As Font, ByVal factor As Single) As Font
+            If factor = 1 Then Return f
+            Return New Font(f.FontFamily, f.Size * factor, f.Style, f.Unit)
         End Function
     End Module
 
