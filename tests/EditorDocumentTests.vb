@@ -459,6 +459,10 @@ Public Class EditorDocumentTests
         Assert.Equal({"Open"}, Click("InsertImage", PickFile(MakePicture())))
         Type(" ")
         Click("InsertTextFrame")
+        Dim line As Integer = Editor.InputPosition.Line
+        Editor.Selection.Text = "Framed words wrap in the frame"
+        Assert.True(Editor.InputPosition.Line > line, "not laid out in the frame")
+        Type("")
         Dim pages As Integer = Editor.Pages
         Click("InsertPageBreak")
         Assert.Equal(pages + 1, Editor.Pages)
@@ -486,7 +490,8 @@ Public Class EditorDocumentTests
                      PartText(saved.HeadersAndFooters.GetItem(HeaderFooterType.Header)))
         Dim xml As String = IO.File.ReadAllText(IO.Path.Combine(_Data, "insert.doc"))
         Assert.Contains("<Image ", xml)
-        Assert.Contains("<Frame ", xml)
+        saved.Selection = New Selection(BodyText(saved).Replace(vbCrLf, vbLf).IndexOf("Framed"), 0)
+        Assert.NotNull(saved.TextFrames.GetItem)
         Assert.Equal(2, saved.Pages)
         Assert.Equal(1, saved.TextFields.Count)
     End Sub

@@ -87,7 +87,8 @@ Namespace TXTextControl
     End Class
 
     ' A framed block of text. In this stand-in the frame's text stays in the flow of the main text,
-    ' marked by a shaded background; its size (in twips) is kept for printing the frame around it.
+    ' marked by a shaded background (text typed at its start goes into it); its size (in twips) is
+    ' kept for laying out and printing its text inside the frame drawn around it.
     Public Class TextFrame
         Friend ReadOnly Range As TrackedRange
 

@@ -1,5 +1,5 @@
 ' Stand-in for TX Text Control .NET: lays the main text out in pages (page size, margins, page
-' breaks, tables, images) and draws the pages with their headers and footers for printing, print
+' breaks, tables, images, text frames) and draws the pages with their headers and footers for printing, print
 ' preview and PDF export. Text is drawn in the control's font, without character formatting, with
 ' the indents and tab stops of its paragraphs.
 Imports System.Drawing.Printing
@@ -39,6 +39,8 @@ Namespace TXTextControl
             Dim text As String = part.Text
             Dim tables As List(Of Table) = part.Items(Of Table)()
             Dim images As List(Of Image) = part.Items(Of Image)()
+            Dim frames As List(Of TextFrame) = part.Items(Of TextFrame)()
+            Dim frameTop As Single = 0
             Using bmp As New Bitmap(1, 1)
                 Using g As Graphics = Graphics.FromImage(bmp)
                     Dim measure As New TextMeasure(g, Font)
@@ -67,6 +69,9 @@ Namespace TXTextControl
                                 stops = list.ToArray
                             End If
                         Next
+                        ' the text of a text frame is laid out in its width, the text after it below it
+                        Dim frame As TextFrame = frames.FirstOrDefault(Function(f) p >= f.Range.Start AndAlso p < f.Range.Start + f.Range.Length)
+                        If frame IsNot Nothing Then room = Math.Min(room, frame.Size.Width / 14.4F)
                         For Each seg As Integer() In Wrap(text, p, paraEnd, measure, stops, room, inTable)
                             Dim line As New LayoutLine
                             line.Indent = If(seg(0) = p, indent, indent + hanging)
@@ -81,15 +86,22 @@ Namespace TXTextControl
                                     line.Height = Math.Max(LineHeight, im.Size.Height / 14.4F)
                                 End If
                             Next
+                            ' room for the border drawn 5 units around a frame
+                            Dim frameStart As Boolean = frame IsNot Nothing AndAlso line.Start = frame.Range.Start
+                            If frameStart Then y += 6
                             If y + line.Height > Height AndAlso y > 0 Then
                                 page += 1
                                 y = 0
                             End If
                             line.Page = page
                             line.Top = y
+                            If frameStart Then frameTop = y
                             y += line.Height
                             Lines.Add(line)
                         Next
+                        If frame IsNot Nothing AndAlso paraEnd >= frame.Range.Start + frame.Range.Length - 1 Then
+                            y = Math.Max(y, frameTop + frame.Size.Height / 14.4F + 6)
+                        End If
                         If paraEnd >= text.Length Then Exit Do
                         If text(paraEnd) = ChrW(12) Then
                             page += 1

@@ -110,8 +110,8 @@ Namespace TXTextControl
                     r.Length += delta
                 ElseIf editStart >= rEnd Then
                     ' edit after the range
-                ElseIf editStart + removed <= r.Start AndAlso Not (TypeOf r.Item Is Table AndAlso removed = 0 AndAlso editStart = r.Start) Then
-                    ' text typed at the start of a table goes into its first cell
+                ElseIf editStart + removed <= r.Start AndAlso Not ((TypeOf r.Item Is Table OrElse TypeOf r.Item Is TextFrame) AndAlso removed = 0 AndAlso editStart = r.Start) Then
+                    ' text typed at the start of a table goes into its first cell, at that of a text frame into it
                     r.Start += delta
                 ElseIf editStart >= r.Start AndAlso editStart + removed <= rEnd Then
                     r.Length += delta
