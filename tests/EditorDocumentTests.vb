@@ -697,6 +697,18 @@ Public Class EditorDocumentTests
     <Fact>
     Public Sub ToolsCommands()
         Type("The sentnce is good news." & vbLf & "Last line")
+        ' checking as you type marks the misspelt word on the screen, not in the document
+        Dim box As RichTextBox = AllControls(Editor).OfType(Of RichTextBox).First()
+        Dim at As Point = box.PointToScreen(box.GetPositionFromCharIndex(4))
+        WaitFor(Function()
+                    Pump()
+                    Using shot As New Bitmap(40, 20), g As Graphics = Graphics.FromImage(shot)
+                        g.CopyFromScreen(at, Point.Empty, shot.Size)
+                        Return Enumerable.Range(0, 800).Any(Function(i) shot.GetPixel(i Mod 40, i \ 40).ToArgb = Color.Red.ToArgb)
+                    End Using
+                End Function)
+        SelectText("sentnce")
+        Assert.Equal(FontUnderlineStyle.None, Editor.Selection.Underline)
         Assert.Equal({"Spell Check", "Spell Check: The spelling check is complete."}, Click("ToolsSpellCheck", Press("Change"), Press("OK")))
         Assert.StartsWith("The sentence is good news.", BodyText(Editor))
 

@@ -12,17 +12,21 @@ Namespace Keyoti.RapidSpell
         Sub [Select](ByVal start As Integer, ByVal length As Integer)
     End Interface
 
-    ' A text the as-you-type checker watches.
+    ' A text the as-you-type checker watches and marks misspelt words in.
     Public Interface IAYTTextBox
         ReadOnly Property Text() As String
         Event TextChanged As EventHandler
+        ' Marks the words at the (start, length) pairs of Text on the screen, and only there.
+        Sub MarkWords(ByVal words As List(Of Point))
     End Interface
 
-    ' Reaches the TX control through its public members only.
+    ' Reaches the TX control through its public members, and the text box of its main text (the
+    ' stand-in's own) to mark words on.
     Public Class TXTextControlAdapter
         Implements ISpellCheckableTextComponent, IAYTTextBox
 
         Private ReadOnly _TextControl As TXTextControl.TextControl
+        Private _Marks As WordMarks
 
         Public Event TextChanged As EventHandler Implements IAYTTextBox.TextChanged
 
@@ -43,6 +47,11 @@ Namespace Keyoti.RapidSpell
                 Return plain.Replace(ControlChars.CrLf, ControlChars.Lf)
             End Get
         End Property
+
+        Public Sub MarkWords(ByVal words As List(Of Point)) Implements IAYTTextBox.MarkWords
+            If _Marks Is Nothing Then _Marks = New WordMarks(_TextControl.Body)
+            _Marks.Show(words)
+        End Sub
 
         Public ReadOnly Property SelectionStart() As Integer Implements ISpellCheckableTextComponent.SelectionStart
             Get
@@ -131,9 +140,9 @@ Namespace Keyoti.RapidSpell
         End Function
     End Class
 
-    ' Re-checks the watched text half a second after the typing stops and keeps the words not in
-    ' the dictionary. It works in the background: if the dictionary cannot be read it stops
-    ' checking (with a trace warning) rather than interrupt the editing.
+    ' Re-checks the watched text half a second after the typing stops, keeps the words not in the
+    ' dictionary and has them marked. It works in the background: if the dictionary cannot be read
+    ' it stops checking (with a trace warning) rather than interrupt the editing.
     Public Class RapidSpellAsYouType
         Inherits System.ComponentModel.Component
 
@@ -165,10 +174,14 @@ Namespace Keyoti.RapidSpell
             Dim text As String = _TextComponent.Text
             Try
                 MisspeltWords.Clear()
+                Dim marks As New List(Of Point)
                 For Each word As Point In Dictionaries.FindWords(text, IgnoreXML)
                     Dim s As String = text.Substring(word.X, word.Y)
-                    If Dictionaries.IsMisspelt(s) AndAlso Not MisspeltWords.Contains(s) Then MisspeltWords.Add(s)
+                    If Not Dictionaries.IsMisspelt(s) Then Continue For
+                    marks.Add(word)
+                    If Not MisspeltWords.Contains(s) Then MisspeltWords.Add(s)
                 Next
+                _TextComponent.MarkWords(marks)
             Catch ex As Exception
                 Trace.TraceWarning("Spell checking as you type stopped: " & ex.Message)
                 TextComponent = Nothing
@@ -178,6 +191,70 @@ Namespace Keyoti.RapidSpell
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)
             If disposing Then _Pause.Dispose()
             MyBase.Dispose(disposing)
+        End Sub
+    End Class
+
+    ' Red wavy lines under words of a TX text part, drawn on the screen each time its text box has
+    ' painted itself (Mono's RichTextBox raises no Paint event), so they are never in the text. A
+    ' mark is drawn while its word is still where it was found.
+    Friend Class WordMarks
+        Inherits NativeWindow
+
+        Private ReadOnly _Part As TXTextControl.TextPart
+        Private ReadOnly _Words As New List(Of KeyValuePair(Of Integer, String))
+        Private ReadOnly _Heights As New List(Of Integer)
+
+        Public Sub New(ByVal part As TXTextControl.TextPart)
+            _Part = part
+            AddHandler part.Box.HandleCreated, Sub() AssignHandle(part.Box.Handle)
+            AddHandler part.Box.HandleDestroyed, Sub() ReleaseHandle()
+            If part.Box.IsHandleCreated Then AssignHandle(part.Box.Handle)
+        End Sub
+
+        ' The words at (start, length) pairs of the part's text, with the height of their fonts.
+        Public Sub Show(ByVal words As List(Of Point))
+            Dim text As String = _Part.Box.Text
+            Dim runs As SortedList(Of Integer, Font) = If(words.Count > 0, _Part.FontRuns, Nothing)
+            _Words.Clear()
+            _Heights.Clear()
+            For Each w As Point In words
+                _Words.Add(New KeyValuePair(Of Integer, String)(w.X, text.Substring(w.X, w.Y)))
+                Dim font As Font = _Part.Box.Font
+                For Each run As KeyValuePair(Of Integer, Font) In runs
+                    If run.Key <= w.X Then font = run.Value
+                Next
+                _Heights.Add(font.Height)
+            Next
+            _Part.Box.Invalidate()
+        End Sub
+
+        Protected Overrides Sub WndProc(ByRef m As Message)
+            MyBase.WndProc(m)
+            Const WM_PAINT As Integer = &HF
+            If m.Msg = WM_PAINT AndAlso _Words.Count > 0 Then Draw()
+        End Sub
+
+        Private Sub Draw()
+            Dim box As RichTextBox = _Part.Box
+            Dim text As String = box.Text
+            Using g As Graphics = box.CreateGraphics
+                For k As Integer = 0 To _Words.Count - 1
+                    Dim start As Integer = _Words(k).Key, word As String = _Words(k).Value
+                    If start + word.Length > text.Length OrElse String.CompareOrdinal(text, start, word, 0, word.Length) <> 0 Then Continue For
+                    Dim a As Point = box.GetPositionFromCharIndex(start)
+                    Dim b As Point = box.GetPositionFromCharIndex(start + word.Length)
+                    If b.Y <> a.Y Then b.X = box.GetPositionFromCharIndex(start + word.Length - 1).X + 4
+                    ' under the word's font; above the next line
+                    Dim y As Integer = a.Y + _Heights(k) - 2
+                    Dim nextLine As Integer = box.GetFirstCharIndexFromLine(box.GetLineFromCharIndex(start) + 1)
+                    If nextLine > start Then y = Math.Min(y, box.GetPositionFromCharIndex(nextLine).Y - 3)
+                    Dim points As New List(Of Point)
+                    For x As Integer = a.X To Math.Max(a.X + 4, b.X) Step 2
+                        points.Add(New Point(x, y + If((x - a.X) Mod 4 = 0, 0, 2)))
+                    Next
+                    g.DrawLines(Pens.Red, points.ToArray)
+                Next
+            End Using
         End Sub
     End Class
 
