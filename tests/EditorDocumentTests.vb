@@ -283,8 +283,10 @@ Public Class EditorDocumentTests
 
     <Fact>
     Public Sub SaveAsSaveOpenAndCloseWithTheSavePrompt()
-        Type("Dear customer,")
-        Assert.Contains("Dear customer,", BodyText(SaveAs("letter.doc")))
+        Type("Dear customer, € — ü ő")
+        Click("FormatListStyleFormat6")
+        Const Letter As String = "•" & vbTab & "Dear customer, € — ü ő"
+        Assert.Contains(Letter, BodyText(SaveAs("letter.doc")))
         Assert.False(Editor.IsDirty)
 
         Type(" thank you.")
@@ -298,7 +300,7 @@ Public Class EditorDocumentTests
         Open(New DocumentForm())
         Assert.Equal({"Open"}, Click("FileOpenDocument", PickFile(IO.Path.Combine(_Data, "letter.doc"))))
         Assert.Equal("letter.doc", _Form.Text)
-        Assert.Contains("Dear customer, thank you. Regards", BodyText(Editor))
+        Assert.Contains(Letter & " thank you. Regards", BodyText(Editor))
     End Sub
 
 
@@ -442,10 +444,20 @@ Public Class EditorDocumentTests
         Assert.False(Editor.StatusBar.Visible)
         Click("ViewRulerbar")
         Assert.False(Editor.RulerBar.Visible)
+        ' the text is shown at the zoom, the document keeps its sizes
+        Type("Zoomed text")
+        Dim box As RichTextBox = AllControls(Editor).OfType(Of RichTextBox).First()
+        Dim width As Func(Of Integer) = Function() box.GetPositionFromCharIndex(6).X - box.GetPositionFromCharIndex(0).X
+        Dim shown As Integer = width()
+        Dim data As Byte() = Nothing
+        Editor.Save(data, BinaryStreamType.InternalFormat)
+        Dim sizes As Func(Of String, String) = Function(xml) String.Join(" ", Text.RegularExpressions.Regex.Matches(xml, "\\fs\d+").Cast(Of Text.RegularExpressions.Match).Select(Function(m) m.Value).Distinct())
+        Dim real As String = sizes(Text.Encoding.UTF8.GetString(data))
         For Each zoom As Integer In {25, 50, 75, 100, 150, 200, 300}
             Click("ViewZoom" & zoom)
             Assert.Equal(zoom, Editor.ZoomFactor)
         Next
+        Assert.InRange(width(), shown * 5 \ 2, shown * 7 \ 2)
         Click("ViewZoomPageWidth")
         Assert.True(Editor.IsZoomedPageWidth)
         Assert.Equal((Editor.Width - 100) * 100 \ 850, Editor.ZoomFactor)
@@ -462,6 +474,7 @@ Public Class EditorDocumentTests
         Type("Body")
         Dim saved As TextControl = SaveAs("view.doc")
         Assert.Equal("Letterhead", PartText(saved.HeadersAndFooters.GetItem(HeaderFooterType.Header)))
+        Assert.Equal(real, sizes(IO.File.ReadAllText(IO.Path.Combine(_Data, "view.doc"))))
     End Sub
 
     ' ---- Insert -------------------------------------------------------------------------------------
@@ -476,6 +489,10 @@ Public Class EditorDocumentTests
         Assert.Equal({"Open"}, Click("InsertImage", PickFile(MakePicture())))
         Type(" ")
         Click("InsertTextFrame")
+        Dim line As Integer = Editor.InputPosition.Line
+        Editor.Selection.Text = "Framed words wrap in the frame"
+        Assert.True(Editor.InputPosition.Line > line, "not laid out in the frame")
+        Type("")
         Dim pages As Integer = Editor.Pages
         Click("InsertPageBreak")
         Assert.Equal(pages + 1, Editor.Pages)
@@ -503,7 +520,8 @@ Public Class EditorDocumentTests
                      PartText(saved.HeadersAndFooters.GetItem(HeaderFooterType.Header)))
         Dim xml As String = IO.File.ReadAllText(IO.Path.Combine(_Data, "insert.doc"))
         Assert.Contains("<Image ", xml)
-        Assert.Contains("<Frame ", xml)
+        saved.Selection = New Selection(BodyText(saved).Replace(vbCrLf, vbLf).IndexOf("Framed"), 0)
+        Assert.NotNull(saved.TextFrames.GetItem)
         Assert.Equal(2, saved.Pages)
         Assert.Equal(1, saved.TextFields.Count)
     End Sub
@@ -714,13 +732,26 @@ Public Class EditorDocumentTests
 
     <Fact>
     Public Sub ToolsCommands()
-        Type("The sentnce is good." & vbLf & "Last line")
+        Type("The sentnce is good news." & vbLf & "Last line")
+        ' checking as you type marks the misspelt word on the screen, not in the document
+        Dim box As RichTextBox = AllControls(Editor).OfType(Of RichTextBox).First()
+        Dim at As Point = box.PointToScreen(box.GetPositionFromCharIndex(4))
+        WaitFor(Function()
+                    Pump()
+                    Using shot As New Bitmap(40, 20), g As Graphics = Graphics.FromImage(shot)
+                        g.CopyFromScreen(at, Point.Empty, shot.Size)
+                        Return Enumerable.Range(0, 800).Any(Function(i) shot.GetPixel(i Mod 40, i \ 40).ToArgb = Color.Red.ToArgb)
+                    End Using
+                End Function)
+        SelectText("sentnce")
+        Assert.Equal(FontUnderlineStyle.None, Editor.Selection.Underline)
         Assert.Equal({"Spell Check", "Spell Check: The spelling check is complete."}, Click("ToolsSpellCheck", Press("Change"), Press("OK")))
-        Assert.StartsWith("The sentence is good.", BodyText(Editor))
+        Assert.StartsWith("The sentence is good news.", BodyText(Editor))
 
-        SelectText("good")
+        SelectText("good ")
         Assert.Equal({"Thesaurus - good"}, Click("ToolsThesuarusCheck", Press("Replace")))
         Assert.DoesNotContain("good", BodyText(Editor))
+        Assert.Contains(" news.", BodyText(Editor))
 
         Dim counts As String = Nothing
         Click("ToolsDocumentStatistics", Dialog(Of DocumentStatisticsDialog)(Sub(d)

@@ -17,7 +17,7 @@ Namespace TXTextControl
                 Case StreamType.InternalFormat, StreamType.InternalUnicodeFormat
                     Return SaveInternal(tc, settings)
                 Case StreamType.RichTextFormat, StreamType.MSWord
-                    Return System.Text.Encoding.UTF8.GetBytes(tc.Body.Box.Rtf)
+                    Return System.Text.Encoding.UTF8.GetBytes(RtfOf(tc.Body))
                 Case StreamType.PlainText
                     Return System.Text.Encoding.UTF8.GetBytes(tc.Body.Text.Replace(ControlChars.Lf, ControlChars.CrLf))
                 Case StreamType.AdobePDF
@@ -61,7 +61,7 @@ Namespace TXTextControl
                 w.WriteAttributeString("type", CInt(hf.Type).ToString)
                 w.WriteAttributeString("distance", hf.Distance.ToString)
             End If
-            w.WriteElementString("Rtf", part.Box.Rtf)
+            w.WriteElementString("Rtf", RtfOf(part))
             w.WriteElementString("Text", part.Text)
             w.WriteElementString("Alignments", part.Alignments)
             w.WriteElementString("Paragraphs", part.ParagraphFormats)
@@ -114,6 +114,86 @@ Namespace TXTextControl
             Next
             w.WriteEndElement()
         End Sub
+
+        ' The RTF of a part as readers take it back, with the font sizes (\fs, in half points) at their
+        ' real size: the body box holds the fonts at the zoom.
+        Public Function RtfOf(ByVal part As TextPart) As String
+            Dim zoom As Single = part.Box.ZoomFactor
+            Dim runs As SortedList(Of Integer, Font) = If(zoom = 1, Nothing, part.FontRuns)
+            Return WalkRtf(part.Box.Rtf, part.Box.Text, Function(word, p)
+                                                             If runs Is Nothing OrElse Not word.StartsWith("\fs") Then Return word
+                                                             Dim size As Double = CInt(word.Substring(3).Trim) / 2 / zoom
+                                                             If runs.ContainsKey(p) Then size = runs(p).SizeInPoints / zoom
+                                                             Return "\fs" & Math.Floor(size * 2 + 0.01) & " "
+                                                         End Function)
+        End Function
+
+        ' Walks RTF as Mono's RichTextBox writes it along the text it was written from. Mono writes each
+        ' character past U+007F as \' and its whole hex code (\'2022 for a bullet; \\'2022 in a run
+        ' that has a backslash), which a reader takes as one byte and text: those are written as \uN?.
+        ' Each control word of the text is passed to edit with its position in the text, and what edit
+        ' gives is written for it.
+        Public Function WalkRtf(ByVal rtf As String, ByVal text As String, ByVal edit As Func(Of String, Integer, String)) As String
+            Dim result As New System.Text.StringBuilder(rtf.Length)
+            Dim depth As Integer = 0 ' the text is in the outer group; font and colour tables are inside it
+            Dim p As Integer = 0 ' position in the text
+            Dim i As Integer = 0
+            While i < rtf.Length
+                Dim c As Char = rtf(i)
+                Dim [end] As Integer = i + 1
+                Dim counts As Boolean = True ' the token is a character of the text
+                If c = "{"c OrElse c = "}"c Then
+                    depth += If(c = "{"c, 1, -1)
+                    counts = False
+                ElseIf c = ControlChars.Cr OrElse c = ControlChars.Lf Then
+                    counts = False
+                ElseIf c = "\"c AndAlso i + 1 < rtf.Length AndAlso Char.IsLetter(rtf(i + 1)) Then
+                    ' a control word: letters, a number, a space ending it
+                    While [end] < rtf.Length AndAlso Char.IsLetter(rtf([end]))
+                        [end] += 1
+                    End While
+                    If [end] < rtf.Length AndAlso rtf([end]) = "-"c Then [end] += 1
+                    While [end] < rtf.Length AndAlso Char.IsDigit(rtf([end]))
+                        [end] += 1
+                    End While
+                    If [end] < rtf.Length AndAlso rtf([end]) = " "c Then [end] += 1
+                    Dim word As String = rtf.Substring(i, [end] - i)
+                    counts = IsCharacter(word)
+                    If depth = 1 Then
+                        result.Append(edit(word, p))
+                        If counts Then p += 1
+                        i = [end]
+                        Continue While
+                    End If
+                ElseIf c = "\"c Then
+                    Dim code As Integer = If(depth = 1 AndAlso p < text.Length, AscW(text(p)), 0)
+                    Dim hexAt As Integer = -1
+                    If String.CompareOrdinal(rtf, i, "\'", 0, 2) = 0 Then
+                        hexAt = i + 2
+                    ElseIf String.CompareOrdinal(rtf, i, "\\'", 0, 3) = 0 Then
+                        hexAt = i + 3
+                    End If
+                    If code > &H7F AndAlso hexAt > 0 AndAlso String.Compare(rtf, hexAt, Hex(code), 0, Hex(code).Length, StringComparison.OrdinalIgnoreCase) = 0 Then
+                        ' \u takes a signed 16-bit number
+                        result.Append("\u" & If(code > &H7FFF, code - &H10000, code) & "?")
+                        i = hexAt + Hex(code).Length
+                        p += 1
+                        Continue While
+                    End If
+                    [end] = If(hexAt = i + 2, i + 4, i + 2)
+                End If
+                If counts AndAlso depth = 1 Then p += 1
+                result.Append(rtf, i, Math.Min([end], rtf.Length) - i)
+                i = [end]
+            End While
+            Return result.ToString
+        End Function
+
+        ' A control word that stands for a character of the text.
+        Public Function IsCharacter(ByVal word As String) As Boolean
+            Dim name As String = word.TrimEnd(" "c)
+            Return name = "\par" OrElse name = "\tab" OrElse name = "\line"
+        End Function
 
         Private Sub WriteRange(ByVal w As XmlWriter, ByVal r As TrackedRange)
             w.WriteAttributeString("start", r.Start.ToString)
