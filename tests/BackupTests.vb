@@ -47,6 +47,23 @@ Public Class BackupTests
     End Sub
 
     <Fact>
+    Public Sub SparesBackupDataAndDatabasesListAtTheDefaultInstall()
+        Dim run As String = NewTempFolder()
+        Dim install As String = IO.Path.Combine(run, "C:", "Program Files", "Project Tracker Pro")
+        Directory.CreateDirectory(IO.Path.Combine(install, "Data"))
+        Directory.CreateDirectory(IO.Path.Combine(install, "Help"))
+        File.WriteAllText(IO.Path.Combine(install, "Databases.xml"), "<x/>")
+        WriteRegistryValue(IO.Path.Combine(run, ".mono", "registry", "CurrentUser"), SettingsKey, "FrontEndPath", "C:\Program Files\Project Tracker Pro")
+
+        RunProgram("BackupBRIROTECInstall.exe", "", run, New Dictionary(Of String, String) From {
+            {"HOME", run}, {"MONO_REGISTRY_PATH", IO.Path.Combine(run, "registry")}})
+
+        Assert.Equal({"Backup", "Data", "Databases.xml"}, Directory.GetFileSystemEntries(install).Select(Function(e) IO.Path.GetFileName(e)).OrderBy(Function(e) e))
+        Dim backup As String = Directory.GetDirectories(IO.Path.Combine(install, "Backup")).Single()
+        Assert.True(Directory.Exists(IO.Path.Combine(backup, "Help")))
+    End Sub
+
+    <Fact>
     Public Sub DoesNothingWithoutAnInstall()
         Dim run As String = NewTempFolder()
         Dim output As String = RunProgram("BackupBRIROTECInstall.exe", "", run, New Dictionary(Of String, String) From {

@@ -66,6 +66,16 @@ Public Class EditorDocumentTests
         Editor.Selection.Text = text
     End Sub
 
+    ' Types at the caret as the keyboard does: a WM_CHAR message to the text box for each character.
+    Private Sub TypeKeys(text As String)
+        Dim box As RichTextBox = AllControls(Editor).OfType(Of RichTextBox).First()
+        Dim wndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For Each c As Char In text
+            wndProc.Invoke(box, New Object() {Message.Create(box.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+            Pump()
+        Next
+    End Sub
+
     Private Sub SelectText(text As String)
         Editor.Selection = New Selection(BodyText(Editor).Replace(vbCrLf, vbLf).IndexOf(text), text.Length)
     End Sub
@@ -490,7 +500,7 @@ Public Class EditorDocumentTests
         Type(" ")
         Click("InsertTextFrame")
         Dim line As Integer = Editor.InputPosition.Line
-        Editor.Selection.Text = "Framed words wrap in the frame"
+        TypeKeys("Framed words wrap in the frame")
         Assert.True(Editor.InputPosition.Line > line, "not laid out in the frame")
         Type("")
         Dim pages As Integer = Editor.Pages
@@ -520,6 +530,7 @@ Public Class EditorDocumentTests
                      PartText(saved.HeadersAndFooters.GetItem(HeaderFooterType.Header)))
         Dim xml As String = IO.File.ReadAllText(IO.Path.Combine(_Data, "insert.doc"))
         Assert.Contains("<Image ", xml)
+        Assert.Contains("text=""Framed words wrap in the frame """, xml)
         saved.Selection = New Selection(BodyText(saved).Replace(vbCrLf, vbLf).IndexOf("Framed"), 0)
         Assert.NotNull(saved.TextFrames.GetItem)
         Assert.Equal(2, saved.Pages)
@@ -749,9 +760,15 @@ Public Class EditorDocumentTests
         Assert.StartsWith("The sentence is good news.", BodyText(Editor))
 
         SelectText("good ")
-        Assert.Equal({"Thesaurus - good"}, Click("ToolsThesuarusCheck", Press("Replace")))
-        Assert.DoesNotContain("good", BodyText(Editor))
-        Assert.Contains(" news.", BodyText(Editor))
+        Dim listed() As String = Nothing
+        Assert.Equal({"Thesaurus - good"}, Click("ToolsThesuarusCheck", Sub(d)
+                                                                          listed = AllControls(d).OfType(Of ListBox).Single().Items.Cast(Of String).ToArray()
+                                                                          Press("Replace")(d)
+                                                                      End Sub))
+        ' words only, each once, no antonym
+        Assert.Equal(listed.Distinct(), listed)
+        Assert.DoesNotContain(listed, Function(w) w.Contains("(") OrElse w = "bad")
+        Assert.Contains("The sentence is bang-up news.", BodyText(Editor))
 
         Dim counts As String = Nothing
         Click("ToolsDocumentStatistics", Dialog(Of DocumentStatisticsDialog)(Sub(d)

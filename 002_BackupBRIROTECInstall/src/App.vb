@@ -28,11 +28,12 @@ Module App
             Dim strPath, strFilename As String
 
             ' Only the backup and data folders are spared. They are matched by full upper-cased
-            ' path, so they are skipped only when the front end sits at that fixed location.
+            ' path, with the platform's separator read as \, so they are skipped only when the
+            ' front end sits at that fixed location.
             For Each strPath In System.IO.Directory.GetDirectories(pstrFrontendPath)
 
                 ' Make sure to leave backup directory alone
-                If Not strPath.ToUpper.Equals("C:\PROGRAM FILES\PROJECT TRACKER PRO\BACKUP") And Not strPath.ToUpper.Equals("C:\PROGRAM FILES\PROJECT TRACKER PRO\DATA") Then
+                If Not strPath.Replace(System.IO.Path.DirectorySeparatorChar, "\"c).ToUpper.Equals("C:\PROGRAM FILES\PROJECT TRACKER PRO\BACKUP") And Not strPath.Replace(System.IO.Path.DirectorySeparatorChar, "\"c).ToUpper.Equals("C:\PROGRAM FILES\PROJECT TRACKER PRO\DATA") Then
 
                     ' Move the directory to the backup folder
                     Console.WriteLine("Backing-up " & strPath & "...")
@@ -53,7 +54,7 @@ Module App
                 Console.WriteLine("Backing-up " & strPath & "...")
                 strFilename = System.IO.Path.Combine(pstrBackupPath, System.IO.Path.GetFileName(strPath))
                 ' We do not want the database.xml file to get erased
-                If Not strPath.ToUpper.Equals("C:\PROGRAM FILES\PROJECT TRACKER PRO\DATABASES.XML") Then
+                If Not strPath.Replace(System.IO.Path.DirectorySeparatorChar, "\"c).ToUpper.Equals("C:\PROGRAM FILES\PROJECT TRACKER PRO\DATABASES.XML") Then
                     Try
                         System.IO.File.Move(strPath, strFilename)
                     Catch ex As Exception

@@ -58,7 +58,8 @@ Namespace Keyoti
         End Function
 
         ' MyThes: the .idx lists "word|offset" into the .dat, where "word|n" is followed by n lines
-        ' "(part of speech)|synonym|synonym...".
+        ' "(part of speech)|synonym|synonym...". A synonym may carry a note such as "(similar term)":
+        ' the word is kept without it, antonyms are left out, each word once.
         Public Function Synonyms(ByVal word As String) As List(Of String)
             Dim result As New List(Of String)
             If _ThesaurusIndex Is Nothing Then
@@ -79,7 +80,10 @@ Namespace Keyoti
                     For n As Integer = 1 To CInt(head(1))
                         Dim parts() As String = reader.ReadLine().Split("|"c)
                         For p As Integer = 1 To parts.Length - 1
-                            If Not result.Contains(parts(p)) Then result.Add(parts(p))
+                            If parts(p).EndsWith(" (antonym)") Then Continue For
+                            Dim note As Integer = parts(p).IndexOf(" (")
+                            Dim synonym As String = If(note > 0, parts(p).Substring(0, note), parts(p))
+                            If Not result.Contains(synonym) Then result.Add(synonym)
                         Next
                     Next
                 End Using

@@ -72,7 +72,8 @@ Namespace TXTextControl
 
         Private Sub Box_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
             If _Suppress > 0 Then Exit Sub
-            _LastSelStart = Box.SelectionStart
+            ' Mono moves the caret before it reports a change of the text: the caret before the edit is kept for it
+            If Box.TextLength = _LastText.Length Then _LastSelStart = Box.SelectionStart
             Owner.PartSelectionChanged(Me)
         End Sub
 
