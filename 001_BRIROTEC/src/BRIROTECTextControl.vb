@@ -615,7 +615,7 @@ Class BRIROTECTextControl
             End If
         Next newPaper
 
-        Return New PaperSize("Custom", paperSize.Height, paperSize.Width)
+        Return New PaperSize("Custom", paperSize.Width, paperSize.Height)
     End Function
 
     '---------------------------------------------------------------------------
@@ -1785,7 +1785,7 @@ Class BRIROTECTextControl
 
         Try
             '** confirm the file type
-            Select Case System.IO.Path.GetExtension(filePath)
+            Select Case LCase(System.IO.Path.GetExtension(filePath))
                 Case ".doc"
                     '** check against fileType
                     valid = (fileType = StreamType.InternalUnicodeFormat)
@@ -1857,8 +1857,8 @@ Class BRIROTECTextControl
 
     '---------------------------------------------------------------------------
     Public Sub Delete()
-        MyBase.Clear()
         Me.pDeleteSelectedFields()
+        MyBase.Clear()
 
         RaiseEvent UpdateEditMenu(Me)
     End Sub
@@ -2066,7 +2066,7 @@ Class BRIROTECTextControl
             Select Case autotext
                 Case AutoInsertText.CurrentDateTime
                     Dim text As String = Now.ToLongDateString & " " & Now.ToLongTimeString
-                    If Me.IsHeaderFooterActive Then
+                    If Me.IsHeaderFooterActive AndAlso Not IsNothing(Me._CurrentHeaderFooter) Then
                         Me._CurrentHeaderFooter.Selection.Text = text
                     Else
                         MyBase.Selection.Text = text
@@ -2074,7 +2074,7 @@ Class BRIROTECTextControl
 
                 Case AutoInsertText.CurrentDate
                     Dim text As String = Now.ToLongDateString
-                    If Me.IsHeaderFooterActive Then
+                    If Me.IsHeaderFooterActive AndAlso Not IsNothing(Me._CurrentHeaderFooter) Then
                         Me._CurrentHeaderFooter.Selection.Text = text
                     Else
                         MyBase.Selection.Text = text
@@ -2082,7 +2082,7 @@ Class BRIROTECTextControl
 
                 Case AutoInsertText.CurrentTime
                     Dim text As String = Now.ToLongTimeString
-                    If Me.IsHeaderFooterActive Then
+                    If Me.IsHeaderFooterActive AndAlso Not IsNothing(Me._CurrentHeaderFooter) Then
                         Me._CurrentHeaderFooter.Selection.Text = text
                     Else
                         MyBase.Selection.Text = text
@@ -2974,6 +2974,8 @@ Class BRIROTECTextControl
 
         Catch ex As Exception
             RaiseEvent ErrorOccurred(Me, ex)
+        Finally
+            If System.IO.File.Exists(tempFile) Then System.IO.File.Delete(tempFile)
         End Try
     End Sub
 
@@ -3147,6 +3149,7 @@ Class BRIROTECTextControl
 
     '---------------------------------------------------------------------------
     Protected Overrides Sub OnInputPositionChanged(ByVal e As System.EventArgs)
+        MyBase.OnInputPositionChanged(e)
         RaiseEvent UpdateEditMenu(Me)
     End Sub
 
@@ -3183,8 +3186,10 @@ Class BRIROTECTextControl
             Case Keys.Shift Or Keys.Tab
                 If Me.Selection.ListFormat.Type <> ListType.None Then
                     Me.DecreaseListIndent()
+                    Return True
+                Else
+                    Return MyBase.ProcessCmdKey(msg, keyData)
                 End If
-                Return True
 
                 '*******************************************************************
             Case Keys.Tab
