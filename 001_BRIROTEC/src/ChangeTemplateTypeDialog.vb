@@ -35,7 +35,7 @@ Friend Class ChangeTemplateTypeDialog
             Return CInt(Me.uxTemplateType.SelectedValue)
         End Get
         Set(ByVal Value As Integer)
-            Me.uxTemplateType.SelectedValue = Value
+            Me.uxTemplateType.SelectedValue = CShort(Value)
         End Set
     End Property
 End Class
