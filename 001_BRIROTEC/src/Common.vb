@@ -222,6 +222,8 @@ Module Common
             Return tpTemplate
         Catch ex As Exception
             pHandleError(ex)
+        Finally
+            If Not IsNothing(XMLDocument) Then XMLDocument.Close()
         End Try
     End Function
 
