@@ -109,6 +109,7 @@ Friend Class DatabaseSectionDialog
         If Visible = True And IsNothing(_SectionData) = False Then
             uxSectionEditor.SectionData = _SectionData
         End If
+        MyBase.OnVisibleChanged(e)
     End Sub
 
     Private Sub uxDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles uxDelete.Click
