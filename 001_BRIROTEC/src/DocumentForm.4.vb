@@ -286,6 +286,9 @@ Partial Friend Class DocumentForm
                         ' Strips the project ID prefix and leaves the suffix that numbers the
                         ' contract; for project 12 and file 12AB.doc the suffix is AB.
                         tFileName = Microsoft.VisualBasic.Strings.Right(Path.GetFileNameWithoutExtension(tFile), Path.GetFileNameWithoutExtension(tFile).Length - projectID.ToString.Length)
+                        ' A suffix starting with a digit belongs to another project whose ID
+                        ' begins with this one, so it is skipped.
+                        If tFileName.Length > 0 AndAlso Char.IsDigit(tFileName.Chars(0)) Then Continue For
                         ' One-character suffixes form the single-letter series (A, B, C...) and
                         ' longer ones form the two-letter series.
                         If tFileName.Length = 1 Then
@@ -323,7 +326,7 @@ Partial Friend Class DocumentForm
                                 tFileName = projectID & tLastFirstDocumentLetter & tLastSecondDocumentLetter
                             End If
                         End If
-                    Else
+                    ElseIf Not IsNothing(tNumericDocNames) Then
                         ' Only single-letter names exist here, and after sorting the last one is
                         ' the highest letter.
                         Array.Sort(tNumericDocNames)
@@ -336,6 +339,8 @@ Partial Friend Class DocumentForm
                             tLastDocNumber = Convert.ToChar(Convert.ToInt16(tLastDocNumber) + 1)
                             tFileName = projectID & tLastDocNumber
                         End If
+                    Else
+                        tFileName = projectID & "A"
                     End If
                 Else
                     ' No contract exists yet for this project, so the series starts at A.
