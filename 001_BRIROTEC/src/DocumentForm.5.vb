@@ -392,6 +392,7 @@ Partial Friend Class DocumentForm
 
                 ' The template panel is shown only for templates.
                 uxTemplatePanel.Visible = True
+                uxTemplatePanel.Closed = False
             Else
                 uxTemplatePanel.Visible = False
                 ' The panel is both hidden and closed for plain documents.
@@ -417,6 +418,7 @@ Partial Friend Class DocumentForm
 
                 Case TXTextControl.StreamType.InternalFormat
                     uxTemplatePanel.Visible = True
+                    uxTemplatePanel.Closed = False
                 Case Else
 
             End Select
