@@ -87,7 +87,7 @@ Friend Class DocumentStatisticsDialog
             currChar = _Text.Chars(i)
             'if the current char isn't a space/return and the previous char is, we've found a new word
             ' also only counts if the current char isn't a control sequence.
-            If Not pIsSpaceReturn(currChar) And Not pIsControlChar(currChar) AndAlso pIsSpaceReturn(prevChar) Then words += 1
+            If Not pIsSpaceReturn(currChar) And Not pIsControlChar(currChar) AndAlso (pIsSpaceReturn(prevChar) Or prevChar = ControlChars.Tab) Then words += 1
             prevChar = currChar
         Next
 
