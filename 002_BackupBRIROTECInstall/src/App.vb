@@ -17,7 +17,7 @@ Module App
             Dim pstrFrontendPath As String = BRIROTECRegistry.FrontendPath
             ' The folder name is six date digits, a dash, then six time digits, so each run gets
             ' its own folder unless two runs fall in the same second.
-            Dim pstrBackupPath As String = "C:\Program Files\Project Tracker Pro\Backup\" & Now().ToString("MMddyy-hhmmss")
+            Dim pstrBackupPath As String = "C:\Program Files\Project Tracker Pro\Backup\" & Now().ToString("MMddyy-HHmmss")
 
             ' Verify that we have a BRIROTEC install
             If Not System.IO.Directory.Exists(pstrFrontendPath) Then Exit Sub
@@ -79,8 +79,8 @@ Module App
 
             'All Users Desktop
             strFilename = System.IO.Path.Combine( _
-                CType(System.IO.Directory.GetParent(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)), System.IO.DirectoryInfo).FullName, _
-                "Desktop\Project Tracker Pro.lnk")
+                Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory), _
+                "Project Tracker Pro.lnk")
             If System.IO.File.Exists(strFilename) Then System.IO.File.Delete(strFilename)
 
             'Start Menu
@@ -93,8 +93,8 @@ Module App
 
             'BRIROTEC
             strFilename = System.IO.Path.Combine( _
-                CType(System.IO.Directory.GetParent(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)), System.IO.DirectoryInfo).FullName, _
-                "Start Menu\Programs\Project Tracker Pro")
+                Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu), _
+                "Programs\Project Tracker Pro")
             If System.IO.Directory.Exists(strFilename) Then System.IO.Directory.Delete(strFilename, True)
 
             Console.WriteLine("Backing-up registry...")
