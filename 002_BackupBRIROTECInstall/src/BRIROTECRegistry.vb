@@ -17,7 +17,10 @@ Public Class BRIROTECRegistry
             Dim strMSAccess As String = String.Empty
             objMSAccess = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Office\10.0\Access\InstallRoot")
             ' This property returns an empty string when the key or the value is absent.
-            If Not objMSAccess Is Nothing Then strMSAccess = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Office\10.0\Access\InstallRoot").GetValue("Path", "").ToString
+            If Not objMSAccess Is Nothing Then
+                strMSAccess = objMSAccess.GetValue("Path", "").ToString
+                objMSAccess.Close()
+            End If
             ' The file name is added only to a non-empty folder, so callers get "" rather than a
             ' bare "MSACCESS.exe".
             If strMSAccess.Length > 0 Then strMSAccess = System.IO.Path.Combine(strMSAccess, "MSACCESS.exe")

@@ -98,7 +98,10 @@ Public Class BRIROTECRegistry
 
     Public Shared Property CurrentMonday() As DateTime
         Get
-            Dim strCurrentMonday As String = CType(Registry.CurrentUser.CreateSubKey(REGISTRYPATH_VBA).GetValue("CurrentMonday"), String)
+            Dim strCurrentMonday As String
+            Using rk As RegistryKey = Registry.CurrentUser.CreateSubKey(REGISTRYPATH_VBA)
+                strCurrentMonday = CType(rk.GetValue("CurrentMonday"), String)
+            End Using
             If strCurrentMonday Is Nothing Then
                 Dim RightNow As DateTime = Now()
                 ' Weekday with Monday first gives Monday=1 through Sunday=7. On a Thursday it
@@ -111,7 +114,9 @@ Public Class BRIROTECRegistry
         End Get
         Set(ByVal Value As DateTime)
             ' The date is stored as culture formatted text, which the getter parses with CDate.
-            Registry.CurrentUser.CreateSubKey(REGISTRYPATH_VBA).SetValue("CurrentMonday", Value.ToString)
+            Using rk As RegistryKey = Registry.CurrentUser.CreateSubKey(REGISTRYPATH_VBA)
+                rk.SetValue("CurrentMonday", Value.ToString)
+            End Using
         End Set
     End Property
 End Class
