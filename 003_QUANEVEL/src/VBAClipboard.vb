@@ -70,7 +70,9 @@ Partial Public Class VBAClipboard
             If System.IO.File.Exists(Filename) = False Then _
                 Throw New System.IO.IOException("The file: " & Filename & " was not found.")
 
-            Clipboard.SetDataObject(Image.FromFile(Filename), True)
+            Using img As Image = Image.FromFile(Filename)
+                Clipboard.SetDataObject(img, True)
+            End Using
 
             Return True
 
