@@ -264,7 +264,11 @@ Imports System.Xml
             Dim reg As RegistryKey
             reg = Microsoft.Win32.Registry.CurrentUser.CreateSubKey( _
                 "SOFTWARE\VB and VBA Program Settings\Project Tracker Pro\Settings")
-            Return reg.GetValue("BackEndPath").ToString
+            Try
+                Return reg.GetValue("BackEndPath").ToString
+            Finally
+                reg.Close()
+            End Try
         End Get
     End Property
 
@@ -387,6 +391,7 @@ Imports System.Xml
         fn = System.IO.Path.Combine(FrontEndPath, "Startup.xml")
         Dim wd As New XmlTextWriter(fn, System.Text.Encoding.Default)
 
+        Try
         With wd
             .Formatting = Formatting.Indented
             ' The root element gets the SUP prefix in the urn:StartUpParameters namespace. Child
@@ -454,7 +459,7 @@ Imports System.Xml
             .WriteEndElement()
 
             .WriteStartElement("InvoiceDetails", "")
-            .WriteString(_InvoiceDetails.ToString)
+            .WriteString(_InvoiceDetails)
             .WriteEndElement()
 
             .WriteStartElement("TotalAmount", "")
@@ -491,6 +496,9 @@ Imports System.Xml
             ' needed for it.
             .Close()
         End With
+        Finally
+            wd.Close()
+        End Try
 
     End Sub
 
@@ -518,6 +526,8 @@ Imports System.Xml
             Return True
         Catch ex As Exception
             _ex = ex
+        Finally
+            oProc.Dispose()
         End Try
 
     End Function
