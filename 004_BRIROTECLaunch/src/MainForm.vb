@@ -318,7 +318,7 @@ Public Class MainForm
         Dim Row As DataRow
         Dim strCompanyDB As String = IO.Path.Combine(BRIROTECRegistry.FrontendPath, "Data")
 
-        If Not Directory.Exists(strCompanyDB) Then strCompanyDB = Directory.GetParent(strCompanyDB).Name
+        If Not Directory.Exists(strCompanyDB) Then strCompanyDB = Directory.GetParent(strCompanyDB).FullName
         If _Database Is Nothing Then _Database = New Database
         If Not _Database.GetExistingDatabasePath(Me, strCompanyDB) Then Return
         ' The dialog yields a folder, while the list stores the Backend.mdb inside it. Duplicates
@@ -500,6 +500,7 @@ Public Class MainForm
             Me.mcbDatabases.Value = mcbDatabases.Value
             Me.pSaveDBList()
         End If
+        dlgCap.Dispose()
     End Sub
 
     Private Sub pReApplyDatabaseUpdate()
@@ -521,9 +522,9 @@ Public Class MainForm
                         Application.DoEvents()
                     End If
                 End If
-                ' The dialog is disposed only when it was confirmed with OK.
-                dlg.Dispose()
             End If
+            ' The dialog is disposed whether or not it was confirmed with OK.
+            dlg.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -782,6 +783,10 @@ Public Class MainForm
         Catch Ex
             MessageBox.Show(Ex.Message, "Program Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.DoEvents()
+            Visible = True
+            Application.DoEvents()
+            Cursor = Cursors.Default
+            Status = ""
             Cancel = True
             Return
         End Try
