@@ -17,7 +17,7 @@ Public Class BRIROTECRegistry
             Dim strMSAccessPath As String
             Try
                 If Not (rk Is Nothing) Then
-                    strMSAccessPath = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Office\10.0\Access\InstallRoot").GetValue("Path", "").ToString
+                    strMSAccessPath = rk.GetValue("Path", "").ToString
                 End If
                 ' An empty Path value is returned as is, without the exe name appended.
                 If strMSAccessPath.Length > 0 Then
@@ -27,6 +27,8 @@ Public Class BRIROTECRegistry
                 ' Errors are shown in a dialog rather than thrown, and the property still returns
                 ' whatever path was found.
                 MessageBox.Show("There was a problem locating Microsoft Access" & Environment.NewLine & ex.Message, "Registry Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Finally
+                If Not (rk Is Nothing) Then rk.Close()
             End Try
             MSAccessFile = strMSAccessPath
         End Get
@@ -41,13 +43,17 @@ Public Class BRIROTECRegistry
             Try
                 ' A missing BackEndPath value makes GetValue return Nothing, so ToString throws
                 ' and the Catch falls back to the Data folder under App.Path.
-                Return Registry.CurrentUser.CreateSubKey(REGISTRYPATH_VBA).GetValue("BackEndPath").ToString
+                Using rk As RegistryKey = Registry.CurrentUser.CreateSubKey(REGISTRYPATH_VBA)
+                    Return rk.GetValue("BackEndPath").ToString
+                End Using
             Catch ex As Exception
                 Return IO.Path.Combine(App.Path, "Data")
             End Try
         End Get
         Set(ByVal Value As String)
-            Registry.CurrentUser.CreateSubKey(REGISTRYPATH_VBA).SetValue("BackEndPath", Value)
+            Using rk As RegistryKey = Registry.CurrentUser.CreateSubKey(REGISTRYPATH_VBA)
+                rk.SetValue("BackEndPath", Value)
+            End Using
         End Set
     End Property
 
