@@ -144,8 +144,8 @@ Public Class CustomReportDialog
             MessageBox.Show("Report installed successfully")
             Return True
         Catch e As Exception
-            ' Unlike pInstallWHRP, a failure here reaches the caller instead of being shown.
-            Throw e
+            ' As in pInstallWHRP, a failure here is shown instead of reaching the caller.
+            MessageBox.Show(e.Message)
         Finally
             If Not (cn.State = ConnectionState.Closed) Then cn.Close()
             ' This runs on success and on failure, so the buttons always reflect the database.
