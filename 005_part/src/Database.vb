@@ -313,6 +313,11 @@ Public Class Database
             End If
         Catch ex As Exception
             Throw ex
+        Finally
+            Try
+                File.Delete(tempFile)
+            Catch
+            End Try
         End Try
     End Function
 
@@ -326,6 +331,11 @@ Public Class Database
             End If
         Catch ex As Exception
             Throw ex
+        Finally
+            Try
+                File.Delete(tempFile)
+            Catch
+            End Try
         End Try
     End Function
 
@@ -350,7 +360,7 @@ Public Class Database
         Dim dbConnection As String
         ' Only the generated file name is kept. The compacted copy is written beside the backend
         ' so that the later Move stays on the same volume.
-        Dim newBeFile As String = IO.Path.GetFileName(IO.Path.GetTempFileName())
+        Dim newBeFile As String = IO.Path.GetFileName(IO.Path.GetRandomFileName())
         Dim origBeFilePath As String = IO.Path.GetDirectoryName(_BackendDB)
         Dim origConnection As String = App.ConnectionString(_SystemDB, _BackendDB)
         Try
@@ -378,7 +388,8 @@ Public Class Database
         Catch ex As Exception
             ' InvokeMember wraps errors from the COM call in a TargetInvocationException.
             ' Unwrapping it surfaces the JRO error itself.
-            Throw ex.InnerException
+            If ex.InnerException IsNot Nothing Then Throw ex.InnerException
+            Throw
         Finally
             Try
                 ' If JRO was never created, this throws and the error is swallowed here.
