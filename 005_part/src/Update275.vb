@@ -137,10 +137,10 @@ Public Class Update275
 
         Catch myException As OleDbException
             Select Case myException.ErrorCode
-                ' Any OleDbException with this code is swallowed and the method still returns
-                ' True, so Execute goes on to the help update and writes the new version.
+                ' Any OleDbException with this code makes the method return False, so Execute
+                ' records the failure and skips the help update and the version write.
                 Case -2147467259
-                    'ignore error for now
+                    Return False
                 Case Else
                     'This section contains the specific error codes 
                     'for a given operation. 
@@ -312,6 +312,7 @@ Public Class Update275
     Public Function Execute(Optional ByVal forceUpdate As Boolean = False) As Boolean
 
         Try
+            _FailedMessage = Nothing
             'Raise Update Start Event
             RaiseEvent UpdateStart("Version 2.75: Preparing to update...")
 
