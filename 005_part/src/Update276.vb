@@ -730,11 +730,11 @@ Public Class Update276
                         ' copied so the caller sees why it failed.
                         If Not _UpdatePrevious.Execute(False) Then
                             _FailedMessage = _UpdatePrevious.FailedMessage
-                            RaiseEvent UpdateComplete("Version 2.75: Update failed!!!")
+                            RaiseEvent UpdateProgress("Version 2.75: Update failed!!!")
                             Return False
                         End If
-                    ElseIf PTPADO.IsNewerVersion(mCurrentDatabaseVersion, "2.76") Then
-                        RaiseEvent UpdateComplete("Version 2.76: Update already applied.")
+                    ElseIf mCurrentDatabaseVersion.Equals("2.76") OrElse PTPADO.IsNewerVersion(mCurrentDatabaseVersion, "2.76") Then
+                        RaiseEvent UpdateProgress("Version 2.76: Update already applied.")
                         Return True
                     End If
                 End If
