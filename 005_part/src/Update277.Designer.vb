@@ -609,7 +609,7 @@ Public Class Update277
                             'continue with update
                         Else
                             _FailedMessage = _UpdatePrevious.FailedMessage
-                            RaiseEvent UpdateComplete("Version 2.76: Update failed!!!")
+                            RaiseEvent UpdateProgress("Version 2.76: Update failed!!!")
                             Return False
                         End If
 
