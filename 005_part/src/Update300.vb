@@ -222,6 +222,10 @@ Public Class Update300
         Catch ex As Exception
             Throw New Exception(ex.Message + Environment.NewLine + "Method: Extract Resource Files", ex)
         Finally
+            Try
+                File.Delete(resFile)
+            Catch
+            End Try
         End Try
         Return True
     End Function
@@ -359,6 +363,7 @@ Public Class Update300
                 If OriginalPDLRow Is Nothing Then
                     bInsert = True
                     OriginalPDLRow = oleQQSTRDS.PullDownLists.NewPullDownListsRow
+                    OriginalPDLRow.ID = PDLRow.ID
                 End If
                 OriginalPDLRow.Township = PDLRow.Township
                 OriginalPDLRow.Range = PDLRow.Range
@@ -443,11 +448,11 @@ Public Class Update300
         Catch ex As Exception
             Throw New Exception(ex.Message + Environment.NewLine + "Method: Update Credit Card Security", ex)
         Finally
-            ' If opening failed, DB or pwSpace is still Nothing. This inner Try absorbs the
-            ' resulting exception, so the original error is the one that reaches the caller.
+            ' If opening failed, DB or pwSpace is still Nothing, so each is closed only when set.
+            ' This inner Try absorbs any close error, so the original error is the one that reaches the caller.
             Try
-                DB.Close()
-                pwSpace.Close()
+                If Not DB Is Nothing Then DB.Close()
+                If Not pwSpace Is Nothing Then pwSpace.Close()
             Catch
             End Try
 
@@ -605,6 +610,7 @@ Public Class Update300
         ' Create our command objects
         Dim oleCommand As OleDbCommand = New OleDbCommand
         Dim fSiteCondValue As Single
+        Dim bOldValuesDeleted As Boolean
 
         ' Create our DataSets 
         Dim oleDS As Update300Dataset = New Update300Dataset
@@ -642,6 +648,7 @@ Public Class Update300
             ' Delete all the old records from the NEW table!
             oleCommand = New OleDbCommand("DELETE FROM tblSiteCondValues", _OLEDBConnection)
             oleCommand.ExecuteNonQuery()
+            bOldValuesDeleted = True
 
             ' Run through each OLD record and add the new ones
             For Each oleRow As Update300Dataset.PullDownListsRow In oleDS.PullDownLists
@@ -813,7 +820,8 @@ Public Class Update300
         Catch ex As OleDbException
             Select Case ex.ErrorCode
                 Case -2147467259
-                    ' Is Read only, we'll ignore this error
+                    ' Is Read only, we'll ignore this error, unless the old values were already deleted
+                    If bOldValuesDeleted Then Throw New Exception(ex.Message + Environment.NewLine + "Method: Update Site Conditions", ex)
                 Case Else
                     Throw New Exception(ex.Message + Environment.NewLine + "Method: Update Site Conditions", ex)
             End Select
@@ -1519,7 +1527,7 @@ Public Class Update300
                         End If
 
                     Else
-                        If PTPADO.IsNewerVersion(DatabaseVersion, VERSION) Then
+                        If DatabaseVersion.Equals(VERSION) OrElse PTPADO.IsNewerVersion(DatabaseVersion, VERSION) Then
                             RaiseEvent UpdateComplete("Version 3.00: Update already applied.")
                             Return True
                         End If
