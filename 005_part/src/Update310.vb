@@ -99,8 +99,8 @@ Public Class Update310
         Return True
     End Function
     ''' <summary>
-    ''' pUpdateReports runs only if every setting insert succeeded or ended on the tolerated error
-    ''' code.
+    ''' pUpdateReports runs only if every setting insert succeeded or was skipped because the
+    ''' setting already exists.
     ''' </summary>
     Private Function pUpdateTableData() As Boolean
         RaiseEvent UpdateProgress("Version 3.10: Updating table data...")
@@ -139,8 +139,8 @@ Public Class Update310
     Private Function pUpdateMonumentsTable() As Boolean
         Try
             RaiseEvent UpdateProgress("Version 3.10: Updating Monuments Table...")
-            ' A tolerated error on any call here skips all later column changes on tblMonuments,
-            ' and the method still reports success.
+            ' Columns that already exist are skipped by AddColumn. An error with the generic code on
+            ' any call here ends the method with False.
             If Not PTPADO.AlterColumn(_OLEDBConnection, "tblMonuments", "Latitude", PTPADO.ColumnTypeEnum.TextColumnType, 50, False, False) Then Return False
             If Not PTPADO.AlterColumn(_OLEDBConnection, "tblMonuments", "Longitude", PTPADO.ColumnTypeEnum.TextColumnType, 50, False, False) Then Return False
             If Not PTPADO.AddColumn(_OLEDBConnection, "tblMonuments", "ScaleFactor", PTPADO.ColumnTypeEnum.DoubleColumnType, 0, False, False) Then Return False
@@ -154,7 +154,8 @@ Public Class Update310
         Catch sqlEx As OleDbException
             '   Duplicate column names are okay
             Select Case sqlEx.ErrorCode
-                Case -2147467259   'Column already exists
+                Case -2147467259   'Column change failed
+                    Return False
                 Case Else
                     Throw New Exception(sqlEx.Message & _
                         Environment.NewLine & "Method: Update Monuments Table", sqlEx)
@@ -165,6 +166,11 @@ Public Class Update310
                 Environment.NewLine & "Method: Update Monuments Table", ex)
         End Try
         Return True
+    End Function
+    Private Function pSettingExists(ByVal settingName As String) As Boolean
+        Dim tmpCmnd As New OleDbCommand("SELECT COUNT(*) FROM GlobalSettings WHERE ([SettingName]=?)", _OLEDBConnection)
+        tmpCmnd.Parameters.AddWithValue("SettingName", settingName)
+        Return CType(tmpCmnd.ExecuteScalar, Integer) > 0
     End Function
     Private Function pCreateVacationRatesTable() As Boolean
         Try
@@ -260,29 +266,29 @@ Public Class Update310
                 ' this method opened it, so a connection that was already open stays open.
                 blnClose = _OLEDBConnection.State = 0
                 If blnClose Then _OLEDBConnection.Open()
-                ' These inserts do not check for an existing row, unlike the report inserts. A
-                ' tolerated OleDbException on one insert silently skips the inserts after it.
+                ' Each insert is skipped when its setting already exists. An OleDbException on one
+                ' insert skips the inserts after it.
                 tmpCmnd = New OleDbCommand("INSERT INTO GlobalSettings ([SettingName], [SettingValue]) VALUES ('wcHoliday', '054')", _OLEDBConnection)
-                tmpCmnd.ExecuteNonQuery()
+                If Not pSettingExists("wcHoliday") Then tmpCmnd.ExecuteNonQuery()
                 '--------------------------------------------------------------------
                 tmpCmnd = New OleDbCommand("INSERT INTO GlobalSettings ([SettingName], [SettingValue]) VALUES ('wcSick', '056')", _OLEDBConnection)
-                tmpCmnd.ExecuteNonQuery()
+                If Not pSettingExists("wcSick") Then tmpCmnd.ExecuteNonQuery()
                 '--------------------------------------------------------------------
                 tmpCmnd = New OleDbCommand("INSERT INTO GlobalSettings ([SettingName], [SettingValue]) VALUES ('wcTimeOff', '057')", _OLEDBConnection)
-                tmpCmnd.ExecuteNonQuery()
+                If Not pSettingExists("wcTimeOff") Then tmpCmnd.ExecuteNonQuery()
                 '--------------------------------------------------------------------
                 tmpCmnd = New OleDbCommand("INSERT INTO GlobalSettings ([SettingName], [SettingValue]) VALUES ('wcVacation', '054')", _OLEDBConnection)
-                tmpCmnd.ExecuteNonQuery()
+                If Not pSettingExists("wcVacation") Then tmpCmnd.ExecuteNonQuery()
                 '--------------------------------------------------------------------
                 tmpCmnd = New OleDbCommand("INSERT INTO GlobalSettings ([SettingName], [SettingValue]) VALUES ('SpareFieldsTab', 'FEMA')", _OLEDBConnection)
-                tmpCmnd.ExecuteNonQuery()
+                If Not pSettingExists("SpareFieldsTab") Then tmpCmnd.ExecuteNonQuery()
                 '--------------------------------------------------------------------
             Catch sqlEx As OleDbException
                 '   Duplicate column names are okay
                 Select Case sqlEx.ErrorCode
-                    ' The code is treated as benign here, so any of the five inserts failing with
-                    ' it still returns True.
+                    ' Any of the five inserts failing with this code ends the method with False.
                     Case -2147467259   'Column already exists
+                        Return False
                     Case Else
                         ' Set before rethrowing, but Execute's outer Catch replaces it with the
                         ' exception message.
@@ -430,6 +436,7 @@ Public Class Update310
     End Function
     Public Function Execute(Optional ByVal forceUpdate As Boolean = False) As Boolean
         Try
+            _FailedMessage = Nothing
             RaiseEvent UpdateStart("Version 3.10: Preparing to update...")
 
             ' The connection is created closed. Each step opens it only if it is still closed.
@@ -462,8 +469,8 @@ Public Class Update310
                         ' FailedMessage.
                         Return False
                     End If
-                ElseIf PTPADO.IsNewerVersion(tmpCurrentVersion, "3.10") Then
-                    '   SKIP Update310 because DB version is newer than this update
+                ElseIf Not PTPADO.IsOlderVersion(tmpCurrentVersion, "3.10") Then
+                    '   SKIP Update310 because DB version is this update or newer
                     RaiseEvent UpdateComplete("Version 3.10: Update already applied.")
                     ' The Finally block still runs, so UpdateComplete fires a second time with
                     ' "Update completed" when _FailedMessage is Nothing.
