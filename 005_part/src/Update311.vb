@@ -110,11 +110,8 @@ Public Class Update311
             Dim updReports2 As New OleDbCommand("UPDATE tblReports SET [Report Types] = 'Weekly Time Sheet Summary (Emp., Date, Project)', [By Date?] = TRUE, [Report Name] = 'rptMMR', [View] = 'R', [Category] = 2 WHERE (ID=77)", _OLEDBConnection)
             updReports2.ExecuteNonQuery()
         Catch exOleDB As OleDbException
-            ' Errors with this code are swallowed, so the step still returns True. All other
-            ' errors are rethrown with the method name appended.
+            ' All errors are rethrown with the method name appended.
             Select Case exOleDB.ErrorCode
-                Case -2147467259
-                    'Catch Duplicate Index key
                 Case Else
                     Throw New Exception(exOleDB.Message() & Environment.NewLine & "Method: Update Reports", exOleDB)
             End Select
@@ -213,6 +210,7 @@ Public Class Update311
     Public Function Execute(Optional forceUpdate As Boolean = False) As Boolean
         Try
             Dim strCurrentVersion As String
+            _FailedMessage = Nothing
 
             RaiseEvent UpdateStart("Version " & MYVERSION & ": Preparing to update...")
 
