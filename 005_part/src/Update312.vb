@@ -243,8 +243,8 @@ Public Class Update312
                 ' The project ID is the run of leading digits in the file name, e.g.
                 ' "1204Smith.doc" gives 1204. A name that starts with a non-digit gives an empty
                 ' string, which fails the conversion and yields 0.
-                For i As Integer = 0 To Ext.Length - 1
-                    If Char.IsNumber(Ext(i)) = False Then
+                For i As Integer = 0 To Ext.Length
+                    If i = Ext.Length OrElse Char.IsNumber(Ext(i)) = False Then
                         Try
                             ProjectID = CInt(Ext.Substring(0, i))
                         Catch exnull As Exception
@@ -272,6 +272,9 @@ Public Class Update312
                     ElseIf Ext.IndexOf(" ") > 0 Then
                         ProjectID = CInt(Ext.Substring(0, Ext.IndexOf(" ")))
                         InvoiceID = CInt(Ext.Substring(Ext.IndexOf(" ") + 1))
+                    Else
+                        ProjectID = 0
+                        InvoiceID = 0
                     End If
                 Catch exnull As Exception
                     ' Any part that is not an integer resets both IDs, so the file is skipped
@@ -348,10 +351,12 @@ Public Class Update312
             Me.da_tblDocuments.Update(ucDataset.tblDocuments)
 
         Catch exOL As System.Data.OleDb.OleDbException
-            ' An OleDbException with this error code is swallowed, and the method still returns
-            ' True.
+            ' An OleDbException with this error code is recorded as the failure message, and the
+            ' method returns False.
             Select Case exOL.ErrorCode
                 Case -2147467259
+                    _FailedMessage = exOL.Message & System.Environment.NewLine & "Method: Update"
+                    Exit Function
                 Case Else
                     _FailedMessage = "Method: Update"
                     Throw New Exception(exOL.Message & System.Environment.NewLine _
@@ -414,7 +419,7 @@ Public Class Update312
                         Exit Function
                     End If
 
-                ElseIf PTPADO.IsNewerVersion(CurrentVer, "3.12") Then
+                ElseIf PTPADO.IsNewerVersion(CurrentVer, "3.12") OrElse CurrentVer.Equals("3.12") Then
                     RaiseEvent UpdateComplete("Version 3.12: Update already applied.")
                     Execute = True
                     Exit Function
