@@ -114,10 +114,9 @@ Public Class Update313
                 cmd.ExecuteNonQuery()
             End If
         Catch oleDbEx As OleDbException
-            ' An OleDbException with this error code is ignored and the method still returns True;
-            ' every other error is rethrown with the method name appended.
+            ' Every OleDbException, including one with the generic error code, is rethrown with
+            ' the method name appended.
             Select Case oleDbEx.ErrorCode
-                Case -2147467259
                 Case Else
                     _FailedMessage = "Method: Update GlobalSettings"
                     ' The handler in Execute replaces _FailedMessage with this exception's message
