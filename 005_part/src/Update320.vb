@@ -228,9 +228,7 @@ COMPLETE:
 
         Catch ex As OleDb.OleDbException
             Select Case ex.ErrorCode
-                ' An OleDbException with this ErrorCode is swallowed and the method still returns
-                ' True. Inserts after the statement that raised it are not run in that call.
-                Case -2147467259 'Column Already Exists
+                ' Every OleDbException, the generic provider error too, fails the update.
                 Case Else
                     '*** CANNOT COMPLETE UPDATE ********************************************************************
                     _FailedMessage = "Method: Update"
@@ -264,6 +262,7 @@ COMPLETE:
     Public Function Execute(Optional ByVal forceUpdate As Boolean = False) As Boolean
 
         Try
+            _FailedMessage = Nothing
             RaiseEvent UpdateStart("Version 3.15: Preparing to update...")
             _OLEDBConnection = New OleDb.OleDbConnection(App.ConnectionString(_SystemDB, _BackendDB))
 
@@ -299,8 +298,8 @@ COMPLETE:
             End If
             RaiseEvent UpdateProgress("Version 3.20: Preparing to update...")
 
-            ' Each stage runs only if no failure message exists yet. The field is not cleared when
-            ' Execute starts, so a message left by an earlier call on this instance skips every
+            ' Each stage runs only if no failure message exists yet. The field is cleared when
+            ' Execute starts, so a message left by an earlier call on this instance skips no
             ' stage.
             If _FailedMessage Is Nothing Then
                 If pUpdateTableStructures() = False Then _FailedMessage = "Unable to update table structures."
