@@ -108,10 +108,12 @@ Public Class Update322
                 "WHERE (([FirstName]='Application') AND ([LastName]='Administrator') AND (([Password] IS NULL) OR ([Password]='')))", Me._OLEDBConnection)
             cmd.ExecuteNonQuery()
         Catch excpt As OleDbException
-            ' An OleDbException with this one error code is ignored, and the method still returns
-            ' True. Any other error is rethrown with "Method: Update" appended.
+            ' An OleDbException with this one error code makes the method return False, with its
+            ' message kept in FailedMessage. Any other error is rethrown with "Method: Update" appended.
             Select Case excpt.ErrorCode
                 Case -2147467259
+                    Me._FailedMessage = excpt.Message & Environment.NewLine & "Method: Update"
+                    Return False
                 Case Else
                     Me._FailedMessage = "Method: Update"
                     Throw New Exception(excpt.Message & Environment.NewLine & "Method: Update", excpt)
