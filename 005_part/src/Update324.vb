@@ -149,9 +149,7 @@ Partial Public Class Update324
             OLEDBCmd.ExecuteNonQuery()
         Catch ex As OleDbException
             Select Case ex.ErrorCode
-                ' An OleDbException with this code is swallowed, and the method still returns
-                ' True.
-                Case -2147467259 '"The record has been deleted"
+                ' Every OleDbException, the generic provider error too, is rethrown.
                 Case Else
                     Throw New Exception(ex.Message & Environment.NewLine & "Method: Create Walkthrough Table", ex)
             End Select
