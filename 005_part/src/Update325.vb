@@ -91,9 +91,8 @@ Partial Public Class Update325
 
     End Function
     ''' <summary>
-    ''' Adds six more flag columns and then seeds another row. An OleDbException with the code below
-    ''' is swallowed and the method returns True; any other exception is rethrown for Execute to
-    ''' report.
+    ''' Adds six more flag columns and then seeds another row. An OleDbException, the generic
+    ''' provider error too, is rethrown for Execute to report, as is any other exception.
     ''' </summary>
     Private Function pUpdateHelpWalkthroughTable() As Boolean
         Try
@@ -115,7 +114,6 @@ Partial Public Class Update325
             OLEDBCmd.ExecuteNonQuery()
         Catch ex As OleDbException
             Select Case ex.ErrorCode
-                Case -2147467259 '"The record has been deleted"
                 Case Else
                     Throw New Exception(ex.Message & Environment.NewLine & "Method: Create Walkthrough Table", ex)
             End Select
