@@ -124,6 +124,8 @@ Public Class Update360
 
         Try
 
+            _FailedMessage = Nothing
+
             RaiseEvent UpdateStart("Version 3.60: Preparing to update...")
 
             _OLEDBConnection = New System.Data.OleDb.OleDbConnection(ConnectionString(_SystemDB, _BackendDB))
