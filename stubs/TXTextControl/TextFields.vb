@@ -106,14 +106,20 @@ Namespace TXTextControl
             Return True
         End Function
 
-        ' Removes the field and its text.
+        ' Removes the field and its text. The selection keeps the rest of its text.
         Public Function Remove(ByVal textField As TextField) As Boolean
             If textField Is Nothing OrElse textField.Range.Part IsNot _Part Then Return False
             Dim start As Integer = textField.Range.Start
             Dim length As Integer = textField.Range.Length
             Dim text As String = textField.Text
+            Dim shift As Func(Of Integer, Integer) = Function(p) If(p <= start, p, Math.Max(start, p - length))
+            Dim selStart As Integer = shift(_Part.Box.SelectionStart)
+            Dim selEnd As Integer = shift(_Part.Box.SelectionStart + _Part.Box.SelectionLength)
             _Part.Detach(textField.Range)
-            If length > 0 Then _Part.Owner.Batch(Sub() _Part.ReplaceRange(start, length, String.Empty))
+            If length > 0 Then _Part.Owner.Batch(Sub()
+                                                     _Part.ReplaceRange(start, length, String.Empty)
+                                                     _Part.SelectRange(selStart, selEnd - selStart)
+                                                 End Sub)
             textField.Text = text
             Return True
         End Function
