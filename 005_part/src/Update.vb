@@ -112,8 +112,8 @@ Public Class Update
 
             ' Example: DatabaseVersion 325 copied at 02:05:09 gives
             ' Backups\Backend_325_MMddyy-020509.mdb, with the month, day and year digits filled
-            ' in. hh is a 12-hour clock, so there is no AM/PM marker in the name.
-            backupFile = backupFile & database.DatabaseVersion & "_" & Now.ToString("MMddyy-hhmmss") & ".mdb"
+            ' in. HH is a 24-hour clock, so runs twelve hours apart get different names.
+            backupFile = backupFile & database.DatabaseVersion & "_" & Now.ToString("MMddyy-HHmmss") & ".mdb"
 
             database = Nothing
 
