@@ -167,6 +167,8 @@ Public Class EditorTests
     Public Sub StartMidaRixCreatesTheReportAndFilesItWithTheProject()
         Dim template As String = MakeFile("contract.ptt", True)
         Dim report As String = IO.Path.Combine(_Data, "Contracts", "1A.doc")
+        ' Project 12's contract is not in project 1's series.
+        IO.File.WriteAllText(IO.Path.Combine(_Data, "Contracts", "12A.doc"), "")
         Dim midaRix As New QUANEVEL.VBAMidaRix With {
             .CreateReport = True, .ReportName = template, .ProjectID = 1, .ContactID = 1,
             .TemplateType = TemplateData.TemplateTypes.ProjectContract}

@@ -150,6 +150,11 @@ Public Class LibraryTests
 
         Assert.False(String.IsNullOrEmpty(db.FailedMessage))
         Assert.Equal("3.50", db.DatabaseVersion)
+
+        ' The 2.75 reports do not fit a current database's tblReports.
+        db = NewDatabase()
+        Assert.False(db.Update("275", True))
+        Assert.Equal("Unable to update reports.", db.FailedMessage)
     End Sub
 
     <Fact>
