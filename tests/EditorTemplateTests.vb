@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports Microsoft.Win32
 Imports BRIROTEC
 
-' The editor's template and database jobs (issue 7), each run from the editor's own forms on a demo
+' The editor's template and database jobs, each run from the editor's own forms on a demo
 ' database laid out by the library (005) as the launcher creates it. Modal dialogs are answered by a
 ' timer on the UI thread that finds the open form; any dialog not expected is cancelled and listed.
 Public Class EditorTemplateTests
