@@ -97,7 +97,7 @@ Partial Public Class SectionEditorControl
             Dim bytRetValue() As Byte
             ' The getter and setter must use the same stream type value, or saved section bytes
             ' will not load back.
-            Me.uxTextControl.Save(bytRetValue, CType(2, TXTextControl.BinaryStreamType))
+            Me.uxTextControl.Save(bytRetValue, TXTextControl.BinaryStreamType.InternalFormat)
             Return bytRetValue
         End Get
         Set(ByVal Value As Byte())
@@ -106,7 +106,7 @@ Partial Public Class SectionEditorControl
                 If Not IsNothing(Value) Then
                     ' A load failure is swallowed, so the caller gets no error and no sign that
                     ' the content did not change.
-                    Me.uxTextControl.Load(Value, CType(2, TXTextControl.BinaryStreamType))
+                    Me.uxTextControl.Load(Value, TXTextControl.BinaryStreamType.InternalFormat)
                 End If
 
             Catch ex As Exception
@@ -191,9 +191,9 @@ Partial Public Class SectionEditorControl
             Case "EditFindReplace"
                 Me.uxTextControl.Replace()
             Case "ViewNormalLayout"
-                Me.uxTextControl.ViewMode = CType(2, TXTextControl.ViewMode)
+                Me.uxTextControl.ViewMode = TXTextControl.ViewMode.Normal
             Case "ViewPageLayout"
-                Me.uxTextControl.ViewMode = CType(3, TXTextControl.ViewMode)
+                Me.uxTextControl.ViewMode = TXTextControl.ViewMode.PageView
             Case "ViewHeadersFooters"
                 ' True closes header and footer editing, as HeaderFooterClose shows, so a checked
                 ' command opens it.
