@@ -116,7 +116,7 @@ Public Class Update310
             If Not PTPADO.AddColumn(_OLEDBConnection, "tblEmployees", "VacationRate", PTPADO.ColumnTypeEnum.SingleColumnType, 0, False, False) Then Return False
             ' The connection is opened here only if it was closed, and it is not closed again in
             ' this method. Later steps find it open and leave it open, and Execute closes it.
-            Dim blnClose As Boolean = _OLEDBConnection.State = 0
+            Dim blnClose As Boolean = _OLEDBConnection.State = ConnectionState.Closed
             If blnClose Then _OLEDBConnection.Open()
         Catch sqlEx As OleDbException
             '   Duplicate column names are okay
@@ -149,7 +149,7 @@ Public Class Update310
             If Not PTPADO.AddColumn(_OLEDBConnection, "tblMonuments", "Convergence", PTPADO.ColumnTypeEnum.TextColumnType, 50, False, False) Then Return False
             If Not PTPADO.AddColumn(_OLEDBConnection, "tblMonuments", "CoordZone", PTPADO.ColumnTypeEnum.TextColumnType, 50, False, False) Then Return False
             If Not PTPADO.AddColumn(_OLEDBConnection, "tblMonuments", "CoordZoneID", PTPADO.ColumnTypeEnum.TextColumnType, 50, False, False) Then Return False
-            Dim blnClose As Boolean = _OLEDBConnection.State = 0
+            Dim blnClose As Boolean = _OLEDBConnection.State = ConnectionState.Closed
             If blnClose Then _OLEDBConnection.Open()
         Catch sqlEx As OleDbException
             '   Duplicate column names are okay
@@ -262,9 +262,9 @@ Public Class Update310
         Try
             Dim tmpCmnd As New OleDbCommand
             Try
-                ' State 0 is ConnectionState.Closed. The connection is closed in Finally only when
-                ' this method opened it, so a connection that was already open stays open.
-                blnClose = _OLEDBConnection.State = 0
+                ' The connection is closed in Finally only when this method opened it, so a
+                ' connection that was already open stays open.
+                blnClose = _OLEDBConnection.State = ConnectionState.Closed
                 If blnClose Then _OLEDBConnection.Open()
                 ' Each insert is skipped when its setting already exists. An OleDbException on one
                 ' insert skips the inserts after it.
@@ -322,7 +322,7 @@ Public Class Update310
             Dim tmpCmnd As New OleDbCommand
             '   Remove duplicate report
             Try
-                blnClose = _OLEDBConnection.State = 0
+                blnClose = _OLEDBConnection.State = ConnectionState.Closed
                 If blnClose Then _OLEDBConnection.Open()
                 tmpCmnd = New OleDbCommand("SELECT COUNT([ID]) FROM tblReports WHERE ([ID]=102)", _OLEDBConnection)
                 ' The row is inserted only when ID 102 is absent, so running this again adds no
@@ -373,7 +373,7 @@ Public Class Update310
             Dim tmpCmnd As New OleDbCommand
             '   Reset positions of System Alerts and Browse Projects Buttons
             Try
-                blnClose = _OLEDBConnection.State = 0
+                blnClose = _OLEDBConnection.State = ConnectionState.Closed
                 If blnClose Then _OLEDBConnection.Open()
                 ' Each UPDATE matches on a fixed ID. An ID with no row changes nothing and raises
                 ' no error.
@@ -512,7 +512,7 @@ Public Class Update310
             ' The connection is released and reset to Nothing, so a later Execute builds a new
             ' one.
             If Not IsNothing(_OLEDBConnection) Then
-                If _OLEDBConnection.State = 0 Then _OLEDBConnection.Close()
+                If _OLEDBConnection.State = ConnectionState.Closed Then _OLEDBConnection.Close()
                 _OLEDBConnection.Dispose()
                 _OLEDBConnection = Nothing
             End If
