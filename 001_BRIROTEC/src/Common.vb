@@ -229,7 +229,6 @@ Module Common
 
     Friend Sub NewDocument()
         Try
-            Dim fm As New Process
             ' The new process starts with no switches, so it opens a blank document.
             Process.Start(Application.ExecutablePath)
         Catch ex As Exception
