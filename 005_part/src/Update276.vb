@@ -733,7 +733,7 @@ Public Class Update276
                             RaiseEvent UpdateProgress("Version 2.75: Update failed!!!")
                             Return False
                         End If
-                    ElseIf mCurrentDatabaseVersion.Equals("2.76") OrElse PTPADO.IsNewerVersion(mCurrentDatabaseVersion, "2.76") Then
+                    ElseIf PTPADO.IsNewerVersion(mCurrentDatabaseVersion, "2.76") Then
                         RaiseEvent UpdateProgress("Version 2.76: Update already applied.")
                         Return True
                     End If

@@ -1527,7 +1527,7 @@ Public Class Update300
                         End If
 
                     Else
-                        If DatabaseVersion.Equals(VERSION) OrElse PTPADO.IsNewerVersion(DatabaseVersion, VERSION) Then
+                        If PTPADO.IsNewerVersion(DatabaseVersion, VERSION) Then
                             RaiseEvent UpdateComplete("Version 3.00: Update already applied.")
                             Return True
                         End If

@@ -469,8 +469,8 @@ Public Class Update310
                         ' FailedMessage.
                         Return False
                     End If
-                ElseIf Not PTPADO.IsOlderVersion(tmpCurrentVersion, "3.10") Then
-                    '   SKIP Update310 because DB version is this update or newer
+                ElseIf PTPADO.IsNewerVersion(tmpCurrentVersion, "3.10") Then
+                    '   SKIP Update310 because DB version is newer than this update
                     RaiseEvent UpdateComplete("Version 3.10: Update already applied.")
                     ' The Finally block still runs, so UpdateComplete fires a second time with
                     ' "Update completed" when _FailedMessage is Nothing.

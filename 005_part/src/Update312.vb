@@ -419,7 +419,7 @@ Public Class Update312
                         Exit Function
                     End If
 
-                ElseIf PTPADO.IsNewerVersion(CurrentVer, "3.12") OrElse CurrentVer.Equals("3.12") Then
+                ElseIf PTPADO.IsNewerVersion(CurrentVer, "3.12") Then
                     RaiseEvent UpdateComplete("Version 3.12: Update already applied.")
                     Execute = True
                     Exit Function

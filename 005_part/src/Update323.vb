@@ -214,7 +214,7 @@ Public Class Update323
                             ' the Finally block's UpdateComplete.
                             Return False
                         End If
-                    ElseIf pStartOfUpdate.Equals("3.23") OrElse PTPADO.IsNewerVersion(pStartOfUpdate, "3.23") Then
+                    ElseIf PTPADO.IsNewerVersion(pStartOfUpdate, "3.23") Then
                         RaiseEvent UpdateComplete("Version 3.23: Update already applied.")
                         Return True
                     End If
