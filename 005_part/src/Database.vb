@@ -358,9 +358,9 @@ Public Class Database
         Dim JRO As Object
         Dim jroArgs As Object()
         Dim dbConnection As String
-        ' Only the generated file name is kept. The compacted copy is written beside the backend
+        ' A random file name, no file. The compacted copy is written beside the backend
         ' so that the later Move stays on the same volume.
-        Dim newBeFile As String = IO.Path.GetFileName(IO.Path.GetRandomFileName())
+        Dim newBeFile As String = IO.Path.GetRandomFileName()
         Dim origBeFilePath As String = IO.Path.GetDirectoryName(_BackendDB)
         Dim origConnection As String = App.ConnectionString(_SystemDB, _BackendDB)
         Try
