@@ -201,7 +201,7 @@ Public Class LibraryTests
         Dim folder As String = NewTempFolder()
         Dim db As New Database
         Dim names As New List(Of String)
-        AddHandler db.ExtractProgress, Sub(name, position, total, cancel) names.Add(name)
+        AddHandler db.ExtractProgress, Sub(name As String, position As Integer, total As Integer, ByRef cancel As Boolean) names.Add(name)
 
         Assert.True(db.ExtractNewDatabase(Nothing, folder))
 
@@ -210,6 +210,12 @@ Public Class LibraryTests
             Assert.True(IO.Directory.Exists(IO.Path.Combine(folder, item)), item)
         Next
         Assert.True(IO.File.Exists(IO.Path.Combine(folder, "MidaRix Support", "DatabaseFields.xml")))
+
+        ' a listener that sets Cancel stops the extraction before the first entry
+        Dim stopped As String = NewTempFolder()
+        AddHandler db.ExtractProgress, Sub(name As String, position As Integer, total As Integer, ByRef cancel As Boolean) cancel = True
+        Assert.False(db.ExtractNewDatabase(Nothing, stopped))
+        Assert.Empty(IO.Directory.GetFileSystemEntries(stopped))
     End Sub
 
     <Fact>

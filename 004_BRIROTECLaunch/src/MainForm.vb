@@ -924,7 +924,7 @@ Public Class MainForm
 
 #Region " Database Events "
 
-    Private Sub _Database_ExtractProgress(ByVal FileName As String, ByVal Position As Integer, ByVal Total As Integer, ByVal Cancel As Boolean) Handles _Database.ExtractProgress
+    Private Sub _Database_ExtractProgress(ByVal FileName As String, ByVal Position As Integer, ByVal Total As Integer, ByRef Cancel As Boolean) Handles _Database.ExtractProgress
         ' For example, "Extracting: 3 | 10" means the third of ten entries.
         Me.Status = "Extracting: " & Position.ToString & " | " & Total.ToString
     End Sub

@@ -23,7 +23,7 @@ Public Class BRIROTECZip
 
     'the delegate signature for ExtractProgressEvent and EntryProgressEvent
     Public Delegate Sub ExtractProgressEventHandler(ByVal FileName As String, ByVal Position As Integer, _
-            ByVal Total As Integer, ByVal Cancel As Boolean)
+            ByVal Total As Integer, ByRef Cancel As Boolean)
     Public Delegate Sub EntryProgressEventHandler(ByVal FileName As String, ByVal FileLength As Integer, _
             ByVal Position As Integer, ByRef Cancel As Boolean)
 

@@ -448,10 +448,10 @@ Public Class Database
     End Function
 
     ''' <summary>
-    ''' Cancel is passed by value here, unlike in ExtractEntryProgress, so a listener's setting does
-    ''' not flow back.
+    ''' Cancel is passed by reference, as in ExtractEntryProgress, so a listener that sets it stops
+    ''' the extraction.
     ''' </summary>
-    Public Delegate Sub ExtractProgressEventHandler(FileName As String, Position As Integer, Total As Integer, Cancel As Boolean)
+    Public Delegate Sub ExtractProgressEventHandler(FileName As String, Position As Integer, Total As Integer, ByRef Cancel As Boolean)
     Public Event ExtractProgress As ExtractProgressEventHandler
     Public Delegate Sub ExtractEntryProgressEventHandler(FileName As String, FileLength As Integer, Position As Integer, ByRef Cancel As Boolean)
     Public Event ExtractEntryProgress As ExtractEntryProgressEventHandler
@@ -461,7 +461,7 @@ Public Class Database
         RaiseEvent ExtractEntryProgress(FileName, FileLength, Position, Cancel)
     End Sub
 
-    Private Sub _BRIROTECZip_ExtractProgress(FileName As String, Position As Integer, Total As Integer, Cancel As Boolean) Handles _BRIROTECZip.ExtractProgress
+    Private Sub _BRIROTECZip_ExtractProgress(FileName As String, Position As Integer, Total As Integer, ByRef Cancel As Boolean) Handles _BRIROTECZip.ExtractProgress
         RaiseEvent ExtractProgress(FileName, Position, Total, Cancel)
     End Sub
 
