@@ -58,6 +58,12 @@ Public Class QuanevelTests
         Assert.False(String.IsNullOrEmpty(midaRix.ErrorMessage))
         ' The parameters are written before the start is tried.
         Assert.True(File.Exists(IO.Path.Combine(frontEnd, "Startup.xml")))
+
+        ' no BackEndPath yet: no parameters are written, so the editor is not started
+        File.Copy("/bin/true", IO.Path.Combine(frontEnd, "MidaRix.exe"))
+        Registry.CurrentUser.OpenSubKey("SOFTWARE\VB and VBA Program Settings\Project Tracker Pro\Settings", True).DeleteValue("BackEndPath")
+        Assert.False(midaRix.StartMidaRix(frontEnd))
+        Assert.False(File.Exists(IO.Path.Combine(frontEnd, "Startup.xml")))
     End Sub
 
     <Fact>

@@ -57,7 +57,7 @@ Imports System.Xml
 #Region "Properties"
 
     ''' <summary>
-    ''' Only StartMidaRix records into _ex; failures inside CreateXMLFile are not captured here.
+    ''' Only StartMidaRix records into _ex, a failure inside CreateXMLFile included.
     ''' </summary>
     ReadOnly Property ErrorMessage() As String
         Get
@@ -349,8 +349,7 @@ Imports System.Xml
 
     ''' <summary>
     ''' Writes every parameter as one row of the dsStartup dataset to Startup.xml in the front-end
-    ''' folder. Errors are swallowed and not stored in _ex, so callers cannot tell whether the file
-    ''' was written.
+    ''' folder. Errors are passed on to the caller and not stored in _ex.
     ''' </summary>
     Public Sub CreateXMLFile(ByVal FrontEndPath As String)
 
@@ -378,7 +377,7 @@ Imports System.Xml
             Ds.WriteXml(fn)
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -516,8 +515,7 @@ Imports System.Xml
 
         Try
             ' The file must be written before Start so that it already exists when the launched
-            ' program looks for it. A failed write does not stop the launch, because CreateXMLFile
-            ' does not throw.
+            ' program looks for it. A failed write throws, so the program is not started.
             CreateXMLFile(FrontEndPath)
             oProc.StartInfo.Arguments = "/ReadXML"
             oProc.StartInfo.FileName = brirotecPath
