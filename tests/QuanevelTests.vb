@@ -2,9 +2,10 @@ Imports System.IO
 Imports Microsoft.Win32
 
 Public Class QuanevelTests
+    Private Const SettingsKey As String = "SOFTWARE\VB and VBA Program Settings\Project Tracker Pro\Settings"
 
     Private Shared Sub SetBackEndPath(value As String)
-        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\VB and VBA Program Settings\Project Tracker Pro\Settings")
+        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(SettingsKey)
             key.SetValue("BackEndPath", value)
         End Using
     End Sub
@@ -61,7 +62,7 @@ Public Class QuanevelTests
 
         ' no BackEndPath yet: no parameters are written, so the editor is not started
         File.Copy("/bin/true", IO.Path.Combine(frontEnd, "MidaRix.exe"))
-        Registry.CurrentUser.OpenSubKey("SOFTWARE\VB and VBA Program Settings\Project Tracker Pro\Settings", True).DeleteValue("BackEndPath")
+        Registry.CurrentUser.CreateSubKey(SettingsKey).DeleteValue("BackEndPath")
         Assert.False(midaRix.StartMidaRix(frontEnd))
         Assert.False(File.Exists(IO.Path.Combine(frontEnd, "Startup.xml")))
     End Sub
